@@ -1,0 +1,55 @@
+Partial Class FrmCaisse
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents CmdBon As System.Windows.Forms.Button
+    Friend WithEvents CmdJrl As System.Windows.Forms.Button
+    Friend WithEvents CmdRef As System.Windows.Forms.Button
+    Friend WithEvents FlexCaisse As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents TxtCaisse2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtCaisse3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Infos1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents MenuCaisse As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MenuCaisseMod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCaisseDel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCaissePai As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaiCIB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaiEspc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGSendHist As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BonDeVersementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents PanelEx12 As DevComponents.DotNetBar.PanelEx
+    Private WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents MenuModMed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuModAgent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuModVers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuJournal As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MenujournalD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenujournalR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TxtCaisse4 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TxtCaisse5 As System.Windows.Forms.Label
+    Friend WithEvents MenuCaisseCancelVers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCFG As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MenuCFGPrinters As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpsTK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuModeDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuModCout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmdPrv As System.Windows.Forms.Button
+    Friend WithEvents MenujournalSend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents printWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents CMDCfg As System.Windows.Forms.Button
+    Private WithEvents TxtCaisse1 As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents ImgList As System.Windows.Forms.ImageList
+    Friend WithEvents PassV As System.Windows.Forms.PictureBox
+    Friend WithEvents LblInfosTTL As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents MenuCfgDATA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConfigurationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Prog1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Process1 As Process
+End Class

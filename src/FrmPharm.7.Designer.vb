@@ -1,0 +1,65 @@
+Partial Class FrmPharm
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents CmdOpenInvt As System.Windows.Forms.Button
+    Friend WithEvents InfoList As System.Windows.Forms.ToolTip
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ImgList As System.Windows.Forms.ImageList
+    Friend WithEvents TimerCMD As System.Windows.Forms.Timer
+    Friend WithEvents CmdOpenInv As System.Windows.Forms.Button
+    Friend WithEvents CmdOpenStat As System.Windows.Forms.Button
+    Friend WithEvents CmdOpenJournal As System.Windows.Forms.Button
+    Friend WithEvents CmdOpenDist As System.Windows.Forms.Button
+    Friend WithEvents CmdOpenAchat As System.Windows.Forms.Button
+    Friend WithEvents CmdOpenFour As System.Windows.Forms.Button
+    Friend WithEvents CmdOpenArt As System.Windows.Forms.Button
+    Friend WithEvents CmdOpenGlobal As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TabStock As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PnMain As System.Windows.Forms.Panel
+    Friend WithEvents PL3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtAlertStockR As System.Windows.Forms.Label
+    Friend WithEvents TxtAlertStockL As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents PL4 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PL2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents PL1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtValeurStock As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents PanelEx9 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents FlexArt As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents PanelEx8 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents LblNArt As System.Windows.Forms.Label
+    Friend WithEvents CmdUpdStock As System.Windows.Forms.Button
+    Friend WithEvents TxtSearchArt As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PanelEx6 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ArtCmdDel As System.Windows.Forms.Button
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents TxtArt10 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtArt9 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents NumArt As System.Windows.Forms.Label
+    Friend WithEvents PanelEx27 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents TxtArt5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TxtArt4 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TxtArt3 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TxtArt1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ArtCmdNew As System.Windows.Forms.Button
+    Friend WithEvents ArtCmdSave As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+End Class

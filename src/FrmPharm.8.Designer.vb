@@ -1,0 +1,64 @@
+Partial Class FrmPharm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtArt0 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label17 As Label
+    Friend WithEvents TxtArt8 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label21 As Label
+    Friend WithEvents TxtArt7 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents TxtArt2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents PicArt1 As GroupBox
+    Friend WithEvents PicArt As PictureBox
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents FlexFourn As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents PanelEx13 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents TxtSearchFourn As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PanelEx10 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents FournCmdDel As Button
+    Friend WithEvents NumFourn As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents Pic6 As PictureBox
+    Friend WithEvents Pic5 As PictureBox
+    Friend WithEvents Pic4 As PictureBox
+    Friend WithEvents Pic3 As PictureBox
+    Friend WithEvents TxtFourn5 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label29 As Label
+    Friend WithEvents TxtFourn8 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TxtFourn7 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TxtFourn6 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents TxtFourn2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label18 As Label
+    Friend WithEvents TxtFourn4 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label15 As Label
+    Friend WithEvents PanelEx12 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents TxtFourn1 As ComboBox
+    Friend WithEvents TxtFourn3 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents FournCmdNew As Button
+    Friend WithEvents FournCmdSave As Button
+    Friend WithEvents TxtFourn0 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents PanelEx15 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents FlexAchat As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents PanelEx14 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents AchatCmdOpen As Button
+    Friend WithEvents AchatCmdDel As Button
+    Friend WithEvents pic2 As PictureBox
+    Friend WithEvents pic1 As PictureBox
+    Friend WithEvents pic0 As PictureBox
+    Friend WithEvents TxtAchat2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TxtAchat5 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TxtAchat4 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TxtAchat6 As DevComponents.DotNetBar.Controls.TextBoxX
+
+End Class
