@@ -391,7 +391,7 @@ Public Class FrmAddRDV
 
         If TxtNumPat.Text = "" Then Exit Sub
 
-        Dim DR As Date = CVDate(DTRdv.Text)
+        Dim DR As Date = CDate(DTRdv.Text)
         Dim CFRM As Integer = OpsCFRM.SelectedIndex
         Dim dr1 As Integer = TxtTime.SelectedIndex + 1
 

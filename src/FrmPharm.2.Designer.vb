@@ -26,7 +26,7 @@ Partial Class FrmPharm
 		Me.PanelEx8.Style.BackColor1.Color = System.Drawing.Color.White
 		Me.PanelEx8.Style.BackColor2.Color = System.Drawing.Color.White
 		Me.PanelEx8.Style.Border = DevComponents.DotNetBar.eBorderType.Etched
-		Me.PanelEx8.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType((244, Byte), Integer)), (CType((244, Byte), Integer)), (CType((244, Byte), Integer)))
+		Me.PanelEx8.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)))
 		Me.PanelEx8.Style.CornerDiameter = 20
 		Me.PanelEx8.Style.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.PanelEx8.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemTextColor
@@ -51,7 +51,7 @@ Partial Class FrmPharm
 		'CmdUpdStock
 		'
 		Me.CmdUpdStock.Anchor = System.Windows.Forms.AnchorStyles.Right
-		Me.CmdUpdStock.BackColor = System.Drawing.Color.FromArgb((CType((82, Byte), Integer)), (CType((156, Byte), Integer)), (CType((208, Byte), Integer)))
+		Me.CmdUpdStock.BackColor = System.Drawing.Color.FromArgb((CType(CType(82, Byte), Integer)), (CType(CType(156, Byte), Integer)), (CType(CType(208, Byte), Integer)))
 		Me.CmdUpdStock.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.CmdUpdStock.ForeColor = System.Drawing.Color.White
 		Me.CmdUpdStock.Location = New System.Drawing.Point(1351, 6)
@@ -162,7 +162,7 @@ Partial Class FrmPharm
 		'
 		'CmdReINV
 		'
-		Me.CmdReINV.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.CmdReINV.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.CmdReINV.Image = CType(resources.GetObject("CmdReINV.Image"), System.Drawing.Image)
 		Me.CmdReINV.Location = New System.Drawing.Point(137, 260)
 		Me.CmdReINV.Margin = New System.Windows.Forms.Padding(4)
@@ -200,7 +200,7 @@ Partial Class FrmPharm
 		'
 		'ArtCmdDel
 		'
-		Me.ArtCmdDel.BackColor = System.Drawing.Color.FromArgb((CType((82, Byte), Integer)), (CType((156, Byte), Integer)), (CType((208, Byte), Integer)))
+		Me.ArtCmdDel.BackColor = System.Drawing.Color.FromArgb((CType(CType(82, Byte), Integer)), (CType(CType(156, Byte), Integer)), (CType(CType(208, Byte), Integer)))
 		Me.ArtCmdDel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.ArtCmdDel.ForeColor = System.Drawing.Color.White
 		Me.ArtCmdDel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -214,7 +214,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt12
 		'
-		Me.TxtArt12.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt12.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt12.Border.Class = "TextBoxBorder"
 		Me.TxtArt12.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt12.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -319,7 +319,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt11
 		'
-		Me.TxtArt11.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt11.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt11.Border.Class = "TextBoxBorder"
 		Me.TxtArt11.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt11.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -334,7 +334,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt2
 		'
-		Me.TxtArt2.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt2.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt2.Border.Class = "TextBoxBorder"
 		Me.TxtArt2.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -369,10 +369,10 @@ Partial Class FrmPharm
 		Me.PanelEx3.Padding = New System.Windows.Forms.Padding(7, 6, 7, 6)
 		Me.PanelEx3.Size = New System.Drawing.Size(332, 46)
 		Me.PanelEx3.Style.Alignment = System.Drawing.StringAlignment.Center
-		Me.PanelEx3.Style.BackColor1.Color = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
-		Me.PanelEx3.Style.BackColor2.Color = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.PanelEx3.Style.BackColor1.Color = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
+		Me.PanelEx3.Style.BackColor2.Color = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.PanelEx3.Style.Border = DevComponents.DotNetBar.eBorderType.Etched
-		Me.PanelEx3.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType((179, Byte), Integer)), (CType((199, Byte), Integer)), (CType((225, Byte), Integer)))
+		Me.PanelEx3.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType(CType(179, Byte), Integer)), (CType(CType(199, Byte), Integer)), (CType(CType(225, Byte), Integer)))
 		Me.PanelEx3.Style.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.PanelEx3.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemTextColor
 		Me.PanelEx3.Style.GradientAngle = 90
@@ -381,7 +381,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt10
 		'
-		Me.TxtArt10.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt10.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt10.Dock = System.Windows.Forms.DockStyle.Fill
 		Me.TxtArt10.FlatStyle = System.Windows.Forms.FlatStyle.Flat
 		Me.TxtArt10.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -417,7 +417,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt7
 		'
-		Me.TxtArt7.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt7.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt7.Border.Class = "TextBoxBorder"
 		Me.TxtArt7.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt7.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -444,7 +444,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt9
 		'
-		Me.TxtArt9.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt9.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt9.Border.Class = "TextBoxBorder"
 		Me.TxtArt9.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt9.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -459,7 +459,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt8
 		'
-		Me.TxtArt8.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt8.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt8.Border.Class = "TextBoxBorder"
 		Me.TxtArt8.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt8.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -485,7 +485,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt0
 		'
-		Me.TxtArt0.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt0.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt0.Border.Class = "TextBoxBorder"
 		Me.TxtArt0.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt0.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -534,10 +534,10 @@ Partial Class FrmPharm
 		Me.PanelEx27.Padding = New System.Windows.Forms.Padding(7, 6, 7, 6)
 		Me.PanelEx27.Size = New System.Drawing.Size(244, 46)
 		Me.PanelEx27.Style.Alignment = System.Drawing.StringAlignment.Center
-		Me.PanelEx27.Style.BackColor1.Color = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
-		Me.PanelEx27.Style.BackColor2.Color = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.PanelEx27.Style.BackColor1.Color = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
+		Me.PanelEx27.Style.BackColor2.Color = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.PanelEx27.Style.Border = DevComponents.DotNetBar.eBorderType.Etched
-		Me.PanelEx27.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType((179, Byte), Integer)), (CType((199, Byte), Integer)), (CType((225, Byte), Integer)))
+		Me.PanelEx27.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType(CType(179, Byte), Integer)), (CType(CType(199, Byte), Integer)), (CType(CType(225, Byte), Integer)))
 		Me.PanelEx27.Style.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.PanelEx27.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemTextColor
 		Me.PanelEx27.Style.GradientAngle = 90
@@ -546,7 +546,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt5
 		'
-		Me.TxtArt5.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt5.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt5.Dock = System.Windows.Forms.DockStyle.Fill
 		Me.TxtArt5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
 		Me.TxtArt5.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -559,7 +559,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt1
 		'
-		Me.TxtArt1.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt1.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt1.Border.Class = "TextBoxBorder"
 		Me.TxtArt1.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -573,7 +573,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt3
 		'
-		Me.TxtArt3.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt3.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt3.Border.Class = "TextBoxBorder"
 		Me.TxtArt3.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -588,7 +588,7 @@ Partial Class FrmPharm
 		'
 		'TxtArt4
 		'
-		Me.TxtArt4.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtArt4.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtArt4.Border.Class = "TextBoxBorder"
 		Me.TxtArt4.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtArt4.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -629,7 +629,7 @@ Partial Class FrmPharm
 		'FlexArtS
 		'
 		Me.FlexArtS.BackColor = System.Drawing.Color.White
-		Me.FlexArtS.BackColorAlternate = System.Drawing.Color.FromArgb((CType((244, Byte), Integer)), (CType((244, Byte), Integer)), (CType((244, Byte), Integer)))
+		Me.FlexArtS.BackColorAlternate = System.Drawing.Color.FromArgb((CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)))
 		Me.FlexArtS.BackColorBkg = System.Drawing.Color.White
 		Me.FlexArtS.BackColorFixed = System.Drawing.Color.White
 		Me.FlexArtS.BorderStyle = C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum.None
@@ -640,7 +640,7 @@ Partial Class FrmPharm
 		Me.FlexArtS.FixedCols = 0
 		Me.FlexArtS.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.FlexArtS.GridColor = System.Drawing.Color.White
-		Me.FlexArtS.GridColorFixed = System.Drawing.Color.FromArgb((CType((82, Byte), Integer)), (CType((156, Byte), Integer)), (CType((208, Byte), Integer)))
+		Me.FlexArtS.GridColorFixed = System.Drawing.Color.FromArgb((CType(CType(82, Byte), Integer)), (CType(CType(156, Byte), Integer)), (CType(CType(208, Byte), Integer)))
 		Me.FlexArtS.Location = New System.Drawing.Point(4, 4)
 		Me.FlexArtS.Margin = New System.Windows.Forms.Padding(4)
 		Me.FlexArtS.Name = "FlexArtS"
@@ -669,7 +669,7 @@ Partial Class FrmPharm
 		'FlexFourn
 		'
 		Me.FlexFourn.BackColor = System.Drawing.Color.White
-		Me.FlexFourn.BackColorAlternate = System.Drawing.Color.FromArgb((CType((244, Byte), Integer)), (CType((244, Byte), Integer)), (CType((244, Byte), Integer)))
+		Me.FlexFourn.BackColorAlternate = System.Drawing.Color.FromArgb((CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)))
 		Me.FlexFourn.BackColorBkg = System.Drawing.Color.White
 		Me.FlexFourn.BackColorFixed = System.Drawing.Color.White
 		Me.FlexFourn.BorderStyle = C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum.None
@@ -679,7 +679,7 @@ Partial Class FrmPharm
 		Me.FlexFourn.FixedCols = 0
 		Me.FlexFourn.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.FlexFourn.GridColor = System.Drawing.Color.White
-		Me.FlexFourn.GridColorFixed = System.Drawing.Color.FromArgb((CType((82, Byte), Integer)), (CType((156, Byte), Integer)), (CType((208, Byte), Integer)))
+		Me.FlexFourn.GridColorFixed = System.Drawing.Color.FromArgb((CType(CType(82, Byte), Integer)), (CType(CType(156, Byte), Integer)), (CType(CType(208, Byte), Integer)))
 		Me.FlexFourn.Location = New System.Drawing.Point(0, 419)
 		Me.FlexFourn.Margin = New System.Windows.Forms.Padding(4)
 		Me.FlexFourn.Name = "FlexFourn"
@@ -708,7 +708,7 @@ Partial Class FrmPharm
 		Me.PanelEx13.Style.BackColor1.Color = System.Drawing.Color.White
 		Me.PanelEx13.Style.BackColor2.Color = System.Drawing.Color.White
 		Me.PanelEx13.Style.Border = DevComponents.DotNetBar.eBorderType.Etched
-		Me.PanelEx13.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType((244, Byte), Integer)), (CType((244, Byte), Integer)), (CType((244, Byte), Integer)))
+		Me.PanelEx13.Style.BorderColor.Color = System.Drawing.Color.FromArgb((CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)), (CType(CType(244, Byte), Integer)))
 		Me.PanelEx13.Style.CornerDiameter = 20
 		Me.PanelEx13.Style.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.PanelEx13.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemTextColor
@@ -769,7 +769,7 @@ Partial Class FrmPharm
 		'
 		'FournCmdDel
 		'
-		Me.FournCmdDel.BackColor = System.Drawing.Color.FromArgb((CType((82, Byte), Integer)), (CType((156, Byte), Integer)), (CType((208, Byte), Integer)))
+		Me.FournCmdDel.BackColor = System.Drawing.Color.FromArgb((CType(CType(82, Byte), Integer)), (CType(CType(156, Byte), Integer)), (CType(CType(208, Byte), Integer)))
 		Me.FournCmdDel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.FournCmdDel.ForeColor = System.Drawing.Color.White
 		Me.FournCmdDel.Location = New System.Drawing.Point(203, 12)
@@ -863,7 +863,7 @@ Partial Class FrmPharm
 		'
 		'TxtFourn5
 		'
-		Me.TxtFourn5.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtFourn5.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtFourn5.Border.Class = "TextBoxBorder"
 		Me.TxtFourn5.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtFourn5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -889,7 +889,7 @@ Partial Class FrmPharm
 		'
 		'TxtFourn8
 		'
-		Me.TxtFourn8.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtFourn8.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtFourn8.Border.Class = "TextBoxBorder"
 		Me.TxtFourn8.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtFourn8.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -903,7 +903,7 @@ Partial Class FrmPharm
 		'
 		'TxtFourn7
 		'
-		Me.TxtFourn7.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtFourn7.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtFourn7.Border.Class = "TextBoxBorder"
 		Me.TxtFourn7.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtFourn7.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -917,7 +917,7 @@ Partial Class FrmPharm
 		'
 		'TxtFourn6
 		'
-		Me.TxtFourn6.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtFourn6.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtFourn6.Border.Class = "TextBoxBorder"
 		Me.TxtFourn6.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtFourn6.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -967,7 +967,7 @@ Partial Class FrmPharm
 		'
 		'TxtFourn2
 		'
-		Me.TxtFourn2.BackColor = System.Drawing.Color.FromArgb((CType((240, Byte), Integer)), (CType((240, Byte), Integer)), (CType((240, Byte), Integer)))
+		Me.TxtFourn2.BackColor = System.Drawing.Color.FromArgb((CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)), (CType(CType(240, Byte), Integer)))
 		Me.TxtFourn2.Border.Class = "TextBoxBorder"
 		Me.TxtFourn2.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
 		Me.TxtFourn2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -5,7 +5,6 @@ Imports System.Data.SqlClient
 Imports ClosedXML.Excel
 Imports System.Data.OleDb
 Imports VB = Microsoft.VisualBasic
-Imports System.Windows.Forms.ListBox
 Imports Newtonsoft.Json
 
 Partial Public Class FrmPharm
