@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# Builds Fennedex, starts its stand-ins and opens the program on the current display.
+root=$(cd "$(dirname "$0")/.." && pwd)
+cd "$root"
+bash scripts/build.sh || exit 1
+bash scripts/services.sh
+export MONO_IOMAP=all PATH="$root/stubs/adb:$PATH"
+cd build/app
+exec mono Fennedex.exe

@@ -1,0 +1,117 @@
+Imports System.Threading
+
+''' <summary>
+''' Aides des tests : base de données du stand-in (démarrée à neuf par scripts/test.sh), fermeture
+''' automatique des boîtes de dialogue modales (leur texte est gardé), pages PDF imprimées.
+''' </summary>
+Public Module Harness
+    Private Prepare As Boolean = False
+
+    ''' <summary>Charge PublicVar depuis Fennedex.ini et connecte ADMIN (type 1).</summary>
+    Public Sub Init(Optional Utilisateur As String = "ADMIN", Optional Type As Integer = 1)
+        If Not Prepare Then
+            PublicVar.LoadPublicVarAsync().GetAwaiter().GetResult()
+            Prepare = True
+        End If
+        PublicVar.UserName = Utilisateur
+        PublicVar.UserType = Type
+    End Sub
+
+    Public Function Exec(Sql As String, ParamArray P() As Object) As Integer
+        Using C As New SqlConnection(PublicVar.DataSRC), Cmd = Commande(Sql, C, P)
+            Return Cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Public Function Scalar(Sql As String, ParamArray P() As Object) As Object
+        Using C As New SqlConnection(PublicVar.DataSRC), Cmd = Commande(Sql, C, P)
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Public Function Table(Sql As String, ParamArray P() As Object) As DataTable
+        Using C As New SqlConnection(PublicVar.DataSRC), Cmd = Commande(Sql, C, P)
+            Dim T As New DataTable
+            T.Load(Cmd.ExecuteReader())
+            Return T
+        End Using
+    End Function
+
+    ' Les valeurs P sont liées à @p0, @p1...
+    Private Function Commande(Sql As String, C As SqlConnection, P() As Object) As SqlCommand
+        C.Open()
+        Dim Cmd As New SqlCommand(Sql, C)
+        For I As Integer = 0 To P.Length - 1
+            Cmd.Parameters.AddWithValue("@p" & I, If(P(I), DBNull.Value))
+        Next
+        Return Cmd
+    End Function
+
+    ''' <summary>
+    ''' Exécute Action ; chaque boîte modale ouverte entre-temps (MsgBox, InputBox...) est fermée
+    ''' après que Repondre a pu la remplir. Renvoie les textes des boîtes fermées.
+    ''' </summary>
+    Public Function Dialogues(Action As Action, Optional Repondre As Action(Of Form) = Nothing) As List(Of String)
+        Dim Textes As New List(Of String)
+        Dim Fin As Boolean = False
+        Dim Veilleur As New Thread(Sub()
+                                       While Not Volatile.Read(Fin)
+                                           Thread.Sleep(150)
+                                           Dim Ouvertes As New List(Of Form)
+                                           Try
+                                               Ouvertes = Application.OpenForms.Cast(Of Form)().ToList()
+                                           Catch ex As Exception
+                                           End Try
+                                           For Each F As Form In Ouvertes
+                                               If Not F.Modal OrElse Not F.IsHandleCreated Then Continue For
+                                               Try
+                                                   F.Invoke(Sub()
+                                                                SyncLock Textes
+                                                                    Textes.Add(F.Text & " | " & TexteDe(F))
+                                                                End SyncLock
+                                                                If Repondre IsNot Nothing Then Repondre(F)
+                                                                If F.Visible Then F.Close()
+                                                            End Sub)
+                                               Catch ex As Exception
+                                               End Try
+                                           Next
+                                       End While
+                                   End Sub) With {.IsBackground = True}
+        Veilleur.Start()
+        Try
+            Action()
+            Application.DoEvents()
+        Finally
+            Volatile.Write(Fin, True)
+            Veilleur.Join()
+        End Try
+        Return Textes
+    End Function
+
+    Private Function TexteDe(C As Control) As String
+        Dim S = ""
+        For Each E As Control In C.Controls
+            S &= E.Text & " " & TexteDe(E)
+        Next
+        Return S
+    End Function
+
+    ''' <summary>Texte du plus récent PDF écrit par la file CUPS "PDF" après Depuis (attend jusqu'à 60 s).</summary>
+    Public Function PdfImprime(Depuis As Date) As String
+        Dim Dossier = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For I As Integer = 1 To 120
+            If Directory.Exists(Dossier) Then
+                Dim F = New DirectoryInfo(Dossier).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Depuis.AddSeconds(-1)).OrderByDescending(Function(x) x.LastWriteTime).FirstOrDefault()
+                If F IsNot Nothing AndAlso F.Length > 0 Then
+                    Thread.Sleep(500)
+                    Dim P = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & F.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim Texte = P.StandardOutput.ReadToEnd()
+                    P.WaitForExit()
+                    Return Texte
+                End If
+            End If
+            Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+End Module

@@ -1,0 +1,63 @@
+''' <summary>Connexion, routage par type d'utilisateur, fiche patient (FrmMain, FrmInfoPat).</summary>
+Public Class MainTests
+
+    Private Shared Function Connecter(Nom As String, Mdp As String) As List(Of String)
+        Dim F As New FrmMain()
+        F.Show()
+        Dim Boites = Dialogues(Sub()
+                                   F.TxtUser.Text = Nom
+                                   F.TxtPass.Text = Mdp
+                                   F.CmdLogin.PerformClick()
+                               End Sub)
+        Return Boites
+    End Function
+
+    <Fact>
+    Public Sub AdminSeConnecteEtLaConnexionEstNotee()
+        Init()
+        Dim Avant = CInt(Scalar("SELECT COUNT(*) FROM UserLog WHERE userlog = 'ADMIN'"))
+        PublicVar.UserType = 0
+        Connecter("admin", "123")
+        Assert.Equal("ADMIN", PublicVar.UserName)
+        Assert.Equal(1, PublicVar.UserType)
+        Assert.Equal(Avant + 1, CInt(Scalar("SELECT COUNT(*) FROM UserLog WHERE userlog = 'ADMIN' AND datelog = @p0", Date.Today)))
+    End Sub
+
+    <Fact>
+    Public Sub MauvaisMotDePasseOuCompteInactifRefuse()
+        Init()
+        Exec("INSERT INTO Profils (nom, type, mdp, active) VALUES ('INACTIF', 2, 'x', 0)")
+        Dim Avant = CInt(Scalar("SELECT COUNT(*) FROM UserLog"))
+        PublicVar.UserName = ""
+        Assert.Contains(Connecter("ADMIN", "999"), Function(T) T.Contains("incorrect"))
+        Assert.Contains(Connecter("INACTIF", "x"), Function(T) T.Contains("incorrect"))
+        Assert.Equal("", PublicVar.UserName)
+        Assert.Equal(Avant, CInt(Scalar("SELECT COUNT(*) FROM UserLog")))
+    End Sub
+
+    <Fact>
+    Public Sub CaissierArriveSurLaCaisse()
+        Init()
+        Exec("INSERT INTO Profils (nom, type, mdp, active) VALUES ('CAISSE1', 6, 'c', 1)")
+        Connecter("CAISSE1", "c")
+        Assert.Equal(6, PublicVar.UserType)
+        Assert.True(FrmCaisse.Visible)
+        FrmCaisse.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub PatientCreeDepuisLePlanningRevientAuPlanning()
+        Init()
+        FromFrm = "RDV"
+        Dim F = FrmInfoPat
+        F.TxtNum.Text = ""
+        F.Show()
+        F.TxtPat.Text = "BENALI Karim"
+        F.TxtDDN.Text = "12/03/1990"
+        F.TxtTel.Text = "0550000001"
+        F.CmdSave.PerformClick()
+        Dim Code = CInt(Scalar("SELECT code FROM Patient WHERE patient = 'BENALI Karim'"))
+        Assert.Equal(Code, FrmRDV.RDVNPat)
+        Assert.Equal(New Date(1990, 3, 12), CDate(Scalar("SELECT ddn FROM Patient WHERE code = @p0", Code)))
+    End Sub
+End Class
