@@ -326,17 +326,17 @@ Partial Public Class FrmCaisse
                 Row = Me.FlexCaisse.Row
 
                 ' The payment row is kept with its amount set to 0 rather than removed. The key
-                ' comes from grid column 16.
+                ' comes from grid column 0 (Soins.num).
                 SSQL = "Update vers set vers=0 where vers.num = @num"
                 Using Conn As New SqlConnection(DataSRC)
                     Using Comm As New SqlCommand(SSQL, Conn)
-                        Comm.Parameters.AddWithValue("@num", FlexCaisse.TextMatrix(Row, 16))
+                        Comm.Parameters.AddWithValue("@num", FlexCaisse.TextMatrix(Row, 0))
                         Conn.Open()
                         Comm.ExecuteNonQuery()
                     End Using
                 End Using
 
-                Path = "\\" & ServerName & "\SmartClinic\del\CancelCst.txt"
+                Path = "\\" & ServerName & "\Fennedex\deleted\CancelCst.txt"
                 ' The line reads "date*user*" and then "*" before each visible column, so a double
                 ' "**" separates the user from the first column value.
                 TxtLine = Date.Now & "*" & UserName & "*"

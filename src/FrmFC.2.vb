@@ -6,8 +6,8 @@ Partial Public Class FrmFC
 
     Private WithEvents SMSearch As DevComponents.DotNetBar.PanelEx
     Private WithEvents SMSearchAll As DevComponents.DotNetBar.PanelEx
-    Private WithEvents BwDash As System.ComponentModel.BackgroundWorker
-    Private WithEvents menuMed As ContextMenuStrip
+    Private WithEvents BwDash As New System.ComponentModel.BackgroundWorker
+    Private WithEvents menuMed As New ContextMenuStrip
 
     Private Sub CalcAllStat()
 

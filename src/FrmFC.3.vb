@@ -427,8 +427,8 @@ Partial Public Class FrmFC
     Private Sub CmdOpenPat_Click(sender As Object, e As EventArgs) Handles CmdOpenPat.Click
         ' The invoice lines are cleared before a patient is picked.
         FlexFact0Ref()
-        FrmListPat.ShowDialog()
         FromFrm = "FC"
+        FrmListPat.ShowDialog()
 
     End Sub
 

@@ -59,9 +59,11 @@ Public Class FrmFact
     Private Sub CmdOpenPat_Click(sender As Object, e As EventArgs) Handles CmdOpenPat.Click
         Enabled = False
         FromFrm = "Fact"
-        ' Nothing in this class enables the form again.
         Me.Enabled = False
         FrmListPat.ShowDialog()
+        ' Le patient choisi est chargé et la fenêtre rendue active.
+        LoadPatInfo()
+        Me.Enabled = True
 
     End Sub
 

@@ -255,12 +255,13 @@ Partial Public Class FrmPharm
         PicArt.Image = Nothing
         Dim TPath As Object = Path.GetExtension(FileName)
         Dim T As Object = "\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & TPath
-        ' File.Copy without the overwrite flag throws if a file of that name already exists on the
-        ' share.
+        ' The article's previous photo is removed before the copy.
+        On Error Resume Next
+        Kill("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".*")
+        On Error GoTo 0
         File.Copy(FileName, T)
         On Error Resume Next
         PicArt.Image = Image.FromFile(T)
-        Kill("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".*")
     End Sub
     Private Sub PicArt_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles PicArt.DoubleClick
         If PicArt.Image Is Nothing Then
@@ -280,10 +281,12 @@ Partial Public Class FrmPharm
             PicArt.Image = Nothing
             Dim TPath As Object = Path.GetExtension(FileName)
             Dim t As Object = "\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & TPath
+            On Error Resume Next
+            Kill("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".*")
+            On Error GoTo 0
             File.Copy(FileName, t)
             On Error Resume Next
             PicArt.Image = Image.FromFile(t)
-            Kill("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".*")
         End If
     End Sub
     Private Sub MenuArtPicDel_Click(ByVal sender As Object, ByVal e As EventArgs)

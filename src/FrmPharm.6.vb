@@ -150,7 +150,7 @@ Partial Public Class FrmPharm
             .TextMatrix(.Row, 5) = dif
             ' The row key comes from the hidden column 0. Count and observation are stored as
             ' typed, and the gap is stored as an integer.
-            SSQL = "Update Inventaire Set inv=@inv, dif=@dif,obs=@obs  where num=@num"
+            SSQL = "Update InventairePH Set inv=@inv, dif=@dif,obs=@obs  where num=@num"
             Using Conn = New SqlConnection(PublicVar.DataSRC)
                 Conn.Open()
                 Using SqlCmd = New SqlCommand(SSQL, Conn)

@@ -855,7 +855,6 @@ Public Class FrmRDV
     End Sub
 
     Private Sub FlexRDV_MouseDown(sender As Object, e As MouseEventArgs) Handles FlexRDV.MouseDown
-        NumRDVDrag = 0
         If e.Button = MouseButtons.Left Then
             Dim tCol As Integer = FlexRDV.MouseCol
             Dim tRow As Integer = FlexRDV.MouseRow
@@ -909,7 +908,6 @@ Public Class FrmRDV
             If e.Button = Windows.Forms.MouseButtons.Right Then
                 isDragging = False
                 Me.Cursor = Cursors.Default
-                NumRDVDrag = 0
 
                 If .TextMatrix(destRow, destCol) = "" And NumRDVDrag = 0 Then Exit Sub
 

@@ -370,8 +370,8 @@ Partial Public Class FrmPharm
         Using cnx As New SqlConnection(DataSRC)
             cnx.Open()
             Using command As New SqlCommand(SSQL, cnx)
-                ' The supplier key is the text of the current FlexFourn cell.
-                command.Parameters.AddWithValue("@num", FlexFourn.Text)
+                ' The supplier key is column 0 of the current FlexFourn row.
+                command.Parameters.AddWithValue("@num", FlexFourn.TextMatrix(FlexFourn.Row, 0))
                 command.ExecuteNonQuery()
             End Using
         End Using
