@@ -184,6 +184,8 @@ Partial Class FrmConfig
         Me.CmdDataCHR = New System.Windows.Forms.Button()
         Me.LblPrg = New System.Windows.Forms.Label()
         Me.ProgressBar = New System.Windows.Forms.ProgressBar()
+        Me.Pgr = New System.Windows.Forms.ProgressBar()
+        Me.DownloadPB1 = New FrmConfig.Progression()
         Me.DataCmdImport = New System.Windows.Forms.Button()
         Me.DataTxt1 = New System.Windows.Forms.TextBox()
         Me.DataCmdOpen = New System.Windows.Forms.Button()
@@ -2492,6 +2494,8 @@ Partial Class FrmConfig
         Me.GroupBox13.Controls.Add(Me.CmdDataCHR)
         Me.GroupBox13.Controls.Add(Me.LblPrg)
         Me.GroupBox13.Controls.Add(Me.ProgressBar)
+        Me.GroupBox13.Controls.Add(Me.Pgr)
+        Me.GroupBox13.Controls.Add(Me.DownloadPB1)
         Me.GroupBox13.Controls.Add(Me.DataCmdImport)
         Me.GroupBox13.Controls.Add(Me.DataTxt1)
         Me.GroupBox13.Controls.Add(Me.DataCmdOpen)
@@ -2529,6 +2533,20 @@ Partial Class FrmConfig
         Me.ProgressBar.Name = "ProgressBar"
         Me.ProgressBar.Size = New System.Drawing.Size(347, 10)
         Me.ProgressBar.TabIndex = 199
+        '
+        'Pgr
+        '
+        Me.Pgr.Location = New System.Drawing.Point(360, 109)
+        Me.Pgr.Name = "Pgr"
+        Me.Pgr.Size = New System.Drawing.Size(170, 16)
+        Me.Pgr.Visible = False
+        '
+        'DownloadPB1
+        '
+        Me.DownloadPB1.Location = New System.Drawing.Point(360, 131)
+        Me.DownloadPB1.Name = "DownloadPB1"
+        Me.DownloadPB1.Size = New System.Drawing.Size(170, 16)
+        Me.DownloadPB1.Visible = False
         '
         'DataCmdImport
         '

@@ -46,6 +46,21 @@ Partial Class FrmConfig
     Friend WithEvents DataCmdOpen As Button
     Friend WithEvents DataImporter As System.ComponentModel.BackgroundWorker
     Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents Pgr As System.Windows.Forms.ProgressBar
+    Friend WithEvents DownloadPB1 As FrmConfig.Progression
+
+    ' Barre de progression des étapes de l'import : Value1 en pourcentage.
+    Public Class Progression
+        Inherits System.Windows.Forms.ProgressBar
+        Public Property Value1 As Integer
+            Get
+                Return Value
+            End Get
+            Set(V As Integer)
+                Value = Math.Max(0, Math.Min(100, V))
+            End Set
+        End Property
+    End Class
     Friend WithEvents LblPrg As System.Windows.Forms.Label
     Friend WithEvents BKGUploadData As System.ComponentModel.BackgroundWorker
     Friend WithEvents OrdoPerso As GroupBox

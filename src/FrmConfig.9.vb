@@ -116,7 +116,7 @@ Partial Public Class FrmConfig
 			ProgressBar.Value = 0
 			LblPrg.Text = "Démarrage import..."
 
-			Await Task.Run(AddressOf RunImport)
+			Await Task.Run(AddressOf ImporterTout)
 
 			ProgressBar.Value = 100
 			LblPrg.Text = "Importation terminée"
