@@ -7,7 +7,7 @@ run=$root/run
 mkdir -p "$run"
 
 # Partage \\localhost\Fennedex (MONO_IOMAP=all)
-mkdir -p /localhost/Fennedex
+mkdir -p /localhost/Fennedex/Arts
 ln -sfn /localhost/Fennedex /localhost/fennedex
 
 # CUPS : file "PDF" (cups-pdf écrit dans ~/PDF)

@@ -4,7 +4,7 @@ root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
 bash scripts/build.sh || { echo "0 passed, 1 failed"; exit 1; }
 bash scripts/services.sh fresh
-export MONO_IOMAP=all PATH="$root/stubs/adb:$PATH"
+export MONO_IOMAP=all PATH="$root/stubs/adb:$PATH" ADB_LOG="$root/run/adb.log"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 mkdir -p run
 cd build/tests
