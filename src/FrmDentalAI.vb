@@ -1128,6 +1128,10 @@ Public Class FrmDentalAI
             "gemini-flash-latest"
         }
 
+        ' Adresse du service : INI [IA] GeminiURL, sinon celle de Google
+        Dim geminiUrl As String = INI.ReadINI(PublicVar.LocalINI, "IA", "GeminiURL")
+        If String.IsNullOrWhiteSpace(geminiUrl) Then geminiUrl = "https://generativelanguage.googleapis.com/v1beta"
+
         ' Models are tried in this order, and the first one returning a text part wins. A
         ' non-success status, an empty candidate list, a missing text part, a timeout or any
         ' exception moves on to the next model. Only when every model fails does the exception
@@ -1138,7 +1142,7 @@ Public Class FrmDentalAI
                     clientHttp.Timeout = TimeSpan.FromSeconds(90)
 
                     ' The key is sent as a query-string parameter rather than a header.
-                    Dim apiUrl As String = $"https://generativelanguage.googleapis.com/v1beta/models/{modelName}:generateContent?key={apiKey}"
+                    Dim apiUrl As String = $"{geminiUrl.TrimEnd("/"c)}/models/{modelName}:generateContent?key={apiKey}"
 
                     Dim contentStr As New StringContent(payload, System.Text.Encoding.UTF8, "application/json")
                     Dim httpResponse As HttpResponseMessage = Await clientHttp.PostAsync(apiUrl, contentStr)
