@@ -463,6 +463,7 @@ Public Class FrmAddRDV
         Me.Close()
 
         ' Web Send
+        UT = GetUserType(TxtMed.Text)
         If Val(NumRDV) <> 0 Then
             WebRDVSend(NumRDV, UT)
         Else
@@ -515,7 +516,7 @@ Public Class FrmAddRDV
         Me.Close()
     End Sub
 
-    Private Sub TxtInfo0_Click(sender As Object, e As EventArgs)
+    Private Sub TxtInfo0_Click(sender As Object, e As EventArgs) Handles TxtInfo0.Click
         Dim Num As String = sender.Text.Trim
         If Num <> "" Then
             ' Copie le numéro de téléphone dans le presse-papier

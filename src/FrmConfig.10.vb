@@ -119,7 +119,7 @@ Partial Public Class FrmConfig
         If Not String.IsNullOrEmpty(urlAvis) Then
 
             Try
-                Await WebSend.AfficherQRCode(CInt(urlAvis), QRAVIS)
+                Await WebSend.AfficherQRCode(clinicId, QRAVIS)
 
             Catch ex As Exception
 

@@ -12,11 +12,11 @@ Public Class FrmWebRDV
     ''' </summary>
     Private Function CheckNameifExist(Name As String) As Boolean
         Dim name1 As String = Name.Replace(" ", "")
-        Using cnx As New MySqlConnection(DataSRC)
+        Using cnx As New SqlClient.SqlConnection(DataSRC)
             cnx.Open()
-            Using cmd As New MySqlCommand("SELECT patient FROM patient WHERE REPLACE(patient,' ','') = @patient", cnx)
+            Using cmd As New SqlClient.SqlCommand("SELECT patient FROM patient WHERE REPLACE(patient,' ','') = @patient", cnx)
                 cmd.Parameters.AddWithValue("@patient", name1)
-                Using rd1 As MySqlDataReader = cmd.ExecuteReader()
+                Using rd1 As SqlClient.SqlDataReader = cmd.ExecuteReader()
                     CheckNameifExist = rd1.HasRows
                 End Using
             End Using
@@ -27,11 +27,11 @@ Public Class FrmWebRDV
     ''' </summary>
     Private Function CheckPhoneifExist(phone As String) As Boolean
         Dim phon1 As String = phone.Replace(" ", "")
-        Using cnx As New MySqlConnection(DataSRC)
+        Using cnx As New SqlClient.SqlConnection(DataSRC)
             cnx.Open()
-            Using cmd As New MySqlCommand("SELECT tel FROM patient WHERE REPLACE(tel,' ','') = @tel", cnx)
+            Using cmd As New SqlClient.SqlCommand("SELECT tel FROM patient WHERE REPLACE(tel,' ','') = @tel", cnx)
                 cmd.Parameters.AddWithValue("@tel", phon1)
-                Using rd1 As MySqlDataReader = cmd.ExecuteReader()
+                Using rd1 As SqlClient.SqlDataReader = cmd.ExecuteReader()
                     CheckPhoneifExist = rd1.HasRows
                 End Using
             End Using
@@ -215,13 +215,13 @@ Public Class FrmWebRDV
 
             If col = 8 Then
                 If CheckPhoneifExist(.GetData(row, 2)) = True Then
-                    Using cnx4 As New MySqlConnection(DataSRC)
+                    Using cnx4 As New SqlClient.SqlConnection(DataSRC)
                         cnx4.Open()
-                        Using cmd As New MySqlCommand("Select Patient, code from patient where REPLACE(tel, ' ', '')=@tel", cnx4)
+                        Using cmd As New SqlClient.SqlCommand("Select Patient, code from patient where REPLACE(tel, ' ', '')=@tel", cnx4)
                             ' The grid phone is trimmed and stripped of spaces, the same way as
                             ' the stored phone in the query.
                             cmd.Parameters.AddWithValue("@tel", Trim(.GetData(row, 2)).Replace(" ", ""))
-                            Using rd4 As MySqlDataReader = cmd.ExecuteReader()
+                            Using rd4 As SqlClient.SqlDataReader = cmd.ExecuteReader()
 
                                 ' Matches from the previous click are cleared. Each patient found
                                 ' becomes one entry whose Tag holds its code.
