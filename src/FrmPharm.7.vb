@@ -66,7 +66,7 @@ Partial Public Class FrmPharm
                 ' quantity 0 and the article's cost as unit price.
                 If .TextMatrix(.Row, 6) = "" Then
                     SSQL = "Insert into distph (bon , dated,benif,numartph,qte,pu,agent)
-                        VALUES (@bon,'" & d.ToString(FDT) & "',@benif,'" & GetNumArtPH(.Text) & "','0','" & GetArtPHCout(.Text) & "',@agent)"
+                        VALUES (@bon,'" & d.ToString(FDT) & "',@benif,'" & GetNumArtPH(.Text) & "','0','" & ArtCout(.Text) & "',@agent)"
                 Else
                     SSQL = "Update DistPH set numartph='" & GetNumArtPH(.TextMatrix(.Row, 1)) & "', DistPH.qte=" & ValInt(.TextMatrix(.Row, 3)) & " where num=@num"
                 End If
@@ -204,7 +204,7 @@ Partial Public Class FrmPharm
 
     End Sub
 
-    Private WithEvents PdAchats As PrintDocument
+    Private WithEvents PdAchats As New PrintDocument
 
     Private Sub MenuJrlPrintAchat_Click(sender As Object, e As EventArgs) Handles MenuJrlPrintAchat.Click
         Try

@@ -13,7 +13,7 @@ Partial Public Class FrmPharm
 #Region " IMPRESSION "
 
     ' ── Impression de l'historique des distributions ──
-    Private WithEvents PdDist As PrintDocument
+    Private WithEvents PdDist As New PrintDocument
 
     Private Sub JrlCmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JrlCmdPrint.Click
         MenuJrlPrint.Show(MousePosition.X, MousePosition.Y)
@@ -278,7 +278,7 @@ Partial Public Class FrmPharm
 
 #Region " BON D'ACHAT "
 
-    Private WithEvents PdBonAchat As PrintDocument
+    Private WithEvents PdBonAchat As New PrintDocument
 
     Private Sub AchatCmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AchatCmdPrint.Click
         ' Val reads only a leading number, so a label with no number yields 0.

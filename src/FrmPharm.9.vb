@@ -156,7 +156,7 @@ Partial Public Class FrmPharm
 #End Region
 
 #Region "Impression Bon Distribution Bénéficiaire"
-    Private WithEvents PdDistBenif As PrintDocument
+    Private WithEvents PdDistBenif As New PrintDocument
 
 
     Private Sub DistCmdPrint_Click(sender As Object, e As EventArgs) Handles DistCmdPrint.Click

@@ -7,6 +7,13 @@ Imports System.Threading
 Public Module Harness
     Private Prepare As Boolean = False
 
+    ''' <summary>Instances par défaut des fenêtres du programme (My.Forms), comme le programme les joint.</summary>
+    Friend ReadOnly Property Ecrans As Fennedex.My.MyProject.MyForms
+        Get
+            Return Fennedex.My.MyProject.Forms
+        End Get
+    End Property
+
     ''' <summary>Charge PublicVar depuis Fennedex.ini et connecte ADMIN (type 1).</summary>
     Public Sub Init(Optional Utilisateur As String = "ADMIN", Optional Type As Integer = 1)
         If Not Prepare Then
@@ -89,7 +96,9 @@ Public Module Harness
     End Function
 
     Private Function TexteDe(C As Control) As String
-        Dim S = ""
+        ' La boîte de message de Mono dessine son texte elle-même (champ msgbox_text).
+        Dim Champ = C.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim S = If(Champ Is Nothing, "", CStr(Champ.GetValue(C)) & " ")
         For Each E As Control In C.Controls
             S &= E.Text & " " & TexteDe(E)
         Next

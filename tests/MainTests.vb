@@ -41,15 +41,15 @@ Public Class MainTests
         Exec("INSERT INTO Profils (nom, type, mdp, active) VALUES ('CAISSE1', 6, 'c', 1)")
         Connecter("CAISSE1", "c")
         Assert.Equal(6, PublicVar.UserType)
-        Assert.True(FrmCaisse.Visible)
-        FrmCaisse.Hide()
+        Assert.True(Ecrans.FrmCaisse.Visible)
+        Ecrans.FrmCaisse.Hide()
     End Sub
 
     <Fact>
     Public Sub PatientCreeDepuisLePlanningRevientAuPlanning()
         Init()
         FromFrm = "RDV"
-        Dim F = FrmInfoPat
+        Dim F = Ecrans.FrmInfoPat
         F.TxtNum.Text = ""
         F.Show()
         F.TxtPat.Text = "BENALI Karim"
@@ -57,7 +57,7 @@ Public Class MainTests
         F.TxtTel.Text = "0550000001"
         F.CmdSave.PerformClick()
         Dim Code = CInt(Scalar("SELECT code FROM Patient WHERE patient = 'BENALI Karim'"))
-        Assert.Equal(Code, FrmRDV.RDVNPat)
+        Assert.Equal(Code, Ecrans.FrmRDV.RDVNPat)
         Assert.Equal(New Date(1990, 3, 12), CDate(Scalar("SELECT ddn FROM Patient WHERE code = @p0", Code)))
     End Sub
 End Class

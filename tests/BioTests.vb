@@ -1,0 +1,33 @@
+Imports System.Drawing.Imaging
+
+''' <summary>Lecture de la carte d'identité (FrmBio) : OCR Tesseract, extraction des champs, translittération.</summary>
+Public Class BioTests
+
+    <Fact>
+    Public Sub CarteLueDansLesTroisCases()
+        ' temp.jpg est lu dans le dossier courant, comme le programme le fait.
+        Using Bmp As New Bitmap(1400, 420), G = Graphics.FromImage(Bmp), Police As New Font("DejaVu Sans", 36)
+            G.Clear(Color.White)
+            G.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+            Dim Droite As New StringFormat(StringFormatFlags.DirectionRightToLeft)
+            G.DrawString("بطاقة التعريف الوطنية", Police, Brushes.Black, 1350, 20, Droite)
+            G.DrawString("اللقب: بن علي", Police, Brushes.Black, 1350, 120, Droite)
+            G.DrawString("كريم", Police, Brushes.Black, 1350, 210, Droite)
+            G.DrawString("تاريخ الميلاد 12/03/1990", Police, Brushes.Black, 1350, 300, Droite)
+            Bmp.Save("temp.jpg", ImageFormat.Jpeg)
+        End Using
+        Dim F As New FrmBio()
+        F.Show()
+        F.Button1.PerformClick()
+        Assert.Equal("بن علي كريم", F.TextBoxNom.Text)
+        Assert.Equal("Ben Ali Krim", F.TextBoxNomFr.Text)
+        Assert.Equal("12/03/1990", F.TextBoxDateNaissance.Text)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TranslitterationOrthographeFrancaise()
+        Assert.Equal("Abd El Kadr", TranslitArabeVersFrancais("عبد القادر"))
+        Assert.Equal("Chrif Djmal", TranslitArabeVersFrancais(" شريف  جمال "))
+    End Sub
+End Class
