@@ -33,7 +33,7 @@ Partial Public Class FrmFC
             ' Both date bounds are inclusive and are formatted with PublicVar.FDT.
             Dim SQL = "Select Distinct agent from soins where Soins.dates>='" & DT1.ToString(PublicVar.FDT) _
                      & "' And  Soins.dates<='" & DT2.ToString(PublicVar.FDT) & "' "
-            ConnDT(PublicVar.DataSRC, SQL)
+            Conn(PublicVar.DataSRC, SQL)
             Dim T As New DataTable
             T.Load(PublicVar.RD)
             .DataSource = T
@@ -46,7 +46,7 @@ Partial Public Class FrmFC
         With TxtCaisse2
             Dim SQL = "Select Distinct med from soins where Soins.dates>='" & DT1.ToString(PublicVar.FDT) _
                      & "' And  Soins.dates<='" & DT2.ToString(PublicVar.FDT) & "' "
-            ConnDT(PublicVar.DataSRC, SQL)
+            Conn(PublicVar.DataSRC, SQL)
             Dim T As New DataTable
             T.Load(PublicVar.RD)
             .DataSource = T
@@ -290,7 +290,7 @@ Partial Public Class FrmFC
         ' Setting these dates can raise ValueChanged, which reloads the agent and doctor lists
         ' through LoadLists.
         TxtCaisse0.Value = Date.Now
-        TxtCaisse3.Text = Date.Now
+        TxtCaisse3.Value = Date.Now
 
         ' Shrinking the tab headers to 1x1 pixel hides them, so pages are switched from code.
         TabFC.ItemSize = New Size(1, 1)

@@ -16,6 +16,7 @@ Public Module Harness
 
     ''' <summary>Charge PublicVar depuis Fennedex.ini et connecte ADMIN (type 1).</summary>
     Public Sub Init(Optional Utilisateur As String = "ADMIN", Optional Type As Integer = 1)
+        Surveiller()
         If Not Prepare Then
             PublicVar.LoadPublicVarAsync().GetAwaiter().GetResult()
             Prepare = True
@@ -54,45 +55,65 @@ Public Module Harness
         Return Cmd
     End Function
 
+    ' Veilleur unique : pendant Dialogues il ferme toute fenêtre modale (après Repondre), le reste du
+    ' temps seulement les boîtes de message, pour qu'aucun test ne reste bloqué.
+    Private Veilleur As Thread
+    Private EnDialogue As Boolean
+    Private Reponse As Action(Of Form)
+    Private ReadOnly Textes As New List(Of String)
+
+    Private Sub Veiller()
+        Do
+            Thread.Sleep(150)
+            Dim Ouvertes As New List(Of Form)
+            Try
+                Ouvertes = Application.OpenForms.Cast(Of Form)().ToList()
+            Catch ex As Exception
+            End Try
+            For Each F As Form In Ouvertes
+                If Not F.Modal OrElse Not F.IsHandleCreated Then Continue For
+                If Not Volatile.Read(EnDialogue) AndAlso F.GetType().Name <> "MessageBoxForm" Then Continue For
+                Try
+                    F.Invoke(Sub()
+                                 SyncLock Textes
+                                     Textes.Add(F.Text & " | " & TexteDe(F))
+                                 End SyncLock
+                                 If Volatile.Read(EnDialogue) AndAlso Reponse IsNot Nothing Then Reponse(F)
+                                 If F.Visible Then F.Close()
+                             End Sub)
+                Catch ex As Exception
+                End Try
+            Next
+        Loop
+    End Sub
+
+    Private Sub Surveiller()
+        If Veilleur IsNot Nothing Then Exit Sub
+        Veilleur = New Thread(AddressOf Veiller) With {.IsBackground = True}
+        Veilleur.Start()
+    End Sub
+
     ''' <summary>
     ''' Exécute Action ; chaque boîte modale ouverte entre-temps (MsgBox, InputBox...) est fermée
     ''' après que Repondre a pu la remplir. Renvoie les textes des boîtes fermées.
     ''' </summary>
     Public Function Dialogues(Action As Action, Optional Repondre As Action(Of Form) = Nothing) As List(Of String)
-        Dim Textes As New List(Of String)
-        Dim Fin As Boolean = False
-        Dim Veilleur As New Thread(Sub()
-                                       While Not Volatile.Read(Fin)
-                                           Thread.Sleep(150)
-                                           Dim Ouvertes As New List(Of Form)
-                                           Try
-                                               Ouvertes = Application.OpenForms.Cast(Of Form)().ToList()
-                                           Catch ex As Exception
-                                           End Try
-                                           For Each F As Form In Ouvertes
-                                               If Not F.Modal OrElse Not F.IsHandleCreated Then Continue For
-                                               Try
-                                                   F.Invoke(Sub()
-                                                                SyncLock Textes
-                                                                    Textes.Add(F.Text & " | " & TexteDe(F))
-                                                                End SyncLock
-                                                                If Repondre IsNot Nothing Then Repondre(F)
-                                                                If F.Visible Then F.Close()
-                                                            End Sub)
-                                               Catch ex As Exception
-                                               End Try
-                                           Next
-                                       End While
-                                   End Sub) With {.IsBackground = True}
-        Veilleur.Start()
+        Surveiller()
+        SyncLock Textes
+            Textes.Clear()
+        End SyncLock
+        Reponse = Repondre
+        Volatile.Write(EnDialogue, True)
         Try
             Action()
             Application.DoEvents()
         Finally
-            Volatile.Write(Fin, True)
-            Veilleur.Join()
+            Volatile.Write(EnDialogue, False)
+            Reponse = Nothing
         End Try
-        Return Textes
+        SyncLock Textes
+            Return New List(Of String)(Textes)
+        End SyncLock
     End Function
 
     Private Function TexteDe(C As Control) As String
