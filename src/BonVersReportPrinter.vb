@@ -52,8 +52,7 @@ Public Class BonVersReportPrinter
         Dim Far As New StringFormat With {.Alignment = StringAlignment.Far}
         Dim Center As New StringFormat With {.Alignment = StringAlignment.Center}
 
-        ' Sous Mono (libgdiplus), le texte imprimé ignore l'unité Display : on dessine en points, à l'échelle
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then G.PageUnit = GraphicsUnit.Point : G.ScaleTransform(0.72F, 0.72F)
+        UnitesImpression(G)
 
         ' En-tête du cabinet : logo, nom et coordonnées centrés
         ' (Print.DessinerEnteteA5 tire sa hauteur de g.DpiY : 4,7 pouces sur une imprimante à 300 dpi)

@@ -8,6 +8,7 @@ Partial Public Class FrmCaisse
 
 
     Private Sub PrintDocument_PrintPage(sender As Object, e As Printing.PrintPageEventArgs)
+        UnitesImpression(e.Graphics) ' texte imprimé sous Mono
         ' -----------------------------------------------------------
         ' CORRECTION DU STYLE : Adaptation des couleurs et bordures de l'Ordonnance
         ' pour obtenir un style professionnel, compact, mais très lisible.

@@ -88,7 +88,7 @@ Partial Public Class FrmConfig
         End Try
     End Sub
 
-    Private Sub FlexUsers_Click(sender As Object, e As EventArgs) Handles FlexUsers.Click
+    Private Sub FlexUsers_Click(sender As Object, e As EventArgs) Handles FlexUsers.Click, FlexUsers.KeyUp
 
         ClearUserInfo()
 

@@ -405,7 +405,7 @@ Partial Public Class FrmConfig
                     cmd.CommandText =
                         "
                     UPDATE Planning
-                    SET nh = (DATEDIFF(MINUTE, '00:00', hrdv) / 30) + 1
+                    SET nh = DATEDIFF(MINUTE, '00:00', hrdv) / 30
                     WHERE hrdv IS NOT NULL
                 "
                     cmd.ExecuteNonQuery()

@@ -15,6 +15,7 @@ Partial Public Class FrmFC
     ''' rows from FactRow.
     ''' </summary>
     Private Sub FactPrintPage(sender As Object, e As PrintPageEventArgs)
+        UnitesImpression(e.Graphics) ' texte imprimé sous Mono
         Dim g As Graphics = e.Graphics
         g.SmoothingMode = SmoothingMode.AntiAlias
         g.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit

@@ -9,6 +9,7 @@ Partial Public Class FrmPharm
     Inherits Form
 
     Private Sub PdDistBenif_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PdDistBenif.PrintPage
+        UnitesImpression(e.Graphics) ' texte imprimé sous Mono
 
         ' The counter is bumped before anything is drawn, so a count starting at 0 shows "Page 1"
         ' on the first sheet.

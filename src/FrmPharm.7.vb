@@ -270,6 +270,7 @@ Partial Public Class FrmPharm
     End Sub
 
     Private Sub PdAchats_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PdAchats.PrintPage
+        UnitesImpression(e.Graphics) ' texte imprimé sous Mono
         _pageNo += 1
         Dim g As Graphics = e.Graphics
         g.SmoothingMode = SmoothingMode.AntiAlias

@@ -78,6 +78,7 @@ Partial Public Class FrmPharm
     End Sub
 
     Private Sub PdDist_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PdDist.PrintPage
+        UnitesImpression(e.Graphics) ' texte imprimé sous Mono
         ' The counter is incremented before drawing, so the first page is numbered 1.
         _pageNoDist += 1
         Dim g As Graphics = e.Graphics

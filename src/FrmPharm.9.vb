@@ -10,6 +10,7 @@ Partial Public Class FrmPharm
 #Region "Impression Bon d'Achat"
 
     Private Sub PdBonAchat_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PdBonAchat.PrintPage
+        UnitesImpression(e.Graphics) ' texte imprimé sous Mono
         ' The counter is incremented before drawing, so the first page prints as page 1.
         _pageNoBonA += 1
         Dim g As Graphics = e.Graphics

@@ -49,8 +49,7 @@ Public Class JournalReportPrinter
         Dim ML As Single = 40
         Dim MR As Single = e.PageBounds.Width - 40
         Dim Y As Single = 40
-        ' Sous Mono (libgdiplus), le texte imprimé ignore l'unité Display : on dessine en points, à l'échelle
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then G.PageUnit = GraphicsUnit.Point : G.ScaleTransform(0.72F, 0.72F)
+        UnitesImpression(G)
 
         G.DrawString("JOURNAL DE CAISSE (RÉSUMÉ)", FontTitle, Brushes.Black, New RectangleF(ML, Y, MR - ML, 30), Center)
         Y += 40

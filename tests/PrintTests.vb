@@ -5,10 +5,23 @@ Public Class PrintTests
 
     ' Lance l'impression (boîtes fermées) et rend le texte du PDF produit
     Private Shared Function Imprime(Action As Action) As String
+        FileVide()
         Dim Depuis = Now
         Dialogues(Action)
+        FileVide()
         Return PdfImprime(Depuis)
     End Function
+
+    ' Attend que la file CUPS "PDF" soit vide : un PDF précédent ne doit pas arriver après Depuis
+    Private Shared Sub FileVide()
+        For I = 1 To 120
+            Dim P = Process.Start(New ProcessStartInfo("lpstat", "-o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim S = P.StandardOutput.ReadToEnd()
+            P.WaitForExit()
+            If S.Trim() = "" Then Return
+            Threading.Thread.Sleep(500)
+        Next
+    End Sub
 
     ' Appelle le gestionnaire d'un bouton ou d'un menu de la fiche
     Private Shared Sub Cliquer(F As Form, Gestionnaire As String)
@@ -35,6 +48,7 @@ Public Class PrintTests
         Next
         Dim Texte = Imprime(Sub() F.BonVersCmd())
         F.Dispose()
+        PublicVar.TKType = "0"
         Return Texte
     End Function
 
@@ -69,6 +83,7 @@ Public Class PrintTests
         Assert.Contains(Dialogues(Sub() F.BonVersCmd()), Function(T) T.Contains("Aucune imprimante ticket"))
         PublicVar.TKPrinter = "PDF" : PublicVar.TKType = "7"
         Assert.Contains(Dialogues(Sub() F.BonVersCmd()), Function(T) T.Contains("Type de rapport non reconnu"))
+        PublicVar.TKType = "0"
         F.Dispose()
     End Sub
 
@@ -135,6 +150,7 @@ Public Class PrintTests
         F.TxtDt.Text = Date.Today.ToString("dd/MM/yyyy")
         F.Show()
         Cliquer(F, "CmdB2_Click")
+        FileVide()
         Dim Depuis = Now
         Dialogues(Sub() F.CmdPrint.PerformClick())
         F.Dispose()

@@ -46,9 +46,6 @@ CREATE TABLE ListSoin (num INT IDENTITY(1,1) NOT NULL PRIMARY KEY, soin NVARCHAR
   tarif7 DECIMAL(18,2) NULL, tarif8 DECIMAL(18,2) NULL, tarif9 DECIMAL(18,2) NULL, tarif10 DECIMAL(18,2) NULL,
   flex INT NOT NULL DEFAULT 0);
 GO
-CREATE TABLE Vers (num INT IDENTITY(1,1) NOT NULL PRIMARY KEY, numsoins INT NULL, vers DECIMAL(18,2) NULL, datev DATETIME NULL,
-  agent NVARCHAR(250) NULL, del INT NOT NULL DEFAULT 0);
-GO
 CREATE TABLE Fact (num INT IDENTITY(1,1) NOT NULL PRIMARY KEY, numf INT NULL, datef DATETIME NULL, codep INT NULL,
   ttc DECIMAL(18,2) NULL, factnum NVARCHAR(20) NULL);
 GO
@@ -105,6 +102,9 @@ GO
 CREATE VIEW GetODFNum0 AS SELECT codep, trt, MIN(num) AS NumStart FROM Soins WHERE typess = 3 GROUP BY codep, trt;
 GO
 CREATE VIEW UpdateSoins AS SELECT num, oldnum, num0, codep FROM Soins WHERE typess = 0;
+GO
+-- Versements : chaque ligne de Soins porte son versement (journal de caisse, annulation d'un paiement).
+CREATE VIEW Vers AS SELECT num, num AS numsoins, vers, dates AS datev, agent, del FROM Soins;
 GO
 CREATE VIEW Inventaire AS SELECT num, art, famille, qte, inv, dif, obs FROM InventairePH;
 GO

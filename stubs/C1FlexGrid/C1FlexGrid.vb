@@ -849,11 +849,12 @@ Glyph:
             End If
             MyBase.OnMouseDown(e)
             ' une liste déroulante s'ouvre au clic
-            If startCombo AndAlso Editable <> 0 AndAlso ComboFor(curCol) <> "" AndAlso curRow = mRow AndAlso curCol = mCol Then StartEdit(Nothing)
+            If startCombo AndAlso Editable <> 0 AndAlso ComboFor(curCol) <> "" AndAlso curRow = mRow AndAlso curCol = mCol Then BeginInvoke(New Action(Sub() StartEdit(Nothing)))
         End Sub
         Protected Overrides Sub OnDoubleClick(e As EventArgs)
             MyBase.OnDoubleClick(e)
-            If Editable <> 0 AndAlso Editable <> EditableSettings.flexEDKbd AndAlso editor Is Nothing AndAlso mRow = curRow AndAlso mCol = curCol Then StartEdit(Nothing)
+            ' ouvert après la fin des messages de souris, qui reprendraient le focus
+            If Editable <> 0 AndAlso Editable <> EditableSettings.flexEDKbd AndAlso editor Is Nothing AndAlso mRow = curRow AndAlso mCol = curCol Then BeginInvoke(New Action(Sub() StartEdit(Nothing)))
         End Sub
         Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
             MyBase.OnMouseWheel(e)

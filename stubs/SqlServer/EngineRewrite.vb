@@ -178,7 +178,7 @@ Friend Module Rewrite
             sets.Add(QI(t(eq - 1).T)) : rhs.Add(Emit(t, eq + 1, p(1), c))
         Next
         If fromAt < 0 Then
-            Return "UPDATE " & QI(tbl) & " SET " & String.Join(", ", sets.Select(Function(x, k) x & " = " & rhs(k))) & " " & If(whereAt >= 0, Emit(t, whereAt, b, c), "")
+            Return "UPDATE " & QI(tbl) & If(tbl.Equals(target, StringComparison.OrdinalIgnoreCase), "", " AS " & QI(target)) & " SET " & String.Join(", ", sets.Select(Function(x, k) x & " = " & rhs(k))) & " " & If(whereAt >= 0, Emit(t, whereAt, b, c), "")
         End If
         ' forme T-SQL : la cible est relue par rowid dans une sous-requête qui porte les jointures
         Dim fe = If(whereAt >= 0, whereAt, b), inFrom = False

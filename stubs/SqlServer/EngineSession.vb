@@ -74,17 +74,18 @@ Public Class SqlSession
 
     Private Sub RunBatch(sql As String, c As SqlText.Ctx, sink As IBatchSink)
         c.SysVal = AddressOf SysVal
-        Dim t = Tokenize(sql), i = 0, list As New List(Of St)
-        While i < t.Count
-            Dim s = ParseOne(t, i)
-            If s IsNot Nothing Then list.Add(s)
-        End While
         Try
+            Dim t = Tokenize(sql), i = 0, list As New List(Of St)
+            While i < t.Count
+                Dim s = ParseOne(t, i)
+                If s IsNot Nothing Then list.Add(s)
+            End While
             For Each s In list : Run(s, c, sink) : Next
         Catch ex As ReturnSignal
-        Catch ex As EngineError
+        Catch ex As Exception
             If xactAbort AndAlso tranCount > 0 Then Rollback()
-            Throw
+            If TypeOf ex Is EngineError Then Throw
+            Throw New EngineError(102, "Incorrect syntax (" & ex.Message & ")")
         End Try
     End Sub
 

@@ -160,7 +160,7 @@ Friend Module SqlText
             ElseIf k.Is_("CASE") Then
                 Dim j = Match(t, i)
                 txt = "CASE " & Emit(t, i + 1, j, c) & " END" : i = j + 1
-            ElseIf k.K = TK.Word AndAlso i + 1 < b AndAlso t(i + 1).K = TK.LP AndAlso (Not Bound.Contains(k.T) OrElse k.Is_("LEFT", "RIGHT")) Then
+            ElseIf k.K = TK.Word AndAlso i + 1 < b AndAlso t(i + 1).K = TK.LP AndAlso (Not Bound.Contains(k.T) OrElse k.Is_("LEFT", "RIGHT")) AndAlso Not k.Is_("OVER") Then
                 Dim j = Match(t, i + 1)
                 txt = EmitCall(t, i, j, c) : i = j + 1
                 ' STRING_AGG(...) WITHIN GROUP (ORDER BY ...)
