@@ -26,7 +26,7 @@ if [ -f "$root/src/Database/Web.sql" ]; then
 fi
 
 # Serveur SQL (stand-in TDS sur SQLite)
-if [ -f "$root/build/sqlserver/SqlServer.dll" ]; then
+if [ -f "$root/build/sqlserver/SqlServer.dll" ] && { [ "$1" = fresh ] || ! (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null; }; then
   pkill -f 'build/sqlserver/SqlServer.dll' 2>/dev/null; sleep 0.5
   [ "$1" = fresh ] && rm -f "$run"/G5.db*
   nohup dotnet "$root/build/sqlserver/SqlServer.dll" --port 1433 --data "$run/G5.db" \
@@ -35,7 +35,7 @@ if [ -f "$root/build/sqlserver/SqlServer.dll" ]; then
 fi
 
 # Service d'IA (stand-in HTTP sur 127.0.0.1:8085)
-if [ -f "$root/build/gemini/Gemini.dll" ]; then
+if [ -f "$root/build/gemini/Gemini.dll" ] && ! (echo >/dev/tcp/127.0.0.1/8085) 2>/dev/null; then
   pkill -f 'build/gemini/Gemini.dll' 2>/dev/null
   nohup dotnet "$root/build/gemini/Gemini.dll" 8085 >"$run/gemini.log" 2>&1 &
 fi

@@ -105,8 +105,7 @@ Public Class PrintTests
     <Fact>
     Public Sub JournalDeCaisseResume()
         Init()
-        Dim Code = PatientDuJour("HAMDI Rym", "Inlay core", "AGENTR")
-        Exec("INSERT INTO Vers (numsoins, vers, datev, agent, del) SELECT num, 600, @p1, 'AGENTR', 0 FROM Soins WHERE codep = @p0", Code, Date.Today)
+        PatientDuJour("HAMDI Rym", "Inlay core", "AGENTR")
         PublicVar.A4Printer = "PDF"
         Dim F As New FrmCaisse
         F.Show()
