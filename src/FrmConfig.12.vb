@@ -66,6 +66,7 @@ Partial Public Class FrmConfig
     End Sub
 
     Private Sub PD_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PD.PrintPage
+        UnitesImpression(e.Graphics)
         Dim mb = e.MarginBounds
         Dim T = Math.Min(mb.Width, 500)
         Using fT As New Font("Arial", 24, FontStyle.Bold), fS As New Font("Arial", 16), QR As New PictureBox,
@@ -111,11 +112,11 @@ Partial Public Class FrmConfig
 
     ' Date, patient et âge d'exemple aux emplacements saisis (mm) : vertical cfg3-5, horizontal cfg6-8
     Private Sub OrdoPrintPage(sender As Object, e As PrintPageEventArgs)
-        e.Graphics.PageUnit = GraphicsUnit.Millimeter
+        Dim Mm = Function(T As TextBox) CSng(Val(T.Text) / 0.254)
         Using f As New Font("Arial", 11)
-            e.Graphics.DrawString(Format(Date.Today, "dd/MM/yyyy"), f, Brushes.Black, Val(TxtCfg6.Text), Val(TxtCfg3.Text))
-            e.Graphics.DrawString("NOM" & If(CheckBox1.Checked, vbCrLf, " ") & "Prénom", f, Brushes.Black, Val(TxtCfg7.Text), Val(TxtCfg4.Text))
-            e.Graphics.DrawString("35 ans", f, Brushes.Black, Val(TxtCfg8.Text), Val(TxtCfg5.Text))
+            e.Graphics.DrawString(Format(Date.Today, "dd/MM/yyyy"), f, Brushes.Black, Mm(TxtCfg6), Mm(TxtCfg3))
+            e.Graphics.DrawString("NOM" & If(CheckBox1.Checked, vbCrLf, " ") & "Prénom", f, Brushes.Black, Mm(TxtCfg7), Mm(TxtCfg4))
+            e.Graphics.DrawString("35 ans", f, Brushes.Black, Mm(TxtCfg8), Mm(TxtCfg5))
         End Using
     End Sub
 
@@ -170,9 +171,5 @@ Partial Public Class FrmConfig
 
     Private Sub FrmConfig_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         WebPanels()
-    End Sub
-
-    ' Bandeau du bouton Enregistrer : pas d'action propre
-    Private Sub PanelEx8_Click(sender As Object, e As EventArgs) Handles PanelEx8.Click
     End Sub
 End Class

@@ -18,7 +18,7 @@ Partial Public Class FrmFC
                 StatMedYerar(Val(StatGYears.Text))
                 StatSoins(Val(StatGYears.Text))
                 FlexStatGenRef()
-                StatGYears.Text = StatYear
+                StatYear = StatGYears.Text
             End If
         End If
     End Sub
@@ -249,7 +249,7 @@ Partial Public Class FrmFC
                 End If
 
                 NbTot = NbTot + .TextMatrix(I, 6)
-                NbRe = NbRe + .TextMatrix(I, 13)
+                NbRe = NbRe + Val(.TextMatrix(I, 13))
 
             Next
 

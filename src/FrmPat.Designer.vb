@@ -76,6 +76,7 @@ Partial Class FrmPat
         '
         'FlexSoins
         '
+        Me.FlexSoins.FixedCols = 0
         Me.FlexSoins.Location = New System.Drawing.Point(12, 120)
         Me.FlexSoins.Name = "FlexSoins"
         Me.FlexSoins.Size = New System.Drawing.Size(600, 480)

@@ -11,7 +11,7 @@ Public Class BioTests
             G.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             Dim Droite As New StringFormat(StringFormatFlags.DirectionRightToLeft)
             G.DrawString("بطاقة التعريف الوطنية", Police, Brushes.Black, 1350, 20, Droite)
-            G.DrawString("اللقب: بن علي", Police, Brushes.Black, 1350, 120, Droite)
+            G.DrawString("اللقب بن علي", Police, Brushes.Black, 1350, 120, Droite)
             G.DrawString("كريم", Police, Brushes.Black, 1350, 210, Droite)
             G.DrawString("تاريخ الميلاد 12/03/1990", Police, Brushes.Black, 1350, 300, Droite)
             Bmp.Save("temp.jpg", ImageFormat.Jpeg)

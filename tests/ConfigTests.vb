@@ -13,12 +13,13 @@ Public Class ConfigTests
 
     Private Const Drapeaux = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
     Private Const Clinique As String = "78"
-    Private ReadOnly F As New FrmConfig()
+    Private ReadOnly F As FrmConfig
 
     Public Sub New()
         Harness.Init()
         ' Le chargement ne génère pas de liens : seuls ceux du test comptent
         Exec("UPDATE Config SET cfg23=NULL")
+        F = New FrmConfig()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -63,7 +64,7 @@ Public Class ConfigTests
         Pomper(Function() M("QRAVIS").Image IsNot Nothing AndAlso CStr(M("TxtCFG32").Text).EndsWith("/" & Clinique))
     End Sub
 
-    ' Boîte de choix de fichier de Mono : nom du fichier saisi puis "Ouvrir"
+    ' Boîte de choix de fichier de Mono : nom du fichier saisi puis "Open"
     Private Shared Sub Choisir(B As Form, Fichier As String)
         Dim Liste As New List(Of Control)
         Dim Pile As New Stack(Of Control)({B})
@@ -174,6 +175,7 @@ Public Class ConfigTests
 
     <Fact>
     Public Sub RequeteSaisieExecuteeSurLaBase()
+        Exec("DELETE FROM ListSoin WHERE soin='Soin requête'")
         Exec("INSERT INTO ListSoin (soin, types, per, flex) VALUES ('Soin requête', 0, 10, 0)")
         F.Show()
         Dim SQL As TextBox = M("TxtSQL")
@@ -193,6 +195,7 @@ Public Class ConfigTests
 
     <Fact>
     Public Sub TarifDeConventionSaisiDansLaGrilleEstEnregistre()
+        Exec("DELETE FROM ListSoin WHERE soin='Couronne zircone'")
         Exec("INSERT INTO ListSoin (soin, types, tarif0, flex) VALUES ('Couronne zircone', 0, 3000, 0)")
         F.Show()
         Dim G As C1FlexGridClassic = M("FlexSoins")

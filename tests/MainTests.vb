@@ -36,13 +36,21 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub CaissierArriveSurLaCaisse()
+    Public Sub CaissierEtCallCenterArriventSurLeurFenetre()
         Init()
         Exec("INSERT INTO Profils (nom, type, mdp, active) VALUES ('CAISSE1', 6, 'c', 1)")
+        Exec("INSERT INTO Profils (nom, type, mdp, active) VALUES ('CALL1', 7, 'k', 1)")
         Connecter("CAISSE1", "c")
         Assert.Equal(6, PublicVar.UserType)
         Assert.True(Ecrans.FrmCaisse.Visible)
         Ecrans.FrmCaisse.Hide()
+        Connecter("CALL1", "k")
+        Assert.Equal(7, PublicVar.UserType)
+        Assert.True(Ecrans.FrmRDV.Visible)
+        ' Fermer le planning d'un call center quitte le programme : le test le ferme en administrateur
+        PublicVar.UserType = 1
+        Ecrans.FrmRDV.Close()
+        Ecrans.FrmPat.Hide()
     End Sub
 
     <Fact>
@@ -56,7 +64,7 @@ Public Class MainTests
         F.TxtDDN.Text = "12/03/1990"
         F.TxtTel.Text = "0550000001"
         F.CmdSave.PerformClick()
-        Dim Code = CInt(Scalar("SELECT code FROM Patient WHERE patient = 'BENALI Karim'"))
+        Dim Code = CInt(Scalar("SELECT MAX(code) FROM Patient WHERE patient = 'BENALI Karim'"))
         Assert.Equal(Code, Ecrans.FrmRDV.RDVNPat)
         Assert.Equal(New Date(1990, 3, 12), CDate(Scalar("SELECT ddn FROM Patient WHERE code = @p0", Code)))
     End Sub
