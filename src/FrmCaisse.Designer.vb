@@ -280,7 +280,7 @@ Partial Class FrmCaisse
         '
         'MenuCaisseCancelVers
         '
-        Me.MenuCaisseCancelVers.Enabled = False
+        Me.MenuCaisseCancelVers.Enabled = True
         Me.MenuCaisseCancelVers.Name = "MenuCaisseCancelVers"
         Me.MenuCaisseCancelVers.Size = New System.Drawing.Size(177, 30)
         Me.MenuCaisseCancelVers.Text = "Annuler paiement"

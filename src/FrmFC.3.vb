@@ -253,7 +253,7 @@ Partial Public Class FrmFC
                 idx = FlexFact0.Rows - 1
             End If
             FlexFact0.TextMatrix(idx, 1) = desig
-            Dim puNew As Double = Val(montant.Replace(" ", "").Replace(",", "."))
+            Dim puNew As Double = Val(montant.Replace(" ", "").Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "").Replace(",", "."))
             ' Only a positive number is reformatted. A zero or non-numeric amount is copied as it
             ' was shown in the history.
             If puNew > 0 Then
@@ -329,7 +329,7 @@ Partial Public Class FrmFC
                 If libelle <> "" OrElse montantTxt <> "" Then
                     ' Parse robuste (espaces, virgule, point)
                     Dim v As Decimal = 0D
-                    Decimal.TryParse(montantTxt.Replace(" ", "").Replace(",", "."),
+                    Decimal.TryParse(montantTxt.Replace(" ", "").Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "").Replace(",", "."),
                                      Globalization.NumberStyles.Any,
                                      Globalization.CultureInfo.InvariantCulture,
                                      v)
@@ -407,7 +407,7 @@ Partial Public Class FrmFC
                     ' Afficher tel quel sauf si c'est un nombre : alors on formate
                     Dim m As String = items(i).Item2
                     If m <> "" Then
-                        Dim d As Double = Val(m.Replace(" ", "").Replace(",", "."))
+                        Dim d As Double = Val(m.Replace(" ", "").Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "").Replace(",", "."))
                         ' Zero or text amounts are written back unchanged. Only positive numbers
                         ' are reformatted.
                         If d > 0 Then m = Format(d, "#,##0")

@@ -173,7 +173,7 @@ Partial Public Class FrmFC
             If txtTRT <> "" Then
                 ' Spaces are removed and the comma becomes a dot so that "1 250,50" parses as
                 ' 1250.50. A value that fails to parse counts as 0.
-                Dim sCout As String = FlexFact0.TextMatrix(i, 2).Trim().Replace(" ", "").Replace(",", ".")
+                Dim sCout As String = FlexFact0.TextMatrix(i, 2).Trim().Replace(" ", "").Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "").Replace(",", ".")
                 Dim cout As Decimal = 0D
                 Decimal.TryParse(sCout, System.Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, cout)
                 dtFlex.Rows.Add(txtTRT, cout)

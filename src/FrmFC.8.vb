@@ -350,7 +350,7 @@ Partial Public Class FrmFC
         ' Spaces (group separators) are removed and the comma becomes a dot before the invariant
         ' parse: "1 234,56" gives 1234.56. If parsing fails the amount stays 0 and the invoice is
         ' refused as empty.
-        Decimal.TryParse(lblFact5.Text.Replace(" ", "").Replace(",", "."), Globalization.NumberStyles.Any,
+        Decimal.TryParse(lblFact5.Text.Replace(" ", "").Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "").Replace(",", "."), Globalization.NumberStyles.Any,
                          Globalization.CultureInfo.InvariantCulture, montantCharge)
         If montantCharge <= 0 Then
             MsgBox("Sélectionnez ou saisissez les soins à facturer.", MsgBoxStyle.Exclamation, "Facture vide")

@@ -88,7 +88,7 @@ Partial Public Class FrmPharm
 
                     If Trim(.TextMatrix(.Row, 9)) = "" Then
                         SSQL = "INSERT INTO AchatPH ( numachat, datea, numartph, qte, pu, fourni, bc, bl, fact) " & _
-                       " VALUES(" & NumAchat.Text & ",'" & Dt.ToString(FDT) & "','" & numachat & "','" & ValInt(.TextMatrix(.Row, 3)) & "','" & nvxprix & "',@fourni,@bc,@bl,@fact) " & vbCrLf & _
+                       " VALUES(" & Me.NumAchat.Text & ",'" & Dt.ToString(FDT) & "','" & numachat & "','" & ValInt(.TextMatrix(.Row, 3)) & "','" & nvxprix & "',@fourni,@bc,@bl,@fact) " & vbCrLf & _
                        "                   Update ArticlePH Set  stock='" & ValInt(.TextMatrix(.Row, 4)) & "', pu='" & ValInt(.TextMatrix(.Row, 7)) & "', fourn =@fourni, upd='" & Dt.ToString(FDT) & "' where ArticlePH.num='" & numachat & "'"
 
 

@@ -207,6 +207,8 @@ Public Module Module1
 
     ' Lance adb (fenêtre cachée), attend la fin et rend sa sortie
     Public Function RunADB(adbPath As String, arguments As String) As String
+        ' Mono (Unix) découpe les arguments comme un shell : les apostrophes vont telles quelles au shell de l'appareil
+        If Environment.OSVersion.Platform = PlatformID.Unix Then arguments = arguments.Replace("'", "\'")
         Dim psi As New ProcessStartInfo(adbPath, arguments) With {
             .UseShellExecute = False, .CreateNoWindow = True, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using p = Process.Start(psi)
