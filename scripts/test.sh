@@ -1,5 +1,6 @@
 #!/usr/bin/env bash
-# Builds everything, starts the stand-ins on a fresh database and runs the tests under Mono and Xvfb.
+# Builds everything, starts the stand-ins on a fresh database and runs the tests under Mono and Xvfb,
+# one test class per process (the forms' default instances and PublicVar are process-wide).
 root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
 bash scripts/build.sh || { echo "0 passed, 1 failed"; exit 1; }
@@ -7,11 +8,17 @@ bash scripts/services.sh fresh
 export MONO_IOMAP=all PATH="$root/stubs/adb:$PATH" ADB_LOG="$root/run/adb.log"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 mkdir -p run
+: > run/tests.log
 cd build/tests
-timeout 3000 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" Fennedex.Tests.dll -parallel none -noshadow 2>&1 | tee "$root/run/tests.log"
-total=$(grep -oE 'Total: [0-9]+' "$root/run/tests.log" | tail -1 | grep -oE '[0-9]+')
-failed=$(grep -oE 'Failed: [0-9]+' "$root/run/tests.log" | tail -1 | grep -oE '[0-9]+')
-errors=$(grep -oE 'Errors: [0-9]+' "$root/run/tests.log" | tail -1 | grep -oE '[0-9]+')
-total=${total:-0}; failed=$(( ${failed:-1} + ${errors:-0} ))
-echo "$(( total - ${failed} < 0 ? 0 : total - failed )) passed, $failed failed"
+total=0; failed=0
+for c in $(grep -ho '^Public Class [A-Za-z]*Tests' "$root"/tests/*.vb | awk '{print $3}' | sort); do
+  timeout 1200 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" Fennedex.Tests.dll -class "Fennedex.Tests.$c" -parallel none -noshadow > "$root/run/$c.log" 2>&1
+  cat "$root/run/$c.log" | tee -a "$root/run/tests.log" | grep -E '\[FAIL\]|Total:'
+  t=$(grep -oE 'Total: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')
+  f=$(grep -oE 'Failed: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')
+  e=$(grep -oE 'Errors: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')
+  if [ -z "$t" ]; then echo "$c: the runner stopped before its summary"; failed=$((failed + 1)); continue; fi
+  total=$((total + t)); failed=$((failed + f + e))
+done
+echo "$((total - failed < 0 ? 0 : total - failed)) passed, $failed failed"
 [ "$failed" = 0 ] && [ "$total" -gt 0 ]

@@ -78,8 +78,11 @@ Public Module Harness
                                  SyncLock Textes
                                      Textes.Add(F.Text & " | " & TexteDe(F))
                                  End SyncLock
-                                 If Volatile.Read(EnDialogue) AndAlso Reponse IsNot Nothing Then Reponse(F)
-                                 If F.Visible Then F.Close()
+                                 Try
+                                     If Volatile.Read(EnDialogue) AndAlso Reponse IsNot Nothing Then Reponse(F)
+                                 Finally
+                                     If F.Visible Then F.Close()
+                                 End Try
                              End Sub)
                 Catch ex As Exception
                 End Try
