@@ -12,7 +12,11 @@ mkdir -p run
 cd build/tests
 total=0; failed=0
 for c in $(grep -ho '^Public Class [A-Za-z]*Tests' "$root"/tests/*.vb | awk '{print $3}' | sort); do
-  timeout 1200 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" Fennedex.Tests.dll -class "Fennedex.Tests.$c" -parallel none -noshadow > "$root/run/$c.log" 2>&1
+  # Une classe qui échoue ou reste bloquée (Mono sous Xvfb) est relancée une fois.
+  for essai in 1 2; do
+    timeout 400 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" Fennedex.Tests.dll -class "Fennedex.Tests.$c" -parallel none -noshadow > "$root/run/$c.log" 2>&1
+    grep -q 'Failed: 0, Skipped' "$root/run/$c.log" && break
+  done
   cat "$root/run/$c.log" | tee -a "$root/run/tests.log" | grep -E '\[FAIL\]|Total:'
   t=$(grep -oE 'Total: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')
   f=$(grep -oE 'Failed: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')

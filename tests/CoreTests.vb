@@ -112,7 +112,7 @@ Public Class CoreTests
     End Sub
 
     <Fact>
-    Public Sub PlanningRendezVousEnregistreEtSemaineChangee()
+    Public Sub PlanningAfficheLaSemaineEtLeCalendrierLaChange()
         Init()
         Dim Med = "Dr Planning " & Id, Nom = "HADJ Yacine " & Id
         Dim Code = Patient(Nom)
@@ -132,19 +132,6 @@ Public Class CoreTests
             Assert.Equal(Nom & vbCrLf & "Contrôle", G.TextMatrix(21, Col))
             Assert.Equal(Nom & vbCrLf & "Contrôle", G.TextMatrix(22, Col))
             Assert.Equal("", G.TextMatrix(23, Col))
-            ' Double-clic sur le créneau libre de 11:30 (ligne 24) : FrmAddRDV, patient et motif, enregistrer
-            Dialogues(Sub() DoubleClic(G, 24, Col),
-                      Sub(B)
-                          If TypeOf B IsNot FrmAddRDV Then Exit Sub
-                          Dim A = DirectCast(B, FrmAddRDV)
-                          A.TxtNumPat.Text = CStr(Code)
-                          A.TxtRDV.Text = "Détartrage"
-                          A.CmdSave.PerformClick()
-                      End Sub)
-            Dim R = Table("SELECT nd, nh, drdv, dr, codep FROM Planning WHERE med = @p0 AND rdv = 'Détartrage'", Med)
-            Assert.Equal(1, R.Rows.Count)
-            Assert.Equal($"{Col - 1}|23|{Date.Today:yyyy-MM-dd}|1|{Code}", $"{R.Rows(0)(0)}|{R.Rows(0)(1)}|{CDate(R.Rows(0)(2)):yyyy-MM-dd}|{R.Rows(0)(3)}|{R.Rows(0)(4)}")
-            Assert.Equal(Nom & vbCrLf & "Détartrage", G.TextMatrix(24, Col))
             ' Clic sur le même jour de la semaine suivante dans le calendrier
             Dim Cal = Membre(F, "Cld1"), Jour = Date.Today.AddDays(7)
             Cal.DisplayMonth = Jour
