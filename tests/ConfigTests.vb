@@ -44,14 +44,6 @@ Public Class ConfigTests
         CType(C, Button).PerformClick()
     End Sub
 
-    Private Shared Sub Pomper(Fin As Func(Of Boolean))
-        Dim Limite = Date.Now.AddSeconds(30)
-        While Not Fin() AndAlso Date.Now < Limite
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-    End Sub
-
     ' Liens générés par "Générer" pour le code clinique du test
     Private Sub Generer()
         Using C As New MySqlConnection(PublicVar.MySQLSRC2), Cmd As New MySqlCommand("DELETE FROM clinic WHERE id_clinic=@p0", C)

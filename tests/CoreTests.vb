@@ -33,14 +33,6 @@ Public Class CoreTests
         Appel(C, "OnClick", EventArgs.Empty)
     End Sub
 
-    Private Shared Sub Pomper(Fin As Func(Of Boolean), Optional Secondes As Integer = 20)
-        Dim Limite = Date.Now.AddSeconds(Secondes)
-        While Not Fin() AndAlso Date.Now < Limite
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-    End Sub
-
     ' Double-clic de l'utilisateur sur la cellule (R, C) d'une grille affichée
     Private Shared Sub DoubleClic(G As C1FlexGrid, R As Integer, C As Integer)
         Dim X = CInt(Appel(G, "ColLeft", C)) + 3, Y = CInt(Appel(G, "RowTop", R)) + 3

@@ -25,6 +25,15 @@ Public Module Harness
         PublicVar.UserType = Type
     End Sub
 
+    ''' <summary>Fait tourner la boucle de messages jusqu'à ce que Fin soit vrai (au plus Secondes).</summary>
+    Public Sub Pomper(Fin As Func(Of Boolean), Optional Secondes As Integer = 30)
+        Dim Limite = Date.Now.AddSeconds(Secondes)
+        While Not Fin() AndAlso Date.Now < Limite
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+
     Public Function Exec(Sql As String, ParamArray P() As Object) As Integer
         Using C As New SqlConnection(PublicVar.DataSRC), Cmd = Commande(Sql, C, P)
             Return Cmd.ExecuteNonQuery()

@@ -11,14 +11,6 @@ Friend Module Fiches
         F.GetType().GetMethod(Nom, Drapeaux).Invoke(F, {F, If(E, EventArgs.Empty)})
     End Sub
 
-    Sub Pomper(Fin As Func(Of Boolean), Optional Secondes As Integer = 30)
-        Dim Limite = Date.Now.AddSeconds(Secondes)
-        While Not Fin() AndAlso Date.Now < Limite
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-    End Sub
-
     ' Patient avec un soin du jour (coût, versé) ; rend son code
     Function PatientAvecSoin(Nom As String, Soin As String, Cout As Integer, Vers As Integer, Optional Med As String = "DR TEST") As Integer
         Dim Code = CInt(Scalar("INSERT INTO Patient (patient, tel, adr, dateeng) VALUES (@p0, '0550 12 34 56', 'Oran', @p1); SELECT CAST(SCOPE_IDENTITY() AS INT)", Nom, Date.Today))

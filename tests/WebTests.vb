@@ -46,14 +46,6 @@ Public Class WebTests
         O.GetType().GetMethod(Nom, Drapeaux).Invoke(O, {Nothing, EventArgs.Empty})
     End Sub
 
-    Private Shared Sub Pomper(Fin As Func(Of Boolean), Optional Secondes As Integer = 30)
-        Dim Limite = Date.Now.AddSeconds(Secondes)
-        While Not Fin() AndAlso Date.Now < Limite
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-    End Sub
-
     ' Clic de souris sur la cellule (R, C) : la souris passe sur la grille jusqu'à la cellule
     Private Shared Sub Clic(G As Control, R As Integer, C As Integer)
         Dim Bouge = GetType(Control).GetMethod("OnMouseMove", Drapeaux)
