@@ -8,20 +8,26 @@ bash scripts/services.sh fresh
 export MONO_IOMAP=all PATH="$root/stubs/adb:$PATH" ADB_LOG="$root/run/adb.log"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 mkdir -p run
+# Un seul serveur X pour toutes les classes (xvfb-run par classe reste parfois bloqué à son démarrage)
+n=99; while [ -e /tmp/.X$n-lock ]; do n=$((n + 1)); done
+Xvfb :$n -screen 0 1600x1000x24 -nolisten tcp >/dev/null 2>&1 & xvfb=$!
+trap 'kill $xvfb 2>/dev/null' EXIT
+for i in $(seq 1 100); do [ -e /tmp/.X11-unix/X$n ] && break; sleep 0.1; done
+export DISPLAY=:$n
 : > run/tests.log
 cd build/tests
 total=0; failed=0
 for c in $(grep -ho '^Public Class [A-Za-z]*Tests' "$root"/tests/*.vb | awk '{print $3}' | sort); do
   # Une classe qui échoue ou reste bloquée (Mono sous Xvfb) est relancée une fois.
   for essai in 1 2; do
-    timeout 400 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" Fennedex.Tests.dll -class "Fennedex.Tests.$c" -parallel none -noshadow > "$root/run/$c.log" 2>&1
+    timeout -k 10 400 mono "$runner" Fennedex.Tests.dll -class "Fennedex.Tests.$c" -parallel none -noshadow -verbose > "$root/run/$c.log" 2>&1
     grep -q 'Failed: 0, Skipped' "$root/run/$c.log" && break
   done
   cat "$root/run/$c.log" | tee -a "$root/run/tests.log" | grep -E '\[FAIL\]|Total:'
   t=$(grep -oE 'Total: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')
   f=$(grep -oE 'Failed: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')
   e=$(grep -oE 'Errors: [0-9]+' "$root/run/$c.log" | grep -oE '[0-9]+')
-  if [ -z "$t" ]; then echo "$c: the runner stopped before its summary"; failed=$((failed + 1)); continue; fi
+  if [ -z "$t" ]; then echo "$c: the runner stopped before its summary"; tail -5 "$root/run/$c.log"; failed=$((failed + 1)); continue; fi
   total=$((total + t)); failed=$((failed + f + e))
 done
 echo "$((total - failed < 0 ? 0 : total - failed)) passed, $failed failed"

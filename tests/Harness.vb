@@ -72,8 +72,11 @@ Public Module Harness
     Private ReadOnly Textes As New List(Of String)
 
     Private Sub Veiller()
+        Dim Attente As IAsyncResult = Nothing, Traitee As Form = Nothing
         Do
             Thread.Sleep(150)
+            ' Une réponse en cours n'est pas doublée ; perdue avec sa fenêtre fermée, elle est oubliée.
+            If Attente IsNot Nothing AndAlso Not Attente.IsCompleted AndAlso Traitee.Visible Then Continue Do
             Dim Ouvertes As New List(Of Form)
             Try
                 Ouvertes = Application.OpenForms.Cast(Of Form)().ToList()
@@ -83,16 +86,19 @@ Public Module Harness
                 If Not F.Modal OrElse Not F.IsHandleCreated Then Continue For
                 If Not Volatile.Read(EnDialogue) AndAlso F.GetType().Name <> "MessageBoxForm" Then Continue For
                 Try
-                    F.Invoke(Sub()
-                                 SyncLock Textes
-                                     Textes.Add(F.Text & " | " & TexteDe(F))
-                                 End SyncLock
-                                 Try
-                                     If Volatile.Read(EnDialogue) AndAlso Reponse IsNot Nothing Then Reponse(F)
-                                 Finally
-                                     If F.Visible Then F.Close()
-                                 End Try
-                             End Sub)
+                    Traitee = F
+                    Attente = F.BeginInvoke(Sub()
+                                                Try
+                                                    SyncLock Textes
+                                                        Textes.Add(F.Text & " | " & TexteDe(F))
+                                                    End SyncLock
+                                                    If Volatile.Read(EnDialogue) AndAlso Reponse IsNot Nothing Then Reponse(F)
+                                                Catch ex As Exception
+                                                Finally
+                                                    If F.Visible Then F.Close()
+                                                End Try
+                                            End Sub)
+                    If Not Attente.AsyncWaitHandle.WaitOne(10000) Then Exit For
                 Catch ex As Exception
                 End Try
             Next
