@@ -14,6 +14,7 @@ Public Class FrmBilan
 
             memoryImage = New Bitmap(Pan2.Width, Pan2.Height)
             Pan2.DrawToBitmap(memoryImage, New Rectangle(0, 0, Pan2.Width, Pan2.Height))
+            DessinerEnfants(Pan2, memoryImage)
         Catch ex As Exception
             MessageBox.Show("Erreur lors de la capture : " & ex.Message)
         End Try

@@ -144,15 +144,17 @@ Public Module Harness
         Return S
     End Function
 
-    ''' <summary>Texte du plus récent PDF écrit par la file CUPS "PDF" après Depuis (attend jusqu'à 60 s).</summary>
-    Public Function PdfImprime(Depuis As Date) As String
+    ''' <summary>Texte du plus récent PDF écrit par la file CUPS "PDF" après Depuis (attend jusqu'à 60 s) ;
+    ''' d'une page imprimée en image, texte lu par OCR.</summary>
+    Public Function PdfImprime(Depuis As Date, Optional Image As Boolean = False) As String
         Dim Dossier = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         For I As Integer = 1 To 120
             If Directory.Exists(Dossier) Then
                 Dim F = New DirectoryInfo(Dossier).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Depuis.AddSeconds(-1)).OrderByDescending(Function(x) x.LastWriteTime).FirstOrDefault()
                 If F IsNot Nothing AndAlso F.Length > 0 Then
                     Thread.Sleep(500)
-                    Dim P = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & F.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim Lire = If(Image, "pdftoppm -r 150 -png -singlefile ""{0}"" /tmp/page && tesseract /tmp/page.png stdout", "pdftotext -layout ""{0}"" -")
+                    Dim P = Process.Start(New ProcessStartInfo("sh", "-c '" & String.Format(Lire, F.FullName) & "'") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Dim Texte = P.StandardOutput.ReadToEnd()
                     P.WaitForExit()
                     Return Texte

@@ -153,10 +153,10 @@ Public Class PrintTests
         Dim Depuis = Now
         Dialogues(Sub() F.CmdPrint.PerformClick())
         F.Dispose()
-        ' La page est une image de Pan2 (DrawToBitmap) : le texte ne se lit pas avec pdftotext
-        Dim Dossier = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        PdfImprime(Depuis)
-        Assert.Contains(New DirectoryInfo(Dossier).GetFiles("*.pdf"), Function(X) X.LastWriteTime >= Depuis.AddSeconds(-1))
+        ' La page est une image de Pan2 (DrawToBitmap) : patient et date lus par OCR
+        Dim Texte = PdfImprime(Depuis, Image:=True)
+        Assert.Contains("ZITOUNI Amel", Texte)
+        Assert.Contains(Date.Today.ToString("dd/MM/yyyy"), Texte)
     End Sub
 
     ' Article, achat n° NumAchat chez Fournisseur et bon de distribution n° Bon pour Benif
