@@ -11,7 +11,8 @@ mkdir -p /localhost/Fennedex/Arts
 ln -sfn /localhost/Fennedex /localhost/fennedex
 
 # CUPS : file "PDF" (cups-pdf écrit dans ~/PDF)
-pgrep -x cupsd >/dev/null || { cupsd; sleep 1; }
+pgrep -x cupsd >/dev/null || cupsd
+for i in $(seq 1 30); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 1; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 
 # MariaDB : base du site web
