@@ -6,9 +6,13 @@ root=$(cd "$(dirname "$0")/.." && pwd)
 run=$root/run
 mkdir -p "$run"
 
-# Partage \\localhost\Fennedex (MONO_IOMAP=all)
-mkdir -p /localhost/Fennedex/Arts
+# Partage \\localhost\Fennedex (MONO_IOMAP=all) avec les dossiers où le programme copie sans les créer ;
+# Windows ne distingue pas la casse : fennedex et FENNEDEX sont le même dossier
+mkdir -p /localhost/Fennedex/{Arts,Charges,cmd,deleted,stock/docs}
 ln -sfn /localhost/Fennedex /localhost/fennedex
+ln -sfn /localhost/Fennedex /localhost/FENNEDEX
+# Bureau de l'utilisateur (exports vCard)
+mkdir -p "$HOME/Desktop"
 
 # CUPS : file "PDF" (cups-pdf écrit dans ~/PDF)
 pgrep -x cupsd >/dev/null || cupsd

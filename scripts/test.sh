@@ -5,7 +5,9 @@ root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
 bash scripts/build.sh || { echo "0 passed, 1 failed"; exit 1; }
 bash scripts/services.sh fresh
-export MONO_IOMAP=all PATH="$root/stubs/adb:$PATH" ADB_LOG="$root/run/adb.log"
+export LANG=fr_FR.UTF-8 MONO_IOMAP=all PATH="$root/stubs/adb:$PATH" ADB_LOG="$root/run/adb.log"
+# Un document ouvert par le programme (xdg-open) n'est affiché dans aucun navigateur pendant les tests
+export BROWSER=true
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 mkdir -p run
 # Un seul serveur X pour toutes les classes (xvfb-run par classe reste parfois bloqué à son démarrage)

@@ -194,7 +194,7 @@ Public Class FrmDentalAI
 
             ' Shell execution opens the file with the default handler for .html. The browser page
             ' then offers printing or saving as PDF.
-            Process.Start(New ProcessStartInfo(tempFile) With {.UseShellExecute = True})
+            OuvrirDocument(tempFile)
         Catch ex As Exception
             MessageBox.Show("Erreur lors de la génération du rapport : " & ex.Message, "IA", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

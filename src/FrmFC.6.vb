@@ -334,7 +334,7 @@ Partial Public Class FrmFC
         File.WriteAllText(filePath, sb.ToString, Encoding.UTF8)
 
         ' This opens the file with the default program for .html files.
-        Process.Start(filePath)
+        OuvrirDocument(filePath)
 
         MessageBox.Show("Export HTML effectué sur le Bureau ✔", "Export", MessageBoxButtons.OK, MessageBoxIcon.Information)
 

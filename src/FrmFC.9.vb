@@ -100,7 +100,7 @@ Partial Public Class FrmFC
             Dim psi As New ProcessStartInfo(FileNameCharge) With {
                 .UseShellExecute = True ' permet d'ouvrir avec l'application associée (PDF, DOCX, etc.)
             }
-            Diagnostics.Process.Start(psi)
+            OuvrirDocument(psi.FileName)
         Catch ex As Exception
             MessageBox.Show("Impossible d'ouvrir le fichier :" & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -279,7 +279,7 @@ Partial Public Class FrmPharm
         Dim FN = "\\" & ServerName & "\fennedex\stock\docs\" & NumAchat.Text & "-" & "pic2.pdf"
 
         If File.Exists(FN) Then
-            Process.Start(FN)
+            OuvrirDocument(FN)
         Else
             OFD.Filter = "Fichier PDF (*.pdf)|*.pdf"
             OFD.RestoreDirectory = True

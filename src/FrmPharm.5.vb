@@ -148,7 +148,7 @@ Partial Public Class FrmPharm
         ' Show the user a dialog to select the file
         If IO.File.Exists(fil) Then
 
-            Process.Start(fil)
+            OuvrirDocument(fil)
             Exit Sub
         End If
         openFileDialog.Filter = "Fichier PDF (*.pdf)|*.pdf"
@@ -275,7 +275,7 @@ Partial Public Class FrmPharm
         ' Show the user a dialog to select the file
         If IO.File.Exists(fil) Then
 
-            Process.Start(fil)
+            OuvrirDocument(fil)
             Exit Sub
         End If
         openFileDialog.Filter = "Fichier PDF (*.pdf)|*.pdf"

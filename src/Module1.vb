@@ -205,6 +205,16 @@ Public Module Module1
         Return Process.GetProcessesByName(processName).Length > 0
     End Function
 
+    ' Ouvre un document avec le programme associé. Sous Linux, Process.Start d'un document lève
+    ' « Access denied » (Mono 6.8, même avec xdg-open) : le document est confié à xdg-open.
+    Public Sub OuvrirDocument(chemin As String)
+        If Environment.OSVersion.Platform <> PlatformID.Unix Then
+            Process.Start(chemin)
+        Else
+            Process.Start(New ProcessStartInfo("xdg-open", """" & chemin.Replace("\", "/") & """") With {.UseShellExecute = False})
+        End If
+    End Sub
+
     ' Lance adb (fenêtre cachée), attend la fin et rend sa sortie
     Public Function RunADB(adbPath As String, arguments As String) As String
         ' Mono (Unix) découpe les arguments comme un shell : les apostrophes vont telles quelles au shell de l'appareil
