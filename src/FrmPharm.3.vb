@@ -114,14 +114,15 @@ Partial Public Class FrmPharm
         RD.Close()
         Call FlexArtsRef(NumArt.Text)
         ' The photo is looked up as .jpg, then .png, then .jpeg, and the first one found is shown.
-        If My.Computer.FileSystem.FileExists(" \\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".jpg") Then
-            PicArt.Image = Image.FromFile("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".jpg")
+        ' Images du partage lues par un flux : sous Mono, Image.FromFile ne lit pas un chemin \\Serveur\...
+        If My.Computer.FileSystem.FileExists("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".jpg") Then
+            PicArt.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".jpg")))
             Exit Sub
         ElseIf My.Computer.FileSystem.FileExists("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".png") Then
-            PicArt.Image = Image.FromFile("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".png")
+            PicArt.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".png")))
             Exit Sub
         ElseIf My.Computer.FileSystem.FileExists("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".jpeg") Then
-            PicArt.Image = Image.FromFile("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".jpeg")
+            PicArt.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes("\\" & ServerName & "\fennedex\Arts\" & NumArt.Text & ".jpeg")))
         End If
     End Sub
     Private Sub FlexArt_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FlexArt.Click
@@ -261,7 +262,7 @@ Partial Public Class FrmPharm
         On Error GoTo 0
         File.Copy(FileName, T)
         On Error Resume Next
-        PicArt.Image = Image.FromFile(T)
+        PicArt.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(T)))
     End Sub
     Private Sub PicArt_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles PicArt.DoubleClick
         If PicArt.Image Is Nothing Then
@@ -286,7 +287,7 @@ Partial Public Class FrmPharm
             On Error GoTo 0
             File.Copy(FileName, t)
             On Error Resume Next
-            PicArt.Image = Image.FromFile(t)
+            PicArt.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(t)))
         End If
     End Sub
     Private Sub MenuArtPicDel_Click(ByVal sender As Object, ByVal e As EventArgs)
@@ -351,7 +352,7 @@ Partial Public Class FrmPharm
         ' inserting it again.
         If TmpNum = 0 Then
             SSQL = "SELECT Max(num) FROM Fournis "
-            Conn(DataSRC, SSQL)
+            ConnDT(DataSRC, SSQL)
             Dim DR As SqlDataReader = CMD.ExecuteReader()
             DR.Read()
             NumFourn.Text = DR.Item(0)

@@ -180,7 +180,8 @@ Public Module Print
                 ' A file that fails to load is skipped silently, so one bad image does not stop
                 ' the rest.
                 Try
-                    Using img = Image.FromFile(imagePath)
+                    ' Lue par un flux : sous Mono, Image.FromFile ne lit pas un chemin \\Serveur\...
+                    Using img = Image.FromStream(New MemoryStream(File.ReadAllBytes(imagePath)))
                         ' Image.FromFile keeps the file locked until it is disposed. Copying into
                         ' a new Bitmap lets the Using release the file, so it can be deleted while
                         ' its thumbnail is shown.
@@ -244,7 +245,7 @@ Public Module Print
                         .UseShellExecute = True,
                         .Verb = "Open"
                     }
-                    Process.Start(psi)
+                    OuvrirDocument(psi.FileName)
                 Catch ex As Exception
                     MessageBox.Show($"Impossible d'ouvrir l'image ! : {ex.Message}", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
@@ -358,7 +359,7 @@ Public Module Print
 
             For Each imagePath In imageFiles
                 Try
-                    Using img = Image.FromFile(imagePath)
+                    Using img = Image.FromStream(New MemoryStream(File.ReadAllBytes(imagePath)))
                         ' The copy releases the file lock when the Using ends, so deleting the
                         ' file afterwards is possible.
                         Dim bmp As New Bitmap(img)
@@ -417,7 +418,7 @@ Public Module Print
                         .UseShellExecute = True,
                         .Verb = "Open"
                     }
-                    Process.Start(psi)
+                    OuvrirDocument(psi.FileName)
                 Catch ex As Exception
                     MessageBox.Show($"Impossible d'ouvrir l'image ! : {ex.Message}", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
