@@ -123,7 +123,7 @@ Partial Public Class FrmCaisse
                     .FixedAlignment(i) = 5
                 Next
                 For i = 1 To .Rows - 1
-                    recd += Val(.TextMatrix(i, 2).ToString)
+                    recd += Val(.TextMatrix(i, .Cols - 1).ToString)
                 Next
                 For i = 1 To .Cols - 1
                     .ColFormat(i) = "#,##0"

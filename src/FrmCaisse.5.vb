@@ -302,7 +302,7 @@ Partial Public Class FrmCaisse
             ' use them.
             TxtCaisse2.Text = ""
             TxtCaisse3.Text = ""
-            SSQL = "SELECT        agent, med, sum(vers), dates FROM  Soins AS agent
+            SSQL = "SELECT        agent, med, sum(vers), dates FROM  Soins AS agent WHERE del = 0
                     GROUP BY agent, med,  dates
                     HAVING  (dates = CONVERT(DATETIME, '" & FD.ToString(FDT) & "', 102))
                     order by agent"

@@ -268,6 +268,7 @@ Partial Public Class FrmFC
             InfosC1.Text = .Rows - 1
             InfosC2.Text = NbR
             InfosC3.Text = NbC
+            InfosC4.Text = Format(NbRe, "#,##")
 
             .Row = 0
         End With

@@ -89,7 +89,7 @@ Partial Public Class FrmPharm
 
         ' Alert runs before LoadLists, so the stock warning appears before the lists are filled.
         Alert()
-        If StockA <> "" Or StockR <> " " Then
+        If StockA <> "" Or StockR <> "" Then
             MsgBox("Alerte stock limite ou repture ." & vbCrLf & StockA & vbCrLf & StockR, vbCritical, "Alerte du stock")
         End If
 

@@ -807,7 +807,7 @@ Public Class FrmRDV
         ' mapping of LoadRDV.
         FrmAddRDV.NH = toprow(FlexRDV.MouseRow, FlexRDV.MouseCol) - 1
         FrmAddRDV.ND = FlexRDV.Col - 1
-        FrmAddRDV.TxtH.Text = FlexRDV.TextMatrix(FlexRDV.Row, 0) & FlexRDV.TextMatrix(FlexRDV.Row, 1)
+        FrmAddRDV.TxtH.Text = GetHeure(FrmAddRDV.NH)
 
         FrmAddRDV.ShowDialog()
     End Sub
@@ -1034,7 +1034,14 @@ Public Class FrmRDV
                 Using updCmd As New SqlClient.SqlCommand(sqlUpdateQuery, sqlConn)
                     updCmd.ExecuteNonQuery()
                 End Using
+                ' L'heure suit le nouveau créneau, comme au déplacement par glisser
+                Using hCmd As New SqlClient.SqlCommand("UPDATE Planning SET hrdv=@H WHERE num=@N", sqlConn)
+                    hCmd.Parameters.AddWithValue("@H", GetHeure(destRow - 1))
+                    hCmd.Parameters.AddWithValue("@N", NumRDVDrag)
+                    hCmd.ExecuteNonQuery()
+                End Using
             End Using
+            WebRDVSend(NumRDVDrag, GetUserType(TxtRdvMed.Text))
             LoadRDV()
             NumRDVDrag = 0
 

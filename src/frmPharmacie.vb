@@ -232,7 +232,7 @@ Partial Public Class FrmPharm
         ' Cette fonction donne la Qte disponible au cours du jour
         NewQte = 0
         SSQL = "SELECT SUM(Achatph.qte)  from AchatPH where art='" & Replace(art, "'", "''") & "'"
-        Conn(DataSRC, SSQL)
+        ConnDT(DataSRC, SSQL)
 
         Dim Reader As SqlDataReader = CMD.ExecuteReader()
         Reader.Read()
@@ -246,7 +246,7 @@ Partial Public Class FrmPharm
         con.Close()
 
         SSQL = "SELECT SUM(Distph.qte)  from DistPH where art='" & Replace(art, "'", "''") & "'"
-        Conn(DataSRC, SSQL)
+        ConnDT(DataSRC, SSQL)
 
         Reader = CMD.ExecuteReader()
         Reader.Read()
