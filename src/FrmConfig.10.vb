@@ -115,16 +115,13 @@ Partial Public Class FrmConfig
             TxtCFG32.Text = "Erreur Avis"
         End Try
 
-        ' === QR Web Site ===
-        If Not String.IsNullOrEmpty(urlAvis) Then
-
-            Try
-                Await WebSend.AfficherQRCode(clinicId, QRAVIS)
-
-            Catch ex As Exception
-
-            End Try
-        End If
+        ' === QR Lien dossier patient ===
+        Try
+            TxtCFG31.Text = Await WebSend.GenererLienDossier(clinicId)
+            If TxtCFG31.Text <> "" Then GenerateQR(TxtCFG31.Text, QRNP)
+        Catch ex As Exception
+            TxtCFG31.Text = "Erreur Dossier"
+        End Try
     End Function
 
 

@@ -259,6 +259,11 @@ Partial Public Class FrmConfig
             Dim dtAdp5 As New SqlDataAdapter(CMD)
             Dim Dt5 As New DataTable
             dtAdp5.Fill(Dt5)
+            ' Base neuve : Conv reçoit sa ligne, puis la grille est rechargée par CorrectConv
+            If Dt5.Rows.Count = 0 Then
+                CorrectConv()
+                Exit Sub
+            End If
             .DataSource = Dt5
             For r As Integer = 0 To .Cols - 1
                 .TextMatrix(0, r) = "Client " & r

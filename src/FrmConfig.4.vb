@@ -147,9 +147,8 @@ Partial Public Class FrmConfig
             ' Row 0 is the fixed header, so only data rows fill the supplier fields.
             If .Row >= 1 Then
                 TxtLaboNom.Text = .get_TextMatrix(.Row, 1)
-                ' Column 2 holds the combo index as a number. CInt throws if that cell is empty or
-                ' not numeric.
-                TxtLaboType.SelectedIndex = CInt(.get_TextMatrix(.Row, 2))
+                ' Column 2 holds the combo index as a number; the pharmacy's text categories read as 0.
+                TxtLaboType.SelectedIndex = ValInt(.get_TextMatrix(.Row, 2))
                 TxtLaboAdr.Text = .get_TextMatrix(.Row, 3)
                 TxtLaboTel.Text = .get_TextMatrix(.Row, 4)
                 TxtLaboMail.Text = .get_TextMatrix(.Row, 5)

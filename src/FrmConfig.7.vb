@@ -469,6 +469,8 @@ Partial Public Class FrmConfig
             TxtCfg6.Text = PublicVar.RD(6).ToString
             TxtCfg7.Text = PublicVar.RD(7).ToString
             TxtCfg8.Text = PublicVar.RD(8).ToString
+            TxtCfg9.Text = PublicVar.RD(9).ToString
+            TxtCFG22.Text = PublicVar.RD(22).ToString
             TxtCfg23.Text = PublicVar.RD(23).ToString
             TxtCfg24.Text = PublicVar.RD(24).ToString
             TxtCfg25.Text = PublicVar.RD(25).ToString

@@ -61,7 +61,7 @@ Partial Public Class FrmDicomServer
             .BackColor = Color.FromArgb(220, 53, 69), ' Rouge pour Arrêté
             .TextAlign = ContentAlignment.MiddleCenter,
             .Size = New Size(120, 32),
-            .Location = New Point(ClientSize.Width - 145, 18),
+            .Location = New Point(pnlHeader.Width - 145, 18),
             .Anchor = AnchorStyles.Top Or AnchorStyles.Right
         }
 
@@ -161,7 +161,7 @@ Partial Public Class FrmDicomServer
 
         btnEffacerLogs = New Button With {
             .Text = "Effacer les logs",
-            .Location = New Point(ClientSize.Width - 130, 4),
+            .Location = New Point(pnlFooter.Width - 130, 4),
             .Size = New Size(110, 26),
             .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
         }
@@ -226,6 +226,8 @@ Partial Public Class FrmDicomServer
         Else
             DicomServerManager.Arreter()
             notifyIcon.Visible = False
+            RemoveHandler RendaVanDicomService.OnLogMessage, AddressOf TraiterLogDicom
+            RemoveHandler RendaVanDicomService.OnRadioRecue, AddressOf TraiterRadioRecue
             MyBase.OnFormClosing(e)
         End If
     End Sub

@@ -64,10 +64,9 @@ Public Module WebSend
         Return Task.FromResult(Lien("avis", clinicId))
     End Function
 
-    ' QR du lien d'avis de la clinique
-    Public Async Function AfficherQRCode(id As Integer, target As PictureBox) As Task
-        Dim url = Await GenererLienAvis(id)
-        If url <> "" Then GenerateQR(url, target)
+    ' Lien de création du dossier patient sur le site
+    Public Function GenererLienDossier(clinicId As Integer) As Task(Of String)
+        Return Task.FromResult(Lien("dossier", clinicId))
     End Function
 
     Public Sub GenerateQR(text As String, target As PictureBox)
