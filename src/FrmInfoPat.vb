@@ -18,7 +18,8 @@ Public Class FrmInfoPat
                     If Not R.Read() Then Exit Sub
                     TxtPat.Text = R("patient").ToString
                     TxtDDN.Text = If(IsDBNull(R("ddn")), "", CDate(R("ddn")).ToString("dd/MM/yyyy"))
-                    TxtSexe.Text = If(R("sexe").ToString = "1", "M", R("sexe").ToString)
+                    ' La base range 1 (homme) et 0 (femme) ; d'anciennes fiches ont "M"/"F"
+                    TxtSexe.Text = If(R("sexe").ToString = "1", "M", If(R("sexe").ToString = "0", "F", R("sexe").ToString))
                     TxtAdr.Text = R("adr").ToString
                     TxtTel.Text = R("tel").ToString
                     If Not IsDBNull(R("dateeng")) Then TxtDEng.Value = CDate(R("dateeng"))
@@ -69,7 +70,7 @@ Public Class FrmInfoPat
                 Cmd.Parameters.AddWithValue("@dateeng", TxtDEng.Value.Date)
                 Cmd.Parameters.AddWithValue("@patient", Trim(TxtPat.Text))
                 Cmd.Parameters.AddWithValue("@ddn", If(HasDDN, CObj(DDN), DBNull.Value))
-                Cmd.Parameters.AddWithValue("@sexe", TxtSexe.Text)
+                Cmd.Parameters.AddWithValue("@sexe", If(TxtSexe.Text = "", CObj(DBNull.Value), If(TxtSexe.Text = "M", 1, 0)))
                 Cmd.Parameters.AddWithValue("@adr", TxtAdr.Text)
                 Cmd.Parameters.AddWithValue("@tel", TxtTel.Text)
                 Cmd.Parameters.AddWithValue("@code", CInt(Val(TxtNum.Text)))

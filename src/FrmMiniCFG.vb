@@ -8,6 +8,10 @@ Public Class FrmMiniCFG
 
     Private Sub FrmMiniCFG_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = FrmMain.Icon
+        ' La fenêtre n'est que cachée entre deux ouvertures : les listes sont refaites
+        For Each Cbo In {CboA4, CboA5, CboTK}
+            Cbo.Items.Clear()
+        Next
         CboTK.Items.Add("")
         For Each P As String In PrinterSettings.InstalledPrinters
             CboA4.Items.Add(P)

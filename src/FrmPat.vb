@@ -81,9 +81,12 @@ Public Class FrmPat
     End Sub
 
     Private Sub CmdBilan_Click(sender As Object, e As EventArgs) Handles CmdBilan.Click
-        FrmBilan.TxtPat.Text = LblPat.Text
-        FrmBilan.TxtDt.Text = Date.Today.ToString("dd/MM/yyyy")
-        FrmBilan.ShowDialog()
+        ' Chaque demande part d'une fiche vierge
+        Using F As New FrmBilan
+            F.TxtPat.Text = LblPat.Text
+            F.TxtDt.Text = Date.Today.ToString("dd/MM/yyyy")
+            F.ShowDialog()
+        End Using
     End Sub
 
     Private Sub CmdFact_Click(sender As Object, e As EventArgs) Handles CmdFact.Click

@@ -182,11 +182,11 @@ Friend Module SqlText
             ElseIf k.K = TK.Word Then
                 txt = k.T : kind = "B"c : i += 1
             ElseIf k.K = TK.Str Then
-                txt = Q(NormDateLit(k.T)) : i += 1
+                txt = Q(NormDateLit(k.T)) & Ci(t, i, a) : i += 1
             ElseIf k.K = TK.Num Then
                 txt = k.T : i += 1
             ElseIf k.K = TK.Var Then
-                txt = EmitVar(k.T, c) : i += 1
+                txt = EmitVar(k.T, c) & Ci(t, i, a) : i += 1
             ElseIf k.K = TK.Op AndAlso (k.T = "+" OrElse k.T = "-") Then
                 kind = If(lastOperand, If(k.T = "+", "P"c, "M"c), "O"c) : txt = k.T : i += 1
             ElseIf k.K = TK.Op AndAlso (k.T = "*" OrElse k.T = "/" OrElse k.T = "%") Then
@@ -234,6 +234,12 @@ Friend Module SqlText
 
     Private Function Ident(k As Tok) As String
         Return If(k.K = TK.QId, QI(k.T), k.T)
+    End Function
+
+    ' Texte ou variable comparé : sans casse ni espaces de fin, comme la collation par défaut de SQL Server
+    ' (une colonne texte a déjà TCI, une expression comme REPLACE(...) non)
+    Private Function Ci(t As List(Of Tok), i As Integer, a As Integer) As String
+        Return If(i > a AndAlso t(i - 1).K = TK.Op AndAlso {"=", "<>", "!=", "<", ">", "<=", ">="}.Contains(t(i - 1).T), " COLLATE TCI", "")
     End Function
 
     Private Function EmitVar(name As String, c As Ctx) As String
