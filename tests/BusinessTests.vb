@@ -109,6 +109,81 @@ Public Class BusinessTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DocumentJointALAchatSurLePartage()
+        Dim Doc = Path.Combine(Path.GetTempPath(), "facture-" & U & ".pdf")
+        File.WriteAllText(Doc, "%PDF-1.4")
+        Dim F As New FrmPharm
+        Try
+            Dialogues(Sub() F.Show())
+            F.CmdOpenAchat.PerformClick()
+            F.AchatCmdNew.PerformClick()
+            Dialogues(Sub() Cliquer(F, "pic2_DoubleClick"), Sub(B) Choisir(B, Doc))
+            Assert.Equal("%PDF-1.4", File.ReadAllText("\\" & PublicVar.ServerName & "\fennedex\stock\docs\" & F.NumAchat.Text & "-pic2.pdf"))
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PhotoDeLArticleAjouteeEtReaffichee()
+        Dim Art = "Miroir " & U
+        Dim A = CInt(Scalar("INSERT INTO ArticlePH (ref, art, famille, stock, pu) VALUES ('MR1', @p0, 'Instruments', 5, 900); SELECT CAST(SCOPE_IDENTITY() AS INT)", Art))
+        Dim F As New FrmPharm
+        Try
+            Dialogues(Sub() F.Show())
+            F.CmdOpenArt.PerformClick()
+            F.TxtSearchArt.Text = Art
+            Dim Choisir_ = Sub()
+                               F.FlexArt.Row = Ligne(F.FlexArt, 0, CStr(A))
+                               Cliquer(F, "FlexArt_Click")
+                           End Sub
+            Choisir_()
+            Dialogues(Sub() Cliquer(F, "PicArt_DoubleClick"), Sub(B) Choisir(B, ImageUnie(Color.Green)))
+            Assert.True(File.Exists("\\" & PublicVar.ServerName & "\fennedex\Arts\" & A & ".png"))
+            ' L'article choisi de nouveau montre sa photo
+            Choisir_()
+            Assert.Equal(Color.Green.ToArgb(), New Bitmap(F.PicArt.Image).GetPixel(5, 5).ToArgb())
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CommandeDuPraticienParmiLesArticlesDeLaPharmacie()
+        Dim Art = "Gants nitrile " & U
+        Exec("INSERT INTO ArticlePH (ref, art, famille, stock, pu) VALUES ('GN1', @p0, 'Consommable', 100, 20)", Art)
+        Dim F As New FrmCmd
+        Try
+            F.Show()
+            Assert.Contains(Art, CStr(GetType(FrmCmd).GetField("Lst", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)).Split("|"c))
+            F.FlexCmd.TextMatrix(1, 1) = Art
+            Cliquer(F, "FlexCmd_AfterEdit", New C1.Win.C1FlexGrid.RowColEventArgs(1, 1))
+            Assert.Contains(Dialogues(Sub() F.CmdSend.PerformClick()), Function(T) T.Contains("Votre demande a été envoyé."))
+            Dim Json = File.ReadAllText("\\" & PublicVar.ServerName & "\fennedex\cmd\" & PublicVar.UserName & ".json")
+            Assert.Contains("""art"":""" & Art & """," & vbCrLf & """qte"":""1""", Json)
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ContactsEtListeDesPatientsExportesSurLeBureau()
+        Dim Code = PatientAvecSoin("BUREAU " & U, "Contrôle", 0, 0)
+        Dim Bureau = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
+        Dim F As New FrmFC
+        Try
+            F.Show()
+            F.CmdPat.PerformClick()
+            Assert.Contains(Dialogues(Sub() F.CmdExportTel.PerformClick()), Function(T) T.Contains("Export terminé"))
+            Assert.Contains("FN:BUREAU " & U & Environment.NewLine & "TEL;TYPE=CELL:0550 12 34 56", File.ReadAllText(Path.Combine(Bureau, "Contacts_Patients.vcf")))
+            Assert.Contains(Dialogues(Sub() F.CmdExportPat.PerformClick()), Function(T) T.Contains("Export HTML effectué"))
+            Assert.Contains("<td>BUREAU " & U & "</td>", File.ReadAllText(Path.Combine(Bureau, "Patients.html")))
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
     ' Saisie d'une cellule comme l'éditeur de la grille : valeur, cellule courante, AfterEdit
     Private Shared Sub Saisir(F As FrmPharm, G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, Gestionnaire As String, R As Integer, C As Integer, V As String)
         G.Row = R : G.Col = C

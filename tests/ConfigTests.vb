@@ -35,13 +35,24 @@ Public Class ConfigTests
 
     ' Clic sur un bouton, son onglet affiché comme le ferait l'utilisateur
     Private Sub Cliquer(Nom As String)
+        CType(Afficher(Nom), Button).PerformClick()
+    End Sub
+
+    ' Contrôle de la fiche dans son onglet affiché
+    Private Function Afficher(Nom As String) As Control
         Dim C As Control = M(Nom)
         Dim P = C.Parent
         While P IsNot Nothing
             If TypeOf P Is TabPage Then CType(P.Parent, TabControl).SelectedTab = P
             P = P.Parent
         End While
-        CType(C, Button).PerformClick()
+        Return C
+    End Function
+
+    ' Clic de la souris sur la ligne R d'une grille
+    Private Sub ClicLigne(G As C1FlexGridClassic, R As Integer)
+        G.Row = R
+        Souris(G, R, 1, MouseButtons.Left, "Click")
     End Sub
 
     ' Liens générés par "Générer" pour le code clinique du test
@@ -53,37 +64,9 @@ Public Class ConfigTests
         End Using
         CType(M("TxtCfg23"), TextBox).Text = Clinique
         Cliquer("CmdCreateLinks")
-        Pomper(Function() M("QRAVIS").Image IsNot Nothing AndAlso CStr(M("TxtCFG32").Text).EndsWith("/" & Clinique))
+        Pomper(Function() M("QRNP").Image IsNot Nothing AndAlso CStr(M("TxtCFG31").Text).EndsWith("/" & Clinique))
     End Sub
 
-    ' Boîte de choix de fichier de Mono : nom du fichier saisi puis "Open"
-    Private Shared Sub Choisir(B As Form, Fichier As String)
-        Dim Liste As New List(Of Control)
-        Dim Pile As New Stack(Of Control)({B})
-        While Pile.Count > 0
-            Dim C = Pile.Pop()
-            Liste.Add(C)
-            For Each E As Control In C.Controls : Pile.Push(E) : Next
-        End While
-        Dim Nom = Liste.OfType(Of ComboBox).First(Function(X) X.GetType() Is GetType(ComboBox) AndAlso X.DropDownStyle = ComboBoxStyle.DropDown)
-        Nom.Text = Fichier
-        Liste.OfType(Of Button).First(Function(X) X.Text.Replace("&", "") = "Open").PerformClick()
-    End Sub
-
-    Private Shared Function ImageUnie(Couleur As Color) As String
-        Dim Fichier = Path.Combine(Path.GetTempPath(), "logo_" & Couleur.Name & ".png")
-        Using B As New Bitmap(40, 30), G = Graphics.FromImage(B)
-            G.Clear(Couleur)
-            B.Save(Fichier, Imaging.ImageFormat.Png)
-        End Using
-        Return Fichier
-    End Function
-
-    Private Shared Function Pixel(Fichier As String) As Integer
-        Using B As New Bitmap(Fichier)
-            Return B.GetPixel(5, 5).ToArgb()
-        End Using
-    End Function
 #End Region
 
     <Fact>
@@ -94,6 +77,10 @@ Public Class ConfigTests
         Assert.Equal(Site & "/rdv/" & Clinique, CStr(M("TxtCFG30").Text))
         Assert.Equal(Site & "/avis/" & Clinique, CStr(M("TxtCFG32").Text))
         Assert.Equal(Site & "/rdv/" & Clinique, New ZXing.BarcodeReader().Decode(CType(M("QRRdv").Image, Bitmap)).Text)
+        ' Création du dossier patient : lien, QR et copie
+        Assert.Equal(Site & "/dossier/" & Clinique, New ZXing.BarcodeReader().Decode(CType(M("QRNP").Image, Bitmap)).Text)
+        Cliquer("CmdCopy2")
+        Assert.Equal(Site & "/dossier/" & Clinique, Clipboard.GetText())
     End Sub
 
     <Fact>
@@ -108,8 +95,12 @@ Public Class ConfigTests
         Assert.Contains("Cabinet Dentaire El Nour", Texte)
         Assert.Contains("Prise de rendez-vous en ligne", Texte)
         Assert.Contains(CStr(M("TxtCFG30").Text), Texte)
-        ' Le lien "Création dossier patient" n'est pas généré : rien à imprimer
-        Assert.Contains(Dialogues(Sub() Cliquer("QRPrint2")), Function(T) T.Contains("Aucun QR Code à imprimer"))
+        Threading.Thread.Sleep(1500)
+        Depuis = Now
+        Dialogues(Sub() Cliquer("QRPrint2"))
+        Texte = PdfImprime(Depuis)
+        Assert.Contains("Création dossier patient", Texte)
+        Assert.Contains(CStr(M("TxtCFG31").Text), Texte)
     End Sub
 
     <Fact>
@@ -198,6 +189,83 @@ Public Class ConfigTests
         Evenement.DynamicInvoke(G, New C1.Win.C1FlexGrid.RowColEventArgs(R, 8))
         Assert.Equal(4500D, CDec(Scalar("SELECT tarif2 FROM ListSoin WHERE soin='Couronne zircone'")))
         Assert.Equal(3000D, CDec(Scalar("SELECT tarif0 FROM ListSoin WHERE soin='Couronne zircone'")))
+    End Sub
+
+    <Fact>
+    Public Sub ConventionNommeeSurUneBaseNeuve()
+        Exec("DELETE FROM Conv")
+        F.Show()
+        Dim G As C1FlexGridClassic = M("FlexConv")
+        Assert.Equal(2, G.Rows)
+        G.set_TextMatrix(1, 0, "CNAS")
+        Dim Evenement = CType(GetType(C1.Win.C1FlexGrid.C1FlexGrid).GetField("AfterEditEvent", Drapeaux).GetValue(G), [Delegate])
+        Evenement.DynamicInvoke(G, New C1.Win.C1FlexGrid.RowColEventArgs(1, 0))
+        Assert.Equal("CNAS", CStr(Scalar("SELECT ST1 FROM Conv")))
+        Assert.Equal("CNAS", CType(M("FlexSoins"), C1FlexGridClassic).get_TextMatrix(0, 7))
+    End Sub
+
+    <Fact>
+    Public Sub SoinAjouteDansLaListePuisModifie()
+        Exec("DELETE FROM ListSoin WHERE soin LIKE 'Soin neuf%'")
+        F.Show()
+        Dim G As C1FlexGridClassic = Afficher("FlexSoins")
+        Cliquer("CmdSoindAdd")
+        CType(M("TxtS0"), TextBox).Text = "Soin neuf"
+        CType(M("TxtS3"), TextBox).Text = "1500"
+        Cliquer("CmdSoinSave")
+        ClicLigne(G, Enumerable.Range(1, G.Rows - 1).First(Function(I) G.get_TextMatrix(I, 1) = "Soin neuf"))
+        Assert.Equal("Soin neuf", CType(M("TxtS0"), TextBox).Text)
+        CType(M("TxtS0"), TextBox).Text = "Soin neuf modifié"
+        Cliquer("CmdSoinSave")
+        Assert.Equal(1500D, CDec(Scalar("SELECT tarif0 FROM ListSoin WHERE soin = 'Soin neuf modifié'")))
+    End Sub
+
+    <Fact>
+    Public Sub FournisseurDeLaPharmacieRemplitLesChampsDuLabo()
+        Exec("DELETE FROM Fournis WHERE nom = 'PHARMA SUD'")
+        Exec("INSERT INTO Fournis (nom, cat, adr, tel) VALUES ('PHARMA SUD', 'Consommables', 'Oran', '041 22 33 44')")
+        F.Show()
+        Dim G As C1FlexGridClassic = Afficher("FlexSTS")
+        ClicLigne(G, Enumerable.Range(1, G.Rows - 1).First(Function(I) G.get_TextMatrix(I, 1) = "PHARMA SUD"))
+        Assert.Equal("PHARMA SUD|Oran", CType(M("TxtLaboNom"), Control).Text & "|" & CType(M("TxtLaboAdr"), Control).Text)
+    End Sub
+
+    <Fact>
+    Public Sub CheminDeSauvegardeGardeApresEnregistrementEtReouverture()
+        F.Show()
+        CType(M("TxtCFG22"), TextBox).Text = "/srv/sauvegardes"
+        Cliquer("CmdSaceCFG")
+        Assert.Equal("/srv/sauvegardes", CStr(Scalar("SELECT cfg22 FROM Config")))
+        ' La fin de l'enregistrement (rechargement de PublicVar) passe par la boucle de messages
+        Pomper(Function() False, 2)
+        Using G As New FrmConfig()
+            G.Show()
+            Assert.Equal("/srv/sauvegardes", G.TxtCFG22.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnnuaireDesPatientsExporteSurLeDisqueC()
+        Exec("INSERT INTO Patient (patient, tel) VALUES ('ANNUAIRE Nadir', '0770 10 20 30')")
+        File.Delete("c:\Contact.xml")
+        F.Show()
+        Cliquer("CmdSendRep")
+        Assert.Contains("<Name>ANNUAIRE Nadir</Name>" & vbCrLf & "<Telephone>0770 10 20 30</Telephone>", File.ReadAllText("c:\Contact.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub DossiersDesPatientsImportesRenommesAuNouveauCode()
+        Dim Ancien = CStr(800000 + Date.Now.Ticks \ 10000000 Mod 100000)
+        Dim Code = CInt(Scalar("INSERT INTO Patient (patient, codeold) VALUES ('IMPORTE Lamine', @p0); SELECT SCOPE_IDENTITY()", Ancien))
+        Dim Documents = "\\" & PublicVar.ServerName & "\Fennedex\Documents\"
+        For Each D In {CStr(Code), Code & "N"}
+            If Directory.Exists(Documents & D) Then Directory.Delete(Documents & D, True)
+        Next
+        Directory.CreateDirectory(Documents & Ancien)
+        F.Show()
+        Dialogues(Sub() Cliquer("CmdFolders"))
+        Assert.True(Directory.Exists(Documents & Code))
+        Assert.False(Directory.Exists(Documents & Ancien))
     End Sub
 
     <Fact>

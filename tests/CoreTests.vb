@@ -92,15 +92,38 @@ Public Class CoreTests
                       Dim I = DirectCast(B, FrmInfoPat)
                       I.TxtTel.Text = "0661 44 55 66"
                       I.TxtAdr.Text = "Cité 5 Juillet, Oran"
+                      I.TxtSexe.Text = "M"
                       I.CmdSave.PerformClick()
                   End Sub)
-        Dim R = Table("SELECT patient, tel, adr, ddn FROM Patient WHERE code = @p0", Code).Rows(0)
-        Assert.Equal(Nom & "|0661 44 55 66|Cité 5 Juillet, Oran", String.Join("|", R(0), R(1), R(2)))
+        Dim R = Table("SELECT patient, tel, adr, ddn, sexe FROM Patient WHERE code = @p0", Code).Rows(0)
+        Assert.Equal(Nom & "|0661 44 55 66|Cité 5 Juillet, Oran|1", String.Join("|", R(0), R(1), R(2), R(4)))
         Assert.Equal(New Date(1985, 4, 20), CDate(R(3)))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Patient WHERE patient = @p0", Nom)))
         Assert.Contains("0661 44 55 66", P.LblInfos.Text)
         P.Hide()
         M.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub GaleriesDuDossierPatientAfficheesPuisSupprimees()
+        Init()
+        Dim Code = Patient("GALERIE Nora " & Id)
+        Dim Dossier = "\\" & PublicVar.ServerName & "\fennedex\Documents\" & Code & "\Prt\"
+        For Each G In {"P", "R"}
+            Directory.CreateDirectory(Dossier & G)
+            File.Copy(ImageUnie(Color.Teal), Dossier & G & "\" & G & "1.png")
+        Next
+        Dim P = Ecrans.FrmPat
+        P.NPAT = Code
+        P.LoadDosPat()
+        Dim Vignettes = Function() P.PrtPanelImg1.Controls.OfType(Of PictureBox).Count() & "|" & P.PrtPanelImg2.Controls.OfType(Of PictureBox).Count()
+        Assert.Equal("1|1", Vignettes())
+        ' "Supprimer" du menu de la vignette, confirmé
+        Dim Supprimer As New ToolStripMenuItem("Supprimer") With {.Tag = P.PrtPanelImg1.Controls.OfType(Of PictureBox).First().Tag}
+        Dialogues(Sub() GetType(Print).GetMethod("DeleteImageP_Click", Drapeaux).Invoke(Nothing, {Supprimer, EventArgs.Empty}), Sub(B) B.DialogResult = DialogResult.Yes)
+        Assert.False(File.Exists(Dossier & "P\P1.png"))
+        Pomper(Function() Vignettes() = "0|1", 5)
+        Assert.Equal("0|1", Vignettes())
     End Sub
 
     <Fact>
@@ -124,6 +147,11 @@ Public Class CoreTests
             Assert.Equal(Nom & vbCrLf & "Contrôle", G.TextMatrix(21, Col))
             Assert.Equal(Nom & vbCrLf & "Contrôle", G.TextMatrix(22, Col))
             Assert.Equal("", G.TextMatrix(23, Col))
+            ' Double-clic sur une case libre de 09:00 : le nouveau rendez-vous reçoit l'heure du créneau
+            Dim Heure = ""
+            G.TopRow = 17
+            Dialogues(Sub() DoubleClic(G, 19, 4), Sub(B) If TypeOf B Is FrmAddRDV Then Heure = DirectCast(B, FrmAddRDV).TxtH.Text)
+            Assert.Equal("09:00", Heure)
             ' Clic sur le même jour de la semaine suivante dans le calendrier
             Dim Cal = Membre(F, "Cld1"), Jour = Date.Today.AddDays(7)
             Cal.DisplayMonth = Jour
@@ -180,7 +208,7 @@ Public Class CoreTests
     End Sub
 
     ' Journée propre à ces tests (la caisse ne remonte pas avant 2020) : trois encaissements (espèces,
-    ' CIB, chèque) et un soin non encaissé
+    ' CIB, chèque), un soin non encaissé et un soin supprimé
     Private Shared ReadOnly JourCaisse As New Date(2020, 3, 17)
 
     Private Shared Function Caisse() As FrmCaisse
@@ -191,6 +219,8 @@ Public Class CoreTests
         Soin(Code, JourCaisse, "Couronne", 9000, 2500, "Accueil Nord", "Dr Yb", 1)
         Soin(Code, JourCaisse, "Implant", 60000, 4000, "Accueil Sud", "Dr Xa", 2)
         Soin(Code, JourCaisse, "Radio", 800, 0, Nothing, "Dr Xa")
+        Soin(Code, JourCaisse, "Annulé", 500, 500, "Accueil Nord", "Dr Xa")
+        Exec("UPDATE Soins SET del = 1 WHERE codep = @p0 AND trt = 'Annulé'", Code)
         Dim F = Ecrans.FrmCaisse
         F.Show()
         CType(Membre(F, "TxtCaisse1"), DevComponents.Editors.DateTimeAdv.DateTimeInput).Value = JourCaisse
@@ -217,6 +247,7 @@ Public Class CoreTests
             F.MenuV3.PerformClick()
             Assert.Equal({"Médecin", "Accueil Nord", "Accueil Sud", "Total"}, Enumerable.Range(0, G.Cols).Select(Function(C) G.TextMatrix(0, C)))
             Assert.Equal({"Dr Xa|1500|4000|5500", "Dr Yb|2500||2500"}, Lignes(G, 0, 1, 2, 3).Select(Function(L) String.Join("|", L.Split("|"c).Select(Function(V) V.Split(","c, "."c)(0)))))
+            Assert.Equal(Format(8000, "#,##"), F.TxtCaisse4.Text)
         Finally
             F.MenuV1.Checked = True : F.MenuV2.Checked = False : F.MenuV3.Checked = False
             F.Hide()

@@ -69,6 +69,29 @@ Public Class DicomTests
     End Function
 
     <Fact>
+    Public Sub EtatEtEffacementDuJournalDansLaFenetre()
+        Dim F = Serveur()
+        Dim Effacer = Tous(F).OfType(Of Button)().First(Function(b) b.Text = "Effacer les logs")
+        Dim Etat = Tous(F).OfType(Of Label)().First(Function(l) l.Text = "● EN LIGNE")
+        For Each C In {Effacer, Etat}
+            Assert.True(C.Left >= 0 AndAlso C.Right <= C.Parent.ClientSize.Width, C.Text & " hors de son panneau")
+        Next
+        Effacer.PerformClick()
+        Assert.Equal(0, Tous(F).OfType(Of DataGridView)().First().Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ConsoleFermeePuisRouverteJournaliseLEcho()
+        Dim F = Serveur()
+        Tous(F).OfType(Of CheckBox)().First().Checked = False
+        F.Close()
+        F = Serveur()
+        Dim Sortie = ""
+        Assert.Equal(0, Outil("echoscu", $"-aet SCANNER2 -aec {AET} localhost {Port}", Sortie))
+        Assert.NotEqual("", Journal(F, "C-ECHO", "SCANNER2"))
+    End Sub
+
+    <Fact>
     Public Sub EchoReussiEtCompte()
         Dim F = Serveur()
         Dim Avant = Compteur(F, "Pings DICOM")

@@ -144,16 +144,45 @@ Public Module Harness
         Return S
     End Function
 
+    ' Boîte de choix de fichier de Mono : nom du fichier saisi puis "Open"
+    Public Sub Choisir(B As Form, Fichier As String)
+        Dim Liste As New List(Of Control)
+        Dim Pile As New Stack(Of Control)({B})
+        While Pile.Count > 0
+            Dim C = Pile.Pop()
+            Liste.Add(C)
+            For Each E As Control In C.Controls : Pile.Push(E) : Next
+        End While
+        Dim Nom = Liste.OfType(Of ComboBox).First(Function(X) X.GetType() Is GetType(ComboBox) AndAlso X.DropDownStyle = ComboBoxStyle.DropDown)
+        Nom.Text = Fichier
+        Liste.OfType(Of Button).First(Function(X) X.Text.Replace("&", "") = "Open").PerformClick()
+    End Sub
+
+    Public Function ImageUnie(Couleur As Color) As String
+        Dim Fichier = Path.Combine(Path.GetTempPath(), "image_" & Couleur.Name & ".png")
+        Using B As New Bitmap(40, 30), G = Graphics.FromImage(B)
+            G.Clear(Couleur)
+            B.Save(Fichier, Imaging.ImageFormat.Png)
+        End Using
+        Return Fichier
+    End Function
+
+    Public Function Pixel(Fichier As String) As Integer
+        Using B As New Bitmap(Fichier)
+            Return B.GetPixel(5, 5).ToArgb()
+        End Using
+    End Function
+
     ''' <summary>Texte du plus récent PDF écrit par la file CUPS "PDF" après Depuis (attend jusqu'à 60 s) ;
-    ''' d'une page imprimée en image, texte lu par OCR.</summary>
-    Public Function PdfImprime(Depuis As Date, Optional Image As Boolean = False) As String
+    ''' d'une page imprimée en image, texte lu par OCR ; ou sortie de Commande sur ce PDF ({0}).</summary>
+    Public Function PdfImprime(Depuis As Date, Optional Image As Boolean = False, Optional Commande As String = Nothing) As String
         Dim Dossier = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         For I As Integer = 1 To 120
             If Directory.Exists(Dossier) Then
                 Dim F = New DirectoryInfo(Dossier).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Depuis.AddSeconds(-1)).OrderByDescending(Function(x) x.LastWriteTime).FirstOrDefault()
                 If F IsNot Nothing AndAlso F.Length > 0 Then
                     Thread.Sleep(500)
-                    Dim Lire = If(Image, "pdftoppm -r 150 -png -singlefile ""{0}"" /tmp/page && tesseract /tmp/page.png stdout", "pdftotext -layout ""{0}"" -")
+                    Dim Lire = If(Commande, If(Image, "pdftoppm -r 150 -png -singlefile ""{0}"" /tmp/page && tesseract /tmp/page.png stdout", "pdftotext -layout ""{0}"" -"))
                     Dim P = Process.Start(New ProcessStartInfo("sh", "-c '" & String.Format(Lire, F.FullName) & "'") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Dim Texte = P.StandardOutput.ReadToEnd()
                     P.WaitForExit()

@@ -133,11 +133,18 @@ Public Class PrintTests
         F.TxtFact0.Text = CStr(Code) : F.TxtFact1.Text = "BRAHIMI Selma"
         F.FlexFact0.Set_TextMatrix(1, 1, "Couronne zircone 21")
         F.FlexFact0.Set_TextMatrix(1, 2, "1250")
+        ' Logo du cabinet à côté de l'exécutable
+        Dim Logo = Path.Combine(Application.StartupPath, "logo.png")
+        File.Copy(ImageUnie(Color.Navy), Logo, True)
+        Dim Depuis = Now
         Dim Texte = Imprime(Sub() Cliquer(F, "CmdFactPrint1_Click"))
+        Dim Images = PdfImprime(Depuis, Commande:="pdfimages -list ""{0}""")
+        File.Delete(Logo)
         F.Dispose()
         Assert.Contains("BRAHIMI Selma", Texte)
         Assert.Contains("Couronne zircone 21", Texte)
         Assert.Contains("mille deux cent cinquante", Texte)
+        Assert.Contains(" image ", Images)
     End Sub
 
     <Fact>
@@ -158,6 +165,41 @@ Public Class PrintTests
         Assert.Contains("ZITOUNI Amel", Texte)
         Assert.Contains(Date.Today.ToString("dd/MM/yyyy"), Texte)
     End Sub
+
+    <Fact>
+    Public Sub DemandeDeBilanViergePourChaquePatient()
+        Init()
+        Dim P = Ecrans.FrmPat
+        P.Show()
+        P.LblPat.Text = "PREMIER Patient"
+        Dim Lire = Function(B As Form) Tous(B).OfType(Of CheckBox)().Count(Function(C) C.Checked) & "|" & DirectCast(B, FrmBilan).TextBox1.Text & "|" & DirectCast(B, FrmBilan).TxtPat.Text
+        Dim Vu = ""
+        Dialogues(Sub() P.CmdBilan.PerformClick(), Sub(B)
+                                                        If TypeOf B IsNot FrmBilan Then Return
+                                                        Cliquer(B, "CmdB2_Click")
+                                                        DirectCast(B, FrmBilan).TextBox1.Text = "À jeun"
+                                                        Vu = Lire(B)
+                                                    End Sub)
+        Assert.Equal("3|À jeun|PREMIER Patient", Vu)
+        P.LblPat.Text = "SECOND Patient"
+        Dialogues(Sub() P.CmdBilan.PerformClick(), Sub(B) If TypeOf B Is FrmBilan Then Vu = Lire(B))
+        P.Hide()
+        Assert.Equal("0||SECOND Patient", Vu)
+    End Sub
+
+    <Fact>
+    Public Sub ListesDImprimantesSansDoublonApresTroisOuvertures()
+        Init()
+        For I = 1 To 3
+            Dialogues(Sub() Ecrans.FrmMiniCFG.ShowDialog())
+        Next
+        Dim Nb = Drawing.Printing.PrinterSettings.InstalledPrinters.Count
+        Assert.Equal({Nb, Nb, Nb + 1}, {Ecrans.FrmMiniCFG.CboA4.Items.Count, Ecrans.FrmMiniCFG.CboA5.Items.Count, Ecrans.FrmMiniCFG.CboTK.Items.Count})
+    End Sub
+
+    Private Shared Function Tous(C As Control) As IEnumerable(Of Control)
+        Return C.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Tous(x)))
+    End Function
 
     ' Article, achat n° NumAchat chez Fournisseur et bon de distribution n° Bon pour Benif
     Private Shared Function Pharmacie(NumAchat As Integer, Fournisseur As String, Bon As Integer, Benif As String) As FrmPharm

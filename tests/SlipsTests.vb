@@ -86,6 +86,7 @@ Public Class SlipsTests
     Public Sub FrmFCOuvreSurLeTableauDeBordEtSesOngletsSeRemplissent()
         Dim Med = "DR PERF " & U
         Dim Code = PatientAvecSoin("TABLEAU " & U, "Obturation " & U, 5000, 2000, Med)
+        Exec("UPDATE Soins SET partm = 800 WHERE codep = @p0", Code)
         Exec("INSERT INTO Charge (datec, charge, benif, cout, obs, fourn) VALUES (@p0, @p1, 'Cabinet', 4500, '', 'Sonelgaz')", Date.Today, "Électricité " & U)
         Dim F As New FrmFC
         Try
@@ -93,10 +94,12 @@ Public Class SlipsTests
             Pomper(Function() F.LblPat.Text <> "...")
             Assert.Contains("Patients enregistrés", F.LblPat.Text)
             Assert.Contains("Caisse de la journée", F.LblFC.Text)
-            ' Recettes
+            ' Recettes du praticien, avec sa part
             F.CmdCaisse.PerformClick()
+            F.TxtCaisse2.Text = Med
             F.CmdCsFind.PerformClick()
             Assert.True(Contient(F.FlexCaisse, "TABLEAU " & U))
+            Assert.Equal("800", F.InfosC4.Text)
             ' Charges
             F.CmdAchat.PerformClick()
             Assert.True(Contient(F.FlexCharge, "Électricité " & U))
@@ -240,12 +243,39 @@ Public Class SlipsTests
             Assert.True(F.MenuRDVDTo.Available)
             F.MenuRDVDTo.PerformClick()
             F.MenuRDV.Close()
-            Dim T = Table("SELECT drdv, nd, nh FROM Planning WHERE num = @p0", Num)
+            Dim T = Table("SELECT drdv, nd, nh, hrdv FROM Planning WHERE num = @p0", Num)
             Assert.Equal(Samedi.AddDays(2), CDate(T.Rows(0)("drdv")).Date)
-            Assert.Equal("3|18", T.Rows(0)("nd") & "|" & T.Rows(0)("nh"))
+            Assert.Equal("3|18|09:00", T.Rows(0)("nd") & "|" & T.Rows(0)("nh") & "|" & T.Rows(0)("hrdv"))
         Finally
             PublicVar.MedRDV = ""
             PublicVar.ListMeds.Remove(Med)
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PharmacieSansAlerteNiRuptureNOuvrePasLAlerte()
+        ' Aucun article en stock limite ou en rupture
+        Exec("DELETE FROM ArticlePH WHERE stock = 0 OR (stock <= stocka AND stock > 0)")
+        Dim F As New FrmPharm
+        Try
+            Assert.DoesNotContain(Dialogues(Sub() F.Show()), Function(T) T.StartsWith("Alerte du stock"))
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NouveauFournisseurEnregistreEtRelu()
+        Dim F As New FrmPharm
+        Try
+            Dialogues(Sub() F.Show())
+            F.CmdOpenFour.PerformClick()
+            F.FournCmdNew.PerformClick()
+            F.TxtFourn0.Text = "FOURN NEUF " & U
+            F.FournCmdSave.PerformClick()
+            Assert.Equal(CStr(Scalar("SELECT num FROM Fournis WHERE nom = @p0", "FOURN NEUF " & U)), F.NumFourn.Text)
+        Finally
             F.Dispose()
         End Try
     End Sub

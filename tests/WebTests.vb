@@ -93,7 +93,8 @@ Public Class WebTests
 
     <Fact>
     Public Sub DemandeAfficheeEtPatientConnuMarque()
-        Patient("Benali Karim", "0550 12 34 56")
+        ' Le nom du dossier est en capitales (FrmInfoPat) : la comparaison ignore la casse
+        Patient("BENALI KARIM", "0550 12 34 56")
         Demande("Benali Karim", "0550123456")
         Demande("Haddad Nour", "0661000111")
         Dim F As FrmWebRDV = Nothing
