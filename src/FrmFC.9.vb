@@ -97,10 +97,8 @@ Partial Public Class FrmFC
         End If
 
         Try
-            Dim psi As New ProcessStartInfo(FileNameCharge) With {
-                .UseShellExecute = True ' permet d'ouvrir avec l'application associée (PDF, DOCX, etc.)
-            }
-            OuvrirDocument(psi.FileName)
+            ' permet d'ouvrir avec l'application associée (PDF, DOCX, etc.)
+            OuvrirDocument(FileNameCharge)
         Catch ex As Exception
             MessageBox.Show("Impossible d'ouvrir le fichier :" & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

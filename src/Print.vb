@@ -239,13 +239,8 @@ Public Module Print
 
             If File.Exists(imagePath) Then
                 Try
-                    ' UseShellExecute opens the file in whatever program Windows associates with
-                    ' its extension.
-                    Dim psi As New ProcessStartInfo(imagePath) With {
-                        .UseShellExecute = True,
-                        .Verb = "Open"
-                    }
-                    OuvrirDocument(psi.FileName)
+                    ' Opens the file in whatever program is associated with its extension.
+                    OuvrirDocument(imagePath)
                 Catch ex As Exception
                     MessageBox.Show($"Impossible d'ouvrir l'image ! : {ex.Message}", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
@@ -414,11 +409,7 @@ Public Module Print
 
             If File.Exists(imagePath) Then
                 Try
-                    Dim psi As New ProcessStartInfo(imagePath) With {
-                        .UseShellExecute = True,
-                        .Verb = "Open"
-                    }
-                    OuvrirDocument(psi.FileName)
+                    OuvrirDocument(imagePath)
                 Catch ex As Exception
                     MessageBox.Show($"Impossible d'ouvrir l'image ! : {ex.Message}", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
