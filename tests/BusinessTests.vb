@@ -134,15 +134,15 @@ Public Class BusinessTests
             Dialogues(Sub() F.Show())
             F.CmdOpenArt.PerformClick()
             F.TxtSearchArt.Text = Art
-            Dim Choisir_ = Sub()
+            Dim ChoisirArticle = Sub()
                                F.FlexArt.Row = Ligne(F.FlexArt, 0, CStr(A))
                                Cliquer(F, "FlexArt_Click")
                            End Sub
-            Choisir_()
+            ChoisirArticle()
             Dialogues(Sub() Cliquer(F, "PicArt_DoubleClick"), Sub(B) Choisir(B, ImageUnie(Color.Green)))
             Assert.True(File.Exists("\\" & PublicVar.ServerName & "\fennedex\Arts\" & A & ".png"))
             ' L'article choisi de nouveau montre sa photo
-            Choisir_()
+            ChoisirArticle()
             Assert.Equal(Color.Green.ToArgb(), New Bitmap(F.PicArt.Image).GetPixel(5, 5).ToArgb())
         Finally
             F.Dispose()

@@ -49,6 +49,12 @@ Public Class ConfigTests
         Return C
     End Function
 
+    ' Fin d'édition de la cellule (R, C) : l'événement AfterEdit de la grille
+    Private Shared Sub ApresEdition(G As C1FlexGridClassic, R As Integer, C As Integer)
+        Dim Evenement = CType(GetType(C1.Win.C1FlexGrid.C1FlexGrid).GetField("AfterEditEvent", Drapeaux).GetValue(G), [Delegate])
+        Evenement.DynamicInvoke(G, New C1.Win.C1FlexGrid.RowColEventArgs(R, C))
+    End Sub
+
     ' Clic de la souris sur la ligne R d'une grille
     Private Sub ClicLigne(G As C1FlexGridClassic, R As Integer)
         G.Row = R
@@ -185,8 +191,7 @@ Public Class ConfigTests
         Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.get_TextMatrix(I, 1) = "Couronne zircone")
         ' Cellule de la 2e convention éditée : la valeur rangée puis AfterEdit
         G.set_TextMatrix(R, 8, "4500")
-        Dim Evenement = CType(GetType(C1.Win.C1FlexGrid.C1FlexGrid).GetField("AfterEditEvent", Drapeaux).GetValue(G), [Delegate])
-        Evenement.DynamicInvoke(G, New C1.Win.C1FlexGrid.RowColEventArgs(R, 8))
+        ApresEdition(G, R, 8)
         Assert.Equal(4500D, CDec(Scalar("SELECT tarif2 FROM ListSoin WHERE soin='Couronne zircone'")))
         Assert.Equal(3000D, CDec(Scalar("SELECT tarif0 FROM ListSoin WHERE soin='Couronne zircone'")))
     End Sub
@@ -198,8 +203,7 @@ Public Class ConfigTests
         Dim G As C1FlexGridClassic = M("FlexConv")
         Assert.Equal(2, G.Rows)
         G.set_TextMatrix(1, 0, "CNAS")
-        Dim Evenement = CType(GetType(C1.Win.C1FlexGrid.C1FlexGrid).GetField("AfterEditEvent", Drapeaux).GetValue(G), [Delegate])
-        Evenement.DynamicInvoke(G, New C1.Win.C1FlexGrid.RowColEventArgs(1, 0))
+        ApresEdition(G, 1, 0)
         Assert.Equal("CNAS", CStr(Scalar("SELECT ST1 FROM Conv")))
         Assert.Equal("CNAS", CType(M("FlexSoins"), C1FlexGridClassic).get_TextMatrix(0, 7))
     End Sub

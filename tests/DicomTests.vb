@@ -46,10 +46,6 @@ Public Class DicomTests
         Return P.ExitCode
     End Function
 
-    Private Shared Function Tous(C As Control) As IEnumerable(Of Control)
-        Return C.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Tous(x)))
-    End Function
-
     ' Lignes du journal de la console (Type | AE | Message), attendues jusqu'à 5 s
     Private Shared Function Journal(F As Form, Type As String, Contient As String) As String
         Dim Grille = Tous(F).OfType(Of DataGridView)().First()

@@ -144,15 +144,14 @@ Public Module Harness
         Return S
     End Function
 
+    ' Le contrôle C et tous ses descendants (hors C)
+    Public Function Tous(C As Control) As IEnumerable(Of Control)
+        Return C.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Tous(x)))
+    End Function
+
     ' Boîte de choix de fichier de Mono : nom du fichier saisi puis "Open"
     Public Sub Choisir(B As Form, Fichier As String)
-        Dim Liste As New List(Of Control)
-        Dim Pile As New Stack(Of Control)({B})
-        While Pile.Count > 0
-            Dim C = Pile.Pop()
-            Liste.Add(C)
-            For Each E As Control In C.Controls : Pile.Push(E) : Next
-        End While
+        Dim Liste = Tous(B).ToList()
         Dim Nom = Liste.OfType(Of ComboBox).First(Function(X) X.GetType() Is GetType(ComboBox) AndAlso X.DropDownStyle = ComboBoxStyle.DropDown)
         Nom.Text = Fichier
         Liste.OfType(Of Button).First(Function(X) X.Text.Replace("&", "") = "Open").PerformClick()

@@ -197,10 +197,6 @@ Public Class PrintTests
         Assert.Equal({Nb, Nb, Nb + 1}, {Ecrans.FrmMiniCFG.CboA4.Items.Count, Ecrans.FrmMiniCFG.CboA5.Items.Count, Ecrans.FrmMiniCFG.CboTK.Items.Count})
     End Sub
 
-    Private Shared Function Tous(C As Control) As IEnumerable(Of Control)
-        Return C.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Tous(x)))
-    End Function
-
     ' Article, achat n° NumAchat chez Fournisseur et bon de distribution n° Bon pour Benif
     Private Shared Function Pharmacie(NumAchat As Integer, Fournisseur As String, Bon As Integer, Benif As String) As FrmPharm
         Init()
