@@ -33,7 +33,8 @@ fi
 # Serveur SQL (stand-in TDS sur SQLite)
 if [ -f "$root/build/sqlserver/SqlServer.dll" ] && { [ "$1" = fresh ] || ! (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null; }; then
   pkill -f 'build/sqlserver/SqlServer.dll' 2>/dev/null; sleep 0.5
-  [ "$1" = fresh ] && rm -f "$run"/G5.db*
+  # Les dossiers des patients suivent leurs codes : une base vide repart d'un dossier Documents vide
+  [ "$1" = fresh ] && rm -rf "$run"/G5.db* /localhost/Fennedex/Documents
   nohup dotnet "$root/build/sqlserver/SqlServer.dll" --port 1433 --data "$run/G5.db" \
     --schema "$root/src/Database/Fennedex.sql" --instance SQLEXPRESS >"$run/sqlserver.log" 2>&1 &
   for i in $(seq 1 60); do (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.5; done
