@@ -47,11 +47,15 @@ Public Class FrmInfoPat
                 FrmRDV.Enabled = True
                 FrmRDV.RDVNPat = CInt(Code)
         End Select
+        Me.Close()
+    End Sub
+
+    ' Fermée avec ou sans enregistrement, la fenêtre se vide : la prochaine ouverture sans patient est un nouveau dossier.
+    Private Sub FrmInfoPat_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         For Each T In {TxtNum, TxtPat, TxtDDN, TxtAdr, TxtTel}
             T.Text = ""
         Next
         TxtSexe.SelectedIndex = -1
-        Me.Close()
     End Sub
 
     ''' <summary>

@@ -68,4 +68,20 @@ Public Class MainTests
         Assert.Equal(Code, Ecrans.FrmRDV.RDVNPat)
         Assert.Equal(New Date(1990, 3, 12), CDate(Scalar("SELECT ddn FROM Patient WHERE code = @p0", Code)))
     End Sub
+
+    <Fact>
+    Public Sub IdentiteFermeeSansEnregistrerLaisseLeNouveauDossierVide()
+        Init()
+        Dim Ancien = CInt(Scalar("INSERT INTO Patient (patient, tel) VALUES ('SAADI Omar', '0550000002'); SELECT CAST(SCOPE_IDENTITY() AS INT)"))
+        ' "Identité" du dossier, fermée sans enregistrer, puis "Nouveau dossier" du planning
+        Ecrans.FrmPat.NPAT = CStr(Ancien)
+        Dialogues(Sub() Cliquer(Ecrans.FrmPat, "CmdInfo_Click"))
+        Cliquer(Ecrans.FrmRDV, "CMDnewPat_Click")
+        Dim F = Ecrans.FrmInfoPat
+        Assert.Equal("||", F.TxtNum.Text & "|" & F.TxtPat.Text & "|" & F.TxtTel.Text)
+        F.TxtPat.Text = "HAMDI Sara"
+        F.CmdSave.PerformClick()
+        Assert.Equal("SAADI Omar", Scalar("SELECT patient FROM Patient WHERE code = @p0", Ancien))
+        Assert.Equal(CInt(Scalar("SELECT MAX(code) FROM Patient WHERE patient = 'HAMDI Sara'")), Ecrans.FrmRDV.RDVNPat)
+    End Sub
 End Class
