@@ -961,6 +961,7 @@ Public Class FrmRDV
                             End Using
 
 
+                            GetMedApp(TxtRdvMed.Text)
                             Dim UT = GetUserType(TxtRdvMed.Text)
                             ' The moved appointment is pushed to the online booking service before
                             ' the grid reloads.
@@ -1041,6 +1042,7 @@ Public Class FrmRDV
                     hCmd.ExecuteNonQuery()
                 End Using
             End Using
+            GetMedApp(TxtRdvMed.Text)
             WebRDVSend(NumRDVDrag, GetUserType(TxtRdvMed.Text))
             LoadRDV()
             NumRDVDrag = 0

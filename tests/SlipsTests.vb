@@ -36,6 +36,18 @@ Friend Module Fiches
         Return False
     End Function
 
+    ' Clic droit sur le rendez-vous (R1, C1) : "Déplacer ce RDV" ; puis sur la case libre (R2, C2) : "Placer ici"
+    Sub Deplacer(F As FrmRDV, R1 As Integer, C1 As Integer, R2 As Integer, C2 As Integer)
+        Souris(F.FlexRDV, R1, C1, MouseButtons.Right, "MouseUp")
+        Assert.True(F.MenuRDVFrom.Available)
+        F.MenuRDVFrom.PerformClick()
+        F.MenuRDV.Close()
+        Souris(F.FlexRDV, R2, C2, MouseButtons.Right, "MouseUp")
+        Assert.True(F.MenuRDVDTo.Available)
+        F.MenuRDVDTo.PerformClick()
+        F.MenuRDV.Close()
+    End Sub
+
     ' Souris sur la cellule (R, C) puis l'événement On<Evt> (MouseUp, MouseDown) avec le bouton B
     Sub Souris(G As C1FlexGridClassic, R As Integer, C As Integer, B As MouseButtons, Evt As String)
         Dim Bouge = GetType(Control).GetMethod("OnMouseMove", Drapeaux)
@@ -233,16 +245,8 @@ Public Class SlipsTests
             F.Show()
             Application.DoEvents()
             Assert.Equal(CStr(Num), CStr(F.FlexRDV.GetCellRange(21, 2).UserData))
-            ' Clic droit sur le rendez-vous : "Déplacer ce RDV"
-            Souris(F.FlexRDV, 21, 2, MouseButtons.Right, "MouseUp")
-            Assert.True(F.MenuRDVFrom.Available)
-            F.MenuRDVFrom.PerformClick()
-            F.MenuRDV.Close()
-            ' Clic droit sur une case libre du lundi 09:00 : "Placer ici"
-            Souris(F.FlexRDV, 19, 4, MouseButtons.Right, "MouseUp")
-            Assert.True(F.MenuRDVDTo.Available)
-            F.MenuRDVDTo.PerformClick()
-            F.MenuRDV.Close()
+            ' Vers la case libre du lundi 09:00
+            Deplacer(F, 21, 2, 19, 4)
             Dim T = Table("SELECT drdv, nd, nh, hrdv FROM Planning WHERE num = @p0", Num)
             Assert.Equal(Samedi.AddDays(2), CDate(T.Rows(0)("drdv")).Date)
             Assert.Equal("3|18|09:00", T.Rows(0)("nd") & "|" & T.Rows(0)("nh") & "|" & T.Rows(0)("hrdv"))
