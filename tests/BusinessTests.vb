@@ -185,12 +185,6 @@ Public Class BusinessTests
     End Sub
 
     ' Saisie d'une cellule comme l'éditeur de la grille : valeur, cellule courante, AfterEdit
-    Private Shared Sub Saisir(F As FrmPharm, G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, Gestionnaire As String, R As Integer, C As Integer, V As String)
-        G.Row = R : G.Col = C
-        G.TextMatrix(R, C) = V
-        Cliquer(F, Gestionnaire, New C1.Win.C1FlexGrid.RowColEventArgs(R, C))
-    End Sub
-
     <Fact>
     Public Sub ExportDesRecettesVersExcel()
         Dim Code = PatientAvecSoin("EXPORT " & U, "Obturation " & U, 4200, 1700)

@@ -232,6 +232,37 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub DistributionSaisieImprimeSesPrixEtSesTotaux()
+        Init()
+        PublicVar.A4Printer = "PDF"
+        Dim U = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Exec("INSERT INTO ArticlePH (ref, art, stock, pu) VALUES ('GT1', @p0, 50, 120), ('MQ1', @p1, 50, 350)", "Gants " & U, "Masques " & U)
+        Dim F As New FrmPharm
+        Try
+            Dialogues(Sub() F.Show())
+            F.CmdOpenDist.PerformClick()
+            F.DistCmdNew.PerformClick()
+            F.TxtDist2.Text = "Cabinet " & U
+            ' Gants : 3 à 120 ; masques : 1 à 350
+            For Each L In {"Gants|3", "Masques|1"}
+                Dim R = F.FlexDist.Rows - 1
+                Saisir(F, F.FlexDist, "FlexDist_AfterEdit", R, 1, L.Split("|"c)(0) & " " & U)
+                Saisir(F, F.FlexDist, "FlexDist_AfterEdit", R, 3, L.Split("|"c)(1))
+            Next
+            ' Ligne : quantité, P.U., prix de l'article, total
+            Dim Bon = Imprime(Sub() Cliquer(F, "DistCmdPrint_Click"))
+            Assert.Matches("3 +120,00 +120,00 +360,00", Bon)
+            Assert.Matches("1 +350,00 +350,00 +350,00", Bon)
+            Assert.Contains("710,00", Bon)
+            F.TxtJrl0.Value = Date.Today
+            F.TxtJrl1.Value = Date.Today
+            Assert.Contains("710,00", Imprime(Sub() F.MenuJrlPrintDist.PerformClick()))
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub JournalDesAchatsPharmacie()
         Dim F = Pharmacie(9103, "PHARMA OUEST", 9203, "Service B")
         Dim Texte = Imprime(Sub() F.MenuJrlPrintAchat.PerformClick())

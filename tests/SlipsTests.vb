@@ -36,6 +36,13 @@ Friend Module Fiches
         Return False
     End Function
 
+    ' Valeur V tapée dans la cellule (R, C) de la grille G, puis son AfterEdit
+    Sub Saisir(F As FrmPharm, G As C1FlexGridClassic, Gestionnaire As String, R As Integer, C As Integer, V As String)
+        G.Row = R : G.Col = C
+        G.TextMatrix(R, C) = V
+        Cliquer(F, Gestionnaire, New C1.Win.C1FlexGrid.RowColEventArgs(R, C))
+    End Sub
+
     ' Clic droit sur le rendez-vous (R1, C1) : "Déplacer ce RDV" ; puis sur la case libre (R2, C2) : "Placer ici"
     Sub Deplacer(F As FrmRDV, R1 As Integer, C1 As Integer, R2 As Integer, C2 As Integer)
         Souris(F.FlexRDV, R1, C1, MouseButtons.Right, "MouseUp")
