@@ -43,6 +43,26 @@ Friend Module Fiches
         Cliquer(F, Gestionnaire, New C1.Win.C1FlexGrid.RowColEventArgs(R, C))
     End Sub
 
+    ' Rendez-vous de Patient chez Med le samedi de la semaine affichée à 10:00 (ND 1, colonne 2 ; NH 20, ligne 21),
+    ' puis le planning de Med ouvert ; Test reçoit le planning, le numéro du rendez-vous et ce samedi
+    Sub SurLePlanning(Med As String, Code As Integer, Patient As String, Test As Action(Of FrmRDV, Integer, Date))
+        Dim Samedi = Date.Today.AddDays(-If(Date.Today.DayOfWeek = DayOfWeek.Saturday, 0, CInt(Date.Today.DayOfWeek) + 1))
+        Dim Num = CInt(Scalar("INSERT INTO Planning (codep, patient, rdv, drdv, hrdv, nd, nh, med, dr, cfrm) VALUES (@p0, @p1, 'Contrôle', @p2, '10:00', 1, 20, @p3, 1, 0); SELECT CAST(SCOPE_IDENTITY() AS INT)",
+                              Code, Patient, Samedi, Med))
+        PublicVar.MedRDV = Med
+        PublicVar.ListMeds.Add(Med)
+        Dim F As New FrmRDV
+        Try
+            F.Show()
+            Application.DoEvents()
+            Test(F, Num, Samedi)
+        Finally
+            PublicVar.MedRDV = ""
+            PublicVar.ListMeds.Remove(Med)
+            F.Dispose()
+        End Try
+    End Sub
+
     ' Clic droit sur le rendez-vous (R1, C1) : "Déplacer ce RDV" ; puis sur la case libre (R2, C2) : "Placer ici"
     Sub Deplacer(F As FrmRDV, R1 As Integer, C1 As Integer, R2 As Integer, C2 As Integer)
         Souris(F.FlexRDV, R1, C1, MouseButtons.Right, "MouseUp")
@@ -238,30 +258,16 @@ Public Class SlipsTests
 
     <Fact>
     Public Sub PlacerIciDeplaceLeRendezVous()
-        Dim Med = "DR PLANNING " & U
         Dim Code = PatientAvecSoin("DEPLACE " & U, "Contrôle", 0, 0)
-        ' Samedi de la semaine affichée : ND 1 (colonne 2) ; NH 20 est la ligne 21
-        Dim D = If(Date.Today.DayOfWeek = DayOfWeek.Saturday, 0, CInt(Date.Today.DayOfWeek) + 1)
-        Dim Samedi = Date.Today.AddDays(-D)
-        Dim Num = CInt(Scalar("INSERT INTO Planning (codep, patient, rdv, drdv, hrdv, nd, nh, med, dr, cfrm) VALUES (@p0, @p1, 'Contrôle', @p2, '10:00', 1, 20, @p3, 1, 0); SELECT CAST(SCOPE_IDENTITY() AS INT)",
-                              Code, "DEPLACE " & U, Samedi, Med))
-        PublicVar.MedRDV = Med
-        PublicVar.ListMeds.Add(Med)
-        Dim F As New FrmRDV
-        Try
-            F.Show()
-            Application.DoEvents()
-            Assert.Equal(CStr(Num), CStr(F.FlexRDV.GetCellRange(21, 2).UserData))
-            ' Vers la case libre du lundi 09:00
-            Deplacer(F, 21, 2, 19, 4)
-            Dim T = Table("SELECT drdv, nd, nh, hrdv FROM Planning WHERE num = @p0", Num)
-            Assert.Equal(Samedi.AddDays(2), CDate(T.Rows(0)("drdv")).Date)
-            Assert.Equal("3|18|09:00", T.Rows(0)("nd") & "|" & T.Rows(0)("nh") & "|" & T.Rows(0)("hrdv"))
-        Finally
-            PublicVar.MedRDV = ""
-            PublicVar.ListMeds.Remove(Med)
-            F.Dispose()
-        End Try
+        SurLePlanning("DR PLANNING " & U, Code, "DEPLACE " & U,
+                      Sub(F, Num, Samedi)
+                          Assert.Equal(CStr(Num), CStr(F.FlexRDV.GetCellRange(21, 2).UserData))
+                          ' Vers la case libre du lundi 09:00
+                          Deplacer(F, 21, 2, 19, 4)
+                          Dim T = Table("SELECT drdv, nd, nh, hrdv FROM Planning WHERE num = @p0", Num)
+                          Assert.Equal(Samedi.AddDays(2), CDate(T.Rows(0)("drdv")).Date)
+                          Assert.Equal("3|18|09:00", T.Rows(0)("nd") & "|" & T.Rows(0)("nh") & "|" & T.Rows(0)("hrdv"))
+                      End Sub)
     End Sub
 
     <Fact>

@@ -311,37 +311,24 @@ Public Class WebTests
 
     <Fact>
     Public Sub DeplacementEnvoieLeRDVSousLeCodeDuPraticienAffiche()
-        Dim Med = "Dr Mobile"
-        Praticien(Med, "314159")
+        Praticien("Dr Mobile", "314159")
         Dim Code = Patient("Amrani Lina", "0552 11 22 33")
-        ' Samedi de la semaine affichée, 10:00 : colonne 2, ligne 21
-        Dim Samedi = Date.Today.AddDays(-If(Date.Today.DayOfWeek = DayOfWeek.Saturday, 0, CInt(Date.Today.DayOfWeek) + 1))
-        Dim Num = CInt(Harness.Scalar("INSERT INTO Planning (codep, patient, rdv, drdv, hrdv, nd, nh, med, dr, cfrm) VALUES (@p0, 'Amrani Lina', 'Contrôle', @p1, '10:00', 1, 20, @p2, 1, 0); SELECT CAST(SCOPE_IDENTITY() AS INT)",
-                                      Code, Samedi, Med))
         ' Code laissé par l'enregistrement d'un RDV d'un autre praticien
         PublicVar.IdMed = "999"
-        PublicVar.MedRDV = Med
-        PublicVar.ListMeds.Add(Med)
-        Dim F As New FrmRDV
         Dim Requete = "SELECT num_med, dater FROM RDV WHERE num_clinic=@p0 AND num_rdv=@p1"
-        Try
-            F.Show()
-            Application.DoEvents()
-            Deplacer(F, 21, 2, 19, 4)
-            Pomper(Function() Web(Requete, Clinique, Num).Rows.Count > 0, 10)
-            Dim L = Web(Requete, Clinique, Num)
-            Assert.Equal("314159", L.Rows(0)("num_med").ToString())
-            Assert.Equal(Samedi.AddDays(2), CDate(L.Rows(0)("dater")))
-            ' Praticien sans code web : le déplacement n'est pas envoyé
-            Harness.Exec("UPDATE Profils SET rdvapp = '' WHERE nom = @p0", Med)
-            Deplacer(F, 19, 4, 19, 5)
-            Assert.Equal(Samedi.AddDays(3), CDate(Harness.Scalar("SELECT drdv FROM Planning WHERE num = @p0", Num)).Date)
-            Pomper(Function() False, 2)
-            Assert.Equal(Samedi.AddDays(2), CDate(Web(Requete, Clinique, Num).Rows(0)("dater")))
-        Finally
-            PublicVar.MedRDV = ""
-            PublicVar.ListMeds.Remove(Med)
-            F.Dispose()
-        End Try
+        SurLePlanning("Dr Mobile", Code, "Amrani Lina",
+                      Sub(F, Num, Samedi)
+                          Deplacer(F, 21, 2, 19, 4)
+                          Pomper(Function() Web(Requete, Clinique, Num).Rows.Count > 0, 10)
+                          Dim L = Web(Requete, Clinique, Num)
+                          Assert.Equal("314159", L.Rows(0)("num_med").ToString())
+                          Assert.Equal(Samedi.AddDays(2), CDate(L.Rows(0)("dater")))
+                          ' Praticien sans code web : le déplacement n'est pas envoyé
+                          Harness.Exec("UPDATE Profils SET rdvapp = '' WHERE nom = 'Dr Mobile'")
+                          Deplacer(F, 19, 4, 19, 5)
+                          Assert.Equal(Samedi.AddDays(3), CDate(Harness.Scalar("SELECT drdv FROM Planning WHERE num = @p0", Num)).Date)
+                          Pomper(Function() False, 2)
+                          Assert.Equal(Samedi.AddDays(2), CDate(Web(Requete, Clinique, Num).Rows(0)("dater")))
+                      End Sub)
     End Sub
 End Class
