@@ -11,10 +11,19 @@ export BROWSER=true
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 mkdir -p run
 # Un seul serveur X pour toutes les classes (xvfb-run par classe reste parfois bloqué à son démarrage)
-n=99; while [ -e /tmp/.X$n-lock ]; do n=$((n + 1)); done
-Xvfb :$n -screen 0 1600x1000x24 -nolisten tcp >/dev/null 2>&1 & xvfb=$!
+# -displayfd : Xvfb choisit un numéro libre et ne l'écrit qu'une fois prêt à accepter des clients
+# (le premier démarrage sur une machine neuve peut prendre bien plus que quelques secondes).
+: > run/xvfb.display
+Xvfb -displayfd 3 -screen 0 1600x1000x24 -nolisten tcp 3>run/xvfb.display >run/xvfb.log 2>&1 & xvfb=$!
 trap 'kill $xvfb 2>/dev/null' EXIT
-for i in $(seq 1 100); do [ -e /tmp/.X11-unix/X$n ] && break; sleep 0.1; done
+n=; for i in $(seq 1 600); do
+  n=$(tr -dc 0-9 < run/xvfb.display); [ -n "$n" ] && break
+  kill -0 $xvfb 2>/dev/null || break; sleep 0.1
+done
+if [ -z "$n" ]; then
+  echo "Xvfb s'est arrêté ou n'accepte aucun client après 60 s : les tests ne sont pas lancés."; tail -5 run/xvfb.log
+  echo "0 passed, 1 failed"; exit 1
+fi
 export DISPLAY=:$n
 : > run/tests.log
 cd build/tests
