@@ -51,8 +51,8 @@ Public Class FrmAddRDV
             RD.Read()
             If RD.HasRows Then
                 TxtNomPat.Text = RD(2).ToString
-                TxtInfo0.Text = RD(6)
-                TxtInfo1.Text = RD(5)
+                TxtInfo0.Text = RD(6).ToString
+                TxtInfo1.Text = RD(5).ToString
             End If
             LoadPatSoinGLB(Num)
 
@@ -212,10 +212,11 @@ Public Class FrmAddRDV
                 ' Establish MySQL connection
                 Using con2 As New MySqlConnection(MySqlSRC)
                     con2.Open()
+                    Dim tran As MySqlTransaction = con2.BeginTransaction()
                     ' Clear the remote table
                     Dim sql As String = "DELETE FROM RDV WHERE num_clinic=@num_clinic AND num_med=@num_med"
 
-                    Using cmd2 As New MySqlCommand(sql, con2)
+                    Using cmd2 As New MySqlCommand(sql, con2, tran)
                         cmd2.Parameters.AddWithValue("@num_clinic", IdClinic)
                         cmd2.Parameters.AddWithValue("@num_med", MedAppToRDV)
                         cmd2.ExecuteNonQuery()
@@ -224,7 +225,7 @@ Public Class FrmAddRDV
                     ' Insert data into the remote table
                     sql = "INSERT INTO RDV (num_clinic, num_med, dater, heurer, patient, tel, rdv, state) VALUES (@num_clinic, @num_med, @dater, @heurer, @patient, @tel, @rdv, @state)"
 
-                    Using cmd2 As New MySqlCommand(sql, con2)
+                    Using cmd2 As New MySqlCommand(sql, con2, tran)
                         cmd2.Parameters.Add("@num_clinic", MySqlDbType.VarString)
                         cmd2.Parameters.Add("@num_med", MySqlDbType.VarString)
                         cmd2.Parameters.Add("@dater", MySqlDbType.Date)
@@ -246,11 +247,15 @@ Public Class FrmAddRDV
                             cmd2.ExecuteNonQuery()
                         Next
                     End Using
+                    tran.Commit()
                 End Using
 
             Catch ex As SqlClient.SqlException
+                Console.WriteLine("Error: " & ex.Message)
             Catch ex As MySqlException
+                Console.WriteLine("Error: " & ex.Message)
             Catch ex As Exception
+                Console.WriteLine("Error: " & ex.Message)
 
             End Try
         End If
@@ -481,7 +486,6 @@ Public Class FrmAddRDV
 
             ' Record the information about the deleted RDV
             Dim Log As String = Now.ToString("yyyy-MM-dd HH:mm:ss") & " | Suppression RDV | Patient : " & TxtNomPat.Text & " | Date: " & Format(dt, "yyyy-MM-dd") & " | Médecin: " & TxtMed.Text & " | Par: " & UserName
-            SaveDeleted("RDV", Log)
             '-----------------
             Dim sql As String = "DELETE FROM Planning WHERE drdv = @Date AND med = @Med AND nh = @NH"
             Try
@@ -496,9 +500,11 @@ Public Class FrmAddRDV
                         cmd.ExecuteNonQuery()
                     End Using
                 End Using
+                SaveDeleted("RDV", Log)
                 ' Web Del
                 WebRDVDel(NumRDV)
-            Catch
+            Catch ex As Exception
+                MsgBox("Erreur : " & ex.Message)
                 FrmRDV.Show()
                 Exit Sub
             End Try
