@@ -125,7 +125,7 @@ Public Class FrmAtt2
         ' The grid stays hidden until RunWorkerCompleted shows it again. If a load is already
         ' running, no new query starts and that load's result is shown.
         FlexAtt.Visible = False
-        If Not BKWorker.IsBusy = True Then BKWorker.RunWorkerAsync()
+        If Not BKWorker.IsBusy = True Then BKWorker.RunWorkerAsync(TxtMed2.Text.Trim())
         FlexAtt.Redraw = RedrawSettings.True
     End Sub
 
@@ -133,7 +133,7 @@ Public Class FrmAtt2
     Private Sub BKWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles BKWorker.DoWork
         ' Selects the query branch: the exact text "Tous les medecins" lists every doctor, and any
         ' other text filters on Attente.med.
-        Dim Med As String = TxtMed2.Text.Trim()
+        Dim Med As String = CStr(e.Argument)
         Dim dt As New DataTable()
         Dim SSQL As String
         Dim SqlText As String = ""
@@ -311,6 +311,11 @@ Public Class FrmAtt2
                     e.Graphics.DrawString(lines(i), baseFont, myBrush, e.Bounds.Left + padding, y)
                     y += e.Graphics.MeasureString(lines(i), baseFont).Height
                 Next
+                baseFont.Dispose()
+                boldFont.Dispose()
+                myBrush.Dispose()
+                myBrush2.Dispose()
+                pen1.Dispose()
                 e.Handled = True
 
             Catch ex As Exception
@@ -360,6 +365,10 @@ Public Class FrmAtt2
             If .Row < 0 Then Exit Sub
             GetPatientinfo(.TextMatrix(.Row, 3))
             If NumAttPat.ToString() = "" Then Exit Sub
+            If PatExist(NumAttPat) = False Then
+                MsgBox("Ce dossier du patient a été supprimé !", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
             FrmPat.NPAT = NumAttPat
             FrmPat.Show()
             FrmPat.Enabled = True
