@@ -12,6 +12,11 @@ Public Class FrmBilan
                 Return
             End If
 
+            If memoryImage IsNot Nothing Then
+                memoryImage.Dispose()
+                memoryImage = Nothing
+            End If
+
             memoryImage = New Bitmap(Pan2.Width, Pan2.Height)
             Pan2.DrawToBitmap(memoryImage, New Rectangle(0, 0, Pan2.Width, Pan2.Height))
             DessinerEnfants(Pan2, memoryImage)
