@@ -5,13 +5,14 @@ Public Class FrmBio
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Both paths are relative to the current working directory.
         Dim imagePath As String = "temp.jpg"
-        Dim engine As New TesseractEngine("tessdata", "ara", EngineMode.Default)
+        Using engine As New TesseractEngine("tessdata", "ara", EngineMode.Default)
 
         Using img As Pix = Pix.LoadFromFile(imagePath)
             Using page As Page = engine.Process(img)
                 Dim texteOCR As String = page.GetText()
                 ExtraireInfos(texteOCR)
             End Using
+        End Using
         End Using
     End Sub
 
@@ -27,9 +28,9 @@ Public Class FrmBio
         For i As Integer = 0 To lignes.Length - 1
             Dim ligne As String = lignes(i).Trim()
 
-            ' Keeps only Arabic letters in the ء–ي range, digits, slash, hyphen, whitespace and
+            ' Keeps only Arabic letters in the ء–ي range, digits, slash, hyphen, dot, whitespace and
             ' colon, and every later test runs on this cleaned line.
-            Dim nettoyee As String = System.Text.RegularExpressions.Regex.Replace(ligne, "[^ء-ي0-9/\-\s:]", "")
+            Dim nettoyee As String = System.Text.RegularExpressions.Regex.Replace(ligne, "[^ء-ي0-9/\-\.\s:]", "")
             nettoyee = nettoyee.Trim()
 
             If nettoyee <> "" AndAlso Not nettoyee.Contains("رقم") AndAlso Not nettoyee.Contains("تعريف") Then
@@ -46,7 +47,7 @@ Public Class FrmBio
                         dateNaissance = match.Groups(1).Value.Trim()
                         ' The trim above runs first so edge spaces don't become slashes;
                         ' "12-03-1990" becomes "12/03/1990".
-                        dateNaissance = dateNaissance.Replace(".", "/").Replace("-", "/").Replace(" ", "/")
+                        dateNaissance = System.Text.RegularExpressions.Regex.Replace(dateNaissance, "[\.\-/\s]+", "/")
                     End If
                 End If
             End If
