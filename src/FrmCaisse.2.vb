@@ -72,7 +72,7 @@ Partial Public Class FrmCaisse
                     .ColAlignment(i) = 7
                     .ColFormat(i) = "#,##0"
                 Next
-                .ColFormat(9) = "HH:MM"
+                .ColFormat(9) = "HH:mm"
                 For i = 0 To .Cols - 1
                     .FixedAlignment(i) = 4
                     .SetCellStyle(0, i, style)
@@ -143,7 +143,7 @@ Partial Public Class FrmCaisse
     Private Sub FlexCaisse_OwnerDrawCell(sender As Object, e As C1.Win.C1FlexGrid.OwnerDrawCellEventArgs) Handles FlexCaisse.OwnerDrawCell
         Dim style = FlexCaisse.Styles.Add("NewStyle")
         style.ForeColor = Color.Red
-        If FlexCaisse.Row = 0 Then Exit Sub
+        If e.Row = 0 Then Exit Sub
         If e.Col = 7 Then
             If Val(e.Text) > 0 Then
                 FlexCaisse.SetCellStyle(e.Row, 7, style)
@@ -155,7 +155,7 @@ Partial Public Class FrmCaisse
             End If
 
         End If
-        If e.Col = 14 Then
+        If e.Col = 6 Then
             If Val(FlexCaisse.TextMatrix(e.Row, 14)) = 1 Then
                 FlexCaisse.SetCellImage(e.Row, 6, ImgList.Images(0))
             Else
@@ -283,7 +283,7 @@ Partial Public Class FrmCaisse
                     ' off and the row's agent is the current user.
                     If UserType = 3 Then
                         If DSoin <> DateAcc Then Exit Sub
-                        If Val(.TextMatrix(.MouseRow, 6)) = 0 Then
+                        If Val(.TextMatrix(.Row, 6)) = 0 Then
                             .Editable = 2
                         ElseIf Not LockModifVers Then
                             If Not (.TextMatrix(.Row, 10) <> UserName) Then
