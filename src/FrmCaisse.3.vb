@@ -68,7 +68,7 @@ Partial Public Class FrmCaisse
             End Using
 
             ' Préparer les données pour le constructeur
-            Dim selectedDateStr As String = Now.ToString(FDT)
+            Dim selectedDateStr As String = selectedDate.ToString(FDT)
             Dim nextAppointmentStr As String = "Votre prochaine RDV : " & PatNexRDV(CodeP)
             ' The logo file is expected in the application folder.
             Dim clinicLogoPath As String = Application.StartupPath + "\logo.png" ' Path of the logo
@@ -212,17 +212,20 @@ Partial Public Class FrmCaisse
     End Sub
 
     Private Sub PaiEspc_Click(sender As Object, e As EventArgs) Handles PaiEspc.Click
+        If Val(FlexCaisse.TextMatrix(FlexCaisse.Row, 0)) = 0 Then Exit Sub
         TypeVers(0, FlexCaisse.TextMatrix(FlexCaisse.Row, 0))
         FlexCaisseRef()
 
     End Sub
 
     Private Sub PaiCIB_Click(sender As Object, e As EventArgs) Handles PaiCIB.Click
+        If Val(FlexCaisse.TextMatrix(FlexCaisse.Row, 0)) = 0 Then Exit Sub
         TypeVers(1, FlexCaisse.TextMatrix(FlexCaisse.Row, 0))
         FlexCaisseRef()
     End Sub
 
     Private Sub ChéqueToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChéqueToolStripMenuItem.Click
+        If Val(FlexCaisse.TextMatrix(FlexCaisse.Row, 0)) = 0 Then Exit Sub
         TypeVers(2, FlexCaisse.TextMatrix(FlexCaisse.Row, 0))
         FlexCaisseRef()
     End Sub
