@@ -85,6 +85,7 @@ Partial Public Class FrmCaisse
                 ' The loop returns before the row index advances, so this same row is drawn first
                 ' on the next page. The title, header and column layout are drawn again on every
                 ' call.
+                DisposeAll(FontTitle, FontHeader, FontCell, FontInfo, FontTotal, FontGrandTotal, FontFooter, formatFar, formatCenter)
                 e.HasMorePages = True
                 Return
             End If
@@ -154,6 +155,14 @@ Partial Public Class FrmCaisse
         End While
         ' --- Fin de la boucle de données ---
 
+        ' Si le dernier sous-total et les totaux ne tiennent plus au-dessus du pied de page, ils passent à la page suivante
+        If currentY > e.PageBounds.Height - 190 Then
+            DrawFooterInfo(G, FontFooter, marginLeft, marginRight, e.PageBounds.Height)
+            DisposeAll(FontTitle, FontHeader, FontCell, FontInfo, FontTotal, FontGrandTotal, FontFooter, formatFar, formatCenter)
+            e.HasMorePages = True
+            Return
+        End If
+
         ' --- Dessin du Sous-total du DERNIER médecin avant les totaux généraux ---
         If lastMedPrinted <> "" Then
             ' Earlier pages leave through the Return inside the loop, so the last doctor's
@@ -207,7 +216,13 @@ Partial Public Class FrmCaisse
         ' pending. The payment totals are not reset here.
         subTotalMed = 0
         lastMedPrinted = ""
+        DisposeAll(FontTitle, FontHeader, FontCell, FontInfo, FontTotal, FontGrandTotal, FontFooter, formatFar, formatCenter)
         e.HasMorePages = False
+    End Sub
+    Private Sub DisposeAll(ParamArray items() As IDisposable)
+        For Each item As IDisposable In items
+            item.Dispose()
+        Next
     End Sub
     Private Sub DrawFooterInfo(g As Graphics, fontFooter As Font, marginLeft As Single, marginRight As Single, pageHeight As Single)
 
@@ -375,7 +390,6 @@ Partial Public Class FrmCaisse
         SSQL = "select concat(med , '   ' ,  count(num)) from attente where done=0 and CONVERT(date, hin) = CONVERT(date, GETDATE())
                 group by med "
         Conn(DataSRC, SSQL)
-        RD.Read()
 
         While RD.Read
             Noms = Noms & RD(0) & vbCrLf
@@ -522,13 +536,13 @@ Partial Public Class FrmCaisse
                     Next
                 End With
 
+                If Val(Num) = 0 Then Exit Sub
                 Call SaveDeleted("Soin", TemUser)
 
                 Dim D = TxtCaisse1.Value
                 Dim P = FlexCaisse.TextMatrix(FlexCaisse.Row, 11)
 
 
-                If Val(Num) = 0 Then Exit Sub
                 ' Deletion only sets del=1. The row must also match the patient in column 11 and
                 ' the cash date shown.
                 SSQL = "UPDATE SOINS set del=1 where num=@num And codep=@codep And dates=@dates"
