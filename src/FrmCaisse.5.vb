@@ -35,7 +35,7 @@ Partial Public Class FrmCaisse
             Dim colIndex As Integer = .MouseCol
 
             ' Vérifie si le curseur est sur la colonne 1 et une ligne valide
-            If rowIndex >= .FixedRows AndAlso colIndex = 1 Then
+            If rowIndex >= .FixedRows AndAlso colIndex = 1 AndAlso .Cols > 11 Then
                 Dim tooltipText As String = "Dossier N° : " & .TextMatrix(rowIndex, 11)
                 .Cursor = Cursors.Hand
                 toolTip.SetToolTip(Me.FlexCaisse, tooltipText)
@@ -209,7 +209,8 @@ Partial Public Class FrmCaisse
     End Sub
 
     Private Sub CopierToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopierToolStripMenuItem.Click
-        Clipboard.SetText(FlexCaisse.TextMatrix(FlexCaisse.Row, FlexCaisse.Col))
+        Dim cellText As String = Convert.ToString(FlexCaisse.TextMatrix(FlexCaisse.Row, FlexCaisse.Col))
+        If Not String.IsNullOrEmpty(cellText) Then Clipboard.SetText(cellText)
     End Sub
     Private Sub CmdDec_Click(sender As Object, e As EventArgs)
     End Sub
