@@ -22,7 +22,9 @@ Partial Public Class FrmCaisse
                 End With
                 ' The CASE reads vers before the SET applies, so Modif keeps the cashier and the
                 ' previous amount; a line with no earlier payment gets ''.
-                PublicVar.SSQL = "UPDATE Soins SET vers =" & Val(.Text) & ", agent =@agent,
+                Dim Vers As Double
+                If Not Double.TryParse(.Text, Vers) Then Vers = Val(.Text)
+                PublicVar.SSQL = "UPDATE Soins SET vers =@vers, agent =@agent,
                 Modif = CASE 
                 WHEN vers <> 0 
                 THEN @agent + ' ' + CAST(vers AS VARCHAR) 
@@ -33,6 +35,7 @@ Partial Public Class FrmCaisse
                     Using CmdVers As New SqlCommand(PublicVar.SSQL, CONVERS)
                         CmdVers.Parameters.AddWithValue("@agent", "" & PublicVar.UserName)
                         CmdVers.Parameters.AddWithValue("@num", CodeAct)
+                        CmdVers.Parameters.AddWithValue("@vers", Vers)
                         CONVERS.Open() : CmdVers.ExecuteNonQuery()
                     End Using
                 End Using
