@@ -7,6 +7,7 @@ Public Class FrmCmd
     Private Sub InitCMD()
         With FlexCmd
             .Cols = 4
+            .Rows = 1
             .Rows = 50
             .TextMatrix(0, 0) = "N°"
             .ColWidth(0) = .Width * 0.1
@@ -28,7 +29,7 @@ Public Class FrmCmd
             SSQL = "declare @results VARCHAR(8000)" & vbTab & "select @results = coalesce(@results + '|', '') +  convert(varchar(100),art)  from Article order by art select @results as results"
             Conn(DataSRC, SSQL)
             RD.Read()
-            If RD.HasRows Then
+            If RD.HasRows AndAlso Not IsDBNull(RD(0)) Then
                 Lst = RD(0)
             End If
             ' Quantity choices "1|2|...|100".
@@ -108,20 +109,21 @@ Public Class FrmCmd
                 If .TextMatrix(i, 0) <> "" Then
                     jsonString = jsonString & vbCrLf & "{"
                     jsonString = jsonString & vbCrLf & """" & "n" & """" & ":" & """" & i & """" & ","
-                    jsonString = jsonString & vbCrLf & """" & "art" & """" & ":" & """" & .TextMatrix(i, 1) & """" & ","
-                    jsonString = jsonString & vbCrLf & """" & "qte" & """" & ":" & """" & .TextMatrix(i, 2) & """"
+                    jsonString = jsonString & vbCrLf & """" & "art" & """" & ":" & """" & .TextMatrix(i, 1).Replace("\", "\\").Replace("""", "\""") & """" & ","
+                    jsonString = jsonString & vbCrLf & """" & "qte" & """" & ":" & """" & .TextMatrix(i, 2).Replace("\", "\\").Replace("""", "\""") & """"
                     jsonString = jsonString & vbCrLf & "},"
                 End If
             Next
             ' Drops the comma after the last object so the array closes cleanly.
-            jsonString = Mid(jsonString, 1, Len(jsonString) - 1)
+            If jsonString.EndsWith(",") Then jsonString = Mid(jsonString, 1, Len(jsonString) - 1)
             jsonString = jsonString & vbCrLf & "]"
         End With
         ' One file per user, opened without append, so each send replaces that user's previous
         ' order.
-        Dim writer As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("\\" & ServerName & "\fennedex\cmd\" & UserName & ".json", False)
-        writer.WriteLine(jsonString)
-        writer.Close()
+        Using writer As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("\\" & ServerName & "\fennedex\cmd\" & UserName & ".json", False)
+            writer.WriteLine(jsonString)
+            writer.Close()
+        End Using
         MsgBox("Votre demande a été envoyé.")
     End Sub
 
