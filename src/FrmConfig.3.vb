@@ -67,11 +67,11 @@ Partial Public Class FrmConfig
                 .TextMatrix(0, 0) = "Num"
                 .ColWidth(1) = .Width * 0.5
                 .TextMatrix(0, 1) = "Utilisateur"
-                .ColWidth(6) = .Width * 0.35
+                .ColWidth(10) = .Width * 0.35
                 .TextMatrix(0, 10) = "Type d'accès"
                 .ColAlignment(0) = AlignmentSettings.flexAlignCenterCenter
                 .FixedAlignment(1) = AlignmentSettings.flexAlignCenterBottom
-                .FixedAlignment(6) = AlignmentSettings.flexAlignCenterBottom
+                .FixedAlignment(10) = AlignmentSettings.flexAlignCenterBottom
                 For i As Integer = 2 To 9
                     .ColHidden(i) = True
                 Next i
