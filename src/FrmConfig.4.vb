@@ -137,7 +137,7 @@ Partial Public Class FrmConfig
             End With
 
         Catch ex As Exception
-
+            MsgBox("Erreur pendant le chargement des fournisseurs :" & vbCrLf & vbCrLf & ex.Message)
         End Try
 
     End Sub
@@ -332,8 +332,8 @@ Partial Public Class FrmConfig
         ' Ring is always Default.
         For Each rw As DataRow In data.Rows
             txt = txt + vbCrLf & "<DirectoryEntry>"
-            txt = txt & vbCrLf & "<Name>" & rw("Patient") & "</Name>"
-            txt = txt & vbCrLf & "<Telephone>" & rw("tel") & "</Telephone>"
+            txt = txt & vbCrLf & "<Name>" & System.Security.SecurityElement.Escape(rw("Patient").ToString()) & "</Name>"
+            txt = txt & vbCrLf & "<Telephone>" & System.Security.SecurityElement.Escape(rw("tel").ToString()) & "</Telephone>"
             txt = txt & vbCrLf & "<Mobile>" & "</Mobile>"
             txt = txt & vbCrLf & "<Other>" & "</Other>"
             txt = txt & vbCrLf & "<Ring>" & "Default" & "</Ring>"
@@ -344,9 +344,9 @@ Partial Public Class FrmConfig
         txt = txt & vbCrLf & "</PhoneBook>"
 
         Dim sw As IO.StreamWriter
-        ' The True argument opens the file for append, so each export is added after whatever the
+        ' The False argument opens the file for overwrite, so each export replaces whatever the
         ' file already holds.
-        sw = My.Computer.FileSystem.OpenTextFileWriter("c:\Contact.xml", True)
+        sw = My.Computer.FileSystem.OpenTextFileWriter("c:\Contact.xml", False)
         sw.WriteLine(txt)
         sw.Close()
 
