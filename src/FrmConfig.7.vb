@@ -241,7 +241,7 @@ Partial Public Class FrmConfig
                             cmd.Parameters("@hrdv").Value = hStr
 
                             Dim nh = 0
-                            If hStr <> "" Then
+                            If hStr <> "" AndAlso IsDate(hStr) Then
                                 nh = CInt(GetNH(hStr)) - 1
                                 If nh < 0 Then nh = 0
                             End If
@@ -460,6 +460,7 @@ Partial Public Class FrmConfig
                 PublicVar.RD.Close()
                 PublicVar.con.Close()
                 LoadCFG()
+                Exit Sub
             End If
             TxtCfg1.Text = PublicVar.RD(1).ToString
             TxtCfg2.Text = PublicVar.RD(2).ToString
@@ -496,7 +497,9 @@ Partial Public Class FrmConfig
             Dim logoPath As String = Path.Combine(Application.StartupPath, "logo.png")
             If File.Exists(logoPath) Then
                 Using fs As New FileStream(logoPath, FileMode.Open, FileAccess.Read)
-                    PicLogo.Image = Image.FromStream(fs)
+                    Using img As Image = Image.FromStream(fs)
+                        PicLogo.Image = New Bitmap(img)
+                    End Using
                 End Using
                 PicAdd.Visible = False
             Else
