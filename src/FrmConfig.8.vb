@@ -325,7 +325,7 @@ Partial Public Class FrmConfig
                 Dim nOle As Date = row(4)
 
                 If OldPatExist(N) = True Then
-                    MsgBox("Start Import31")
+                    System.Diagnostics.Debug.WriteLine("Start Import31")
                     SSQL = "Insert into Soins (codep,dates,typess,trt,step,cout,vers,hvers,agent,med,num0,oldnum)
                             VALUES (@codep,@dates,'2',@trt,@step,@cout,@vers,@hvers,@agent,@med,'0',@oldnum)"
 
@@ -348,10 +348,10 @@ Partial Public Class FrmConfig
                     con.Close()
 
                 Else
-                    MsgBox("Start Import32")
+                    System.Diagnostics.Debug.WriteLine("Start Import32")
                     Dim Pname As String = Rep(row(2).ToString()) & " " & Rep(row(3).ToString())
                     SSQL = "Insert into Patient (dateeng,patient,ddn,sexe,adr,tel,mail,med,groupe,codeold)
-                            VALUES (@dateeng,@patient,@ddn,'M',@adr,@tel,@mail,@med,@groupe,@codeold)"
+                            VALUES (@dateeng,@patient,@ddn,@sexe,@adr,@tel,@mail,@med,@groupe,@codeold)"
 
                     Using con As New SqlConnection(DataSRC)
                         con.Open()
@@ -359,6 +359,7 @@ Partial Public Class FrmConfig
                             command.Parameters.AddWithValue("@dateeng", datechr.ToString(FDT))
                             command.Parameters.AddWithValue("@patient", row(2).ToString() & " " & row(3).ToString())
                             command.Parameters.AddWithValue("@ddn", nOle.ToString(FDT))
+                            command.Parameters.AddWithValue("@sexe", If(row(11).ToString().Trim().ToUpper() = "M", "1", "0"))
                             command.Parameters.AddWithValue("@adr", row(5).ToString())
                             command.Parameters.AddWithValue("@tel", row(7).ToString())
                             command.Parameters.AddWithValue("@mail", row(8).ToString())
