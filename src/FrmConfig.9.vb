@@ -25,6 +25,7 @@ Partial Public Class FrmConfig
 					Await WebSend.UpdateMedWebType(IdClinic, Trim(TxtU3.Text), typeAccess)
 				End If
 			Catch ex As Exception
+				MsgBox("Erreur lors de la mise à jour de l'accès web :" & vbCrLf & ex.Message, vbExclamation, "Erreur")
 
 			End Try
 		End If
@@ -64,18 +65,19 @@ Partial Public Class FrmConfig
 				sqlCmdGet.Parameters.AddWithValue("@Num", CInt(lblUserNum.Text))
 				Dim oldNom As String = CStr(sqlCmdGet.ExecuteScalar())
 				Dim newNom As String = Trim(TxtU0.Text)
+				Dim sqlTrans As SqlTransaction = sqlCnx.BeginTransaction()
 
 				If oldNom <> newNom Then
 					' Renommage détecté → mise à jour en cascade
-					Dim sqlCmdCascadeSoins As New SqlCommand("UPDATE Soins SET med=@NewNom WHERE med=@OldNom", sqlCnx)
+					Dim sqlCmdCascadeSoins As New SqlCommand("UPDATE Soins SET med=@NewNom WHERE med=@OldNom", sqlCnx, sqlTrans)
 					sqlCmdCascadeSoins.Parameters.AddWithValue("@NewNom", newNom)
 					sqlCmdCascadeSoins.Parameters.AddWithValue("@OldNom", oldNom)
 					sqlCmdCascadeSoins.ExecuteNonQuery()
-					Dim sqlCmdCascadePlanning As New SqlCommand("UPDATE Planning SET med=@NewNom WHERE med=@OldNom", sqlCnx)
+					Dim sqlCmdCascadePlanning As New SqlCommand("UPDATE Planning SET med=@NewNom WHERE med=@OldNom", sqlCnx, sqlTrans)
 					sqlCmdCascadePlanning.Parameters.AddWithValue("@NewNom", newNom)
 					sqlCmdCascadePlanning.Parameters.AddWithValue("@OldNom", oldNom)
 					sqlCmdCascadePlanning.ExecuteNonQuery()
-					Dim sqlCmdCascadeLog As New SqlCommand("UPDATE Userlog SET userlog=@NewNom WHERE userlog=@OldNom", sqlCnx)
+					Dim sqlCmdCascadeLog As New SqlCommand("UPDATE Userlog SET userlog=@NewNom WHERE userlog=@OldNom", sqlCnx, sqlTrans)
 					sqlCmdCascadeLog.Parameters.AddWithValue("@NewNom", newNom)
 					sqlCmdCascadeLog.Parameters.AddWithValue("@OldNom", oldNom)
 					sqlCmdCascadeLog.ExecuteNonQuery()
@@ -86,7 +88,7 @@ Partial Public Class FrmConfig
                 UPDATE Profils 
                 SET Nom=@Nom, type=@Type, mdp=@Mdp, rdvapp=@RdvApp, active=@Active, 
                     voip=@Voip, telpro=@TelPro, telperso=@TelPerso 
-                WHERE num=@Num", sqlCnx)
+                WHERE num=@Num", sqlCnx, sqlTrans)
 				sqlCmdUpdate.Parameters.AddWithValue("@Num", CInt(lblUserNum.Text))
 				sqlCmdUpdate.Parameters.AddWithValue("@Nom", newNom)
 				sqlCmdUpdate.Parameters.AddWithValue("@Type", typeAccess)
@@ -97,6 +99,7 @@ Partial Public Class FrmConfig
 				sqlCmdUpdate.Parameters.AddWithValue("@TelPro", Trim(TxtU5.Text))
 				sqlCmdUpdate.Parameters.AddWithValue("@TelPerso", Trim(TxtU6.Text))
 				sqlCmdUpdate.ExecuteNonQuery()
+				sqlTrans.Commit()
 			End If
 		End Using
 
