@@ -969,6 +969,12 @@ Public Class FrmDentalAI
             Dim erreurOpenAI As String = ""
             Dim iaUtilisee As Boolean = False
             DerniereErreurModele = ""
+            DernieresDetections = New List(Of DetectionIA)()
+            If BmpAnnote IsNot Nothing Then
+                If ImgRadio.Image Is BmpAnnote Then ImgRadio.Image = BmpOriginal
+                BmpAnnote.Dispose()
+                BmpAnnote = Nothing
+            End If
 
             Try
                 ' The local detection model runs on a worker thread so the form stays responsive.
