@@ -228,7 +228,7 @@ Partial Class FrmErrConnect
         '
         'MenuDB
         '
-        Me.MenuDB.Name = "MenuPC"
+        Me.MenuDB.Name = "MenuDB"
         Me.MenuDB.Size = New System.Drawing.Size(61, 4)
         '
         'FrmErrConnect
