@@ -33,10 +33,11 @@ Public Class FrmErrConnect
 
     ' Test en arriere plan
     Private Sub BKG_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BKG.DoWork
-        ' This loop never exits, so the worker stays busy from the first tick on. Later ticks and
+        ' This loop runs until the form closes and cancels the worker, so the worker stays busy
+        ' from the first tick on. Later ticks and
         ' StartTest do not start a new pass. The running loop reads ServerName and DataSRC again
         ' on its next pass, so a new choice shows up within one cycle.
-        Do
+        Do While Not BKG.CancellationPending
             ' Flags start False on every pass, so a link that drops is reported as down and not
             ' carried over from the previous pass.
             Dim IsConnectFilaire As Boolean = False
@@ -88,6 +89,7 @@ Public Class FrmErrConnect
             ' Field order is wired, cabled, server, database, e.g. "True;False;True;False".
             ' BKG_ProgressChanged reads them by position, so both sides must change together.
             Dim s As String = String.Format("{0};{1};{2};{3}", IsConnectFilaire, IsConnectSansFil, IsConnectToServer, IsConnectToDB)
+            If BKG.CancellationPending Then Exit Do
             BKG.ReportProgress(0, s)
             ' The real retest cadence is this 2 s pause plus the time the checks take. The 3 s
             ' timer only delays the first pass.
@@ -176,6 +178,10 @@ Public Class FrmErrConnect
         Timer1.Enabled = False
     End Sub
 
+    Private Sub FrmErrConnect_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If BKG.IsBusy Then BKG.CancelAsync()
+    End Sub
+
     ' Lorsqu on click sur le bouton reesayer 
     Private Sub CmdReRun_Click(sender As Object, e As EventArgs) Handles CmdReRun.Click
         StartTest()
@@ -210,7 +216,7 @@ Public Class FrmErrConnect
                 .CreateNoWindow = True
             }
 
-            Dim proc As Process = Process.Start(psi)
+            Using proc As Process = Process.Start(psi)
             ' Output is read to the end before waiting. Waiting first can block if netsh fills the
             ' redirected output buffer.
             Dim output As String = proc.StandardOutput.ReadToEnd()
@@ -233,6 +239,7 @@ Public Class FrmErrConnect
                     End If
                 Loop
             End Using
+            End Using
         Catch ex As Exception
         End Try
 
@@ -248,18 +255,23 @@ Public Class FrmErrConnect
         tempList.Add(Environment.MachineName)
         Try
             ' Liste des ordinateurs dans le domaine du PC local (WinNT dans cet exemple)
-            Dim directoryEntry As New DirectoryEntry("WinNT:")
+            Using directoryEntry As New DirectoryEntry("WinNT:")
             ' Pour chaque sous-dossier dans l'arborescence WinNT:
             For Each domainEntry As DirectoryEntry In directoryEntry.Children
+                Using domainEntry
                 For Each computerEntry As DirectoryEntry In domainEntry.Children
+                    Using computerEntry
                     ' Vérifie si c'est bien un objet Computer
                     If computerEntry.SchemaClassName = "Computer" Then
                         If Not tempList.Contains(computerEntry.Name) Then
                             tempList.Add(computerEntry.Name)
                         End If
                     End If
+                    End Using
                 Next
+                End Using
             Next
+            End Using
         Catch ex As Exception
             Dim ss = ex
         End Try
