@@ -73,21 +73,21 @@ Partial Public Class FrmFC
         End If
         If mmd <> "Tous les praticiens" Then
             SSQL = "SELECT 
-                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated < '" & dts2.ToString(FDT) & "'), 0)
-                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec < '" & dts2.ToString(FDT) & "'), 0)
+                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated <= '" & dts2.ToString(FDT) & "'), 0)
+                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec <= '" & dts2.ToString(FDT) & "'), 0)
                   AS total_general,
-                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated < '" & dts2.ToString(FDT) & "' AND benif = '" & mmdSql & "'), 0)
-                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec < '" & dts2.ToString(FDT) & "' AND benif = '" & mmdSql & "'), 0)
+                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated <= '" & dts2.ToString(FDT) & "' AND benif = '" & mmdSql & "'), 0)
+                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec <= '" & dts2.ToString(FDT) & "' AND benif = '" & mmdSql & "'), 0)
                   AS total_benif"
         Else
             ' Both columns hold the practice total, so the expense figure read from the second
             ' column is the practice-wide amount.
             SSQL = "SELECT 
-                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated < '" & dts2.ToString(FDT) & "'), 0)
-                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec < '" & dts2.ToString(FDT) & "'), 0)
+                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated <= '" & dts2.ToString(FDT) & "'), 0)
+                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec <= '" & dts2.ToString(FDT) & "'), 0)
                   AS total_general,
-                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated < '" & dts2.ToString(FDT) & "'), 0)
-                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec < '" & dts2.ToString(FDT) & "'), 0)
+                    COALESCE((SELECT sum(qte * pu) FROM distph WHERE dated >= '" & dts1.ToString(FDT) & "'  AND dated <= '" & dts2.ToString(FDT) & "'), 0)
+                  + COALESCE((SELECT sum(cout)     FROM charge  WHERE datec >= '" & dts1.ToString(FDT) & "'  AND datec <= '" & dts2.ToString(FDT) & "'), 0)
                   AS total_benif"
         End If
         Conn(DataSRC, SSQL)
@@ -141,8 +141,8 @@ Partial Public Class FrmFC
     Private Sub SMSearchAll_Click(sender As Object, e As EventArgs) Handles SMSearchAll.Click
         SSQL = "Select min(dates) From soins "
         Conn(DataSRC, SSQL)
-        If RD.HasRows Then
-            RD.Read()
+        If RD.HasRows Then RD.Read()
+        If RD.HasRows AndAlso Not IsDBNull(RD(0)) Then
             ' The range starts at the earliest recorded treatment and ends now.
             SMDt1.Value = RD(0)
             SMDt2.Value = Date.Now
