@@ -22,13 +22,13 @@ Partial Public Class FrmFC
 
 
         ' Récupérer la liste des praticiens distincts depuis la table soins
-        SSQL = "Select DISTINCT med FROM soins WHERE dates > @d1 " _
-             & "AND dates <= @d2 " _
+        SSQL = "Select DISTINCT med FROM soins WHERE dates >= @d1 " _
+             & "AND dates <= @d2 AND del=0 " _
              & "ORDER BY med"
         Using conn As New SqlConnection(DataSRC)
             Using cmd As New SqlCommand(SSQL, conn)
-                ' Dates are sent as text in the FDT format. The start date is excluded here and
-                ' the end date included.
+                ' Dates are sent as text in the FDT format. The start date and the end date are
+                ' both included.
                 cmd.Parameters.AddWithValue("@d1", d1.ToString(FDT))
                 cmd.Parameters.AddWithValue("@d2", d2.ToString(FDT))
                 conn.Open()
@@ -102,9 +102,9 @@ Partial Public Class FrmFC
 
                 'Définition des largeurs de colonnes
                 'Formatage des Cols
-                .ColAlignment(0) = .Width * 0.3
-                .ColAlignment(1) = .Width * 0.3
-                .ColAlignment(2) = .Width * 0.4
+                .ColWidth(0) = .Width * 0.3
+                .ColWidth(1) = .Width * 0.3
+                .ColWidth(2) = .Width * 0.4
                 .ColAlignment(1) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
 
                 ' Each column takes a third of the grid width and each row a fifth of its height.
@@ -144,7 +144,9 @@ Partial Public Class FrmFC
                 End If
 
                 'Bénéfice
-                taux = ((RepINT(TxtSM1.Text) - RepINT(TxtSM2.Text)) * 100) / RepINT(TxtSM1.Text)
+                If RepINT(TxtSM1.Text) <> 0 Then
+                    taux = ((RepINT(TxtSM1.Text) - RepINT(TxtSM2.Text)) * 100) / RepINT(TxtSM1.Text)
+                End If
 
                 .TextMatrix(1, 1) = Format(RepINT(TxtSM1.Text) - RepINT(TxtSM2.Text), "#,##")
                 .TextMatrix(1, 2) = taux.ToString("0.00") & " % de taux de rentabilité"
@@ -215,6 +217,7 @@ Partial Public Class FrmFC
                         tauxRdv = (RepINT(RD(1)) / RD(0)) * 100
                     End If
                 End If
+                con.Close()
 
                 .TextMatrix(3, 1) = tauxRdv.ToString("0.00") & "%"
                 Select Case tauxRdv
@@ -241,10 +244,10 @@ Partial Public Class FrmFC
                     Case > 8
                         retstr = "Excellence"
                         .SetCellStyle(4, 2, stGreen)
-                    Case 6.1 To 8
+                    Case > 6
                         retstr = "Très performant"
                         .SetCellStyle(4, 2, stGreen)
-                    Case 5.1 To 6
+                    Case > 5
                         retstr = "Performant"
                         .SetCellStyle(4, 2, stGreen)
                     Case 4 To 5
@@ -261,6 +264,7 @@ Partial Public Class FrmFC
                 .Row = 0
             End With
         Catch ex As Exception
+            MessageBox.Show("Impossible d'afficher les indicateurs du praticien" & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -303,9 +307,10 @@ Partial Public Class FrmFC
             ' Runs after the row is reset to 0, so the sync starts from the top of the grid.
             SyncHistoGLBSelection()
         Catch ex As Exception
-            MessageBox.Show("Impossible d'afficher l'historique global des soins", "Erreur" & vbCrLf & ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("Impossible d'afficher l'historique global des soins" & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             Cursor = Cursors.Default
+            tip.Dispose()
         End Try
 
     End Sub
