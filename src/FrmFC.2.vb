@@ -76,8 +76,8 @@ Partial Public Class FrmFC
 
         With TxtCH3
             .DisplayMember = "nom"
-            ' TxtCH3 and TxtCHH3 bind the same DataTable, so within the form's BindingContext they
-            ' share one current position.
+            ' TxtCHH3 binds a copy of this DataTable, so within the form's BindingContext the two
+            ' combos keep separate current positions.
             .DataSource = DTx
             .SelectedIndex = -1
             .Refresh()
@@ -85,7 +85,7 @@ Partial Public Class FrmFC
 
         With TxtCHH3
             .DisplayMember = "nom"
-            .DataSource = DTx
+            .DataSource = DTx.Copy()
             .SelectedIndex = -1
             .Refresh()
         End With
@@ -100,7 +100,7 @@ Partial Public Class FrmFC
 
         With TxtCH5
             .DisplayMember = "fourn"
-            ' TxtCH5 and TxtCHH4 share DT1x in the same way.
+            ' TxtCHH4 binds a copy of DT1x in the same way.
             .DataSource = DT1x
             .SelectedIndex = -1
             .Refresh()
@@ -108,7 +108,7 @@ Partial Public Class FrmFC
 
         With TxtCHH4
             .DisplayMember = "fourn"
-            .DataSource = DT1x
+            .DataSource = DT1x.Copy()
             .SelectedIndex = -1
             .Refresh()
         End With
@@ -192,7 +192,7 @@ Partial Public Class FrmFC
         Dim NbRe As Double = 0
         Dim NbC As Double = 0
         Dim NbR As Double = 0
-        Dim CIB As Integer = 0
+        Dim CIB As Double = 0
 
         With FlexCaisse
             .Visible = True
