@@ -11,7 +11,7 @@ Partial Public Class FrmFC
                 ' Each branch aggregates without GROUP BY, so it always returns one row, with
                 ' zeros for an empty year. The distinct text labels keep UNION from merging two
                 ' rows whose figures happen to match.
-                SSQL = "SELECT 'Nouveaux patients',
+                SSQL = "SELECT * FROM (SELECT 'Nouveaux patients' AS Libelle,
                         ISNULL(SUM(CASE WHEN MONTH(Dateeng) = 1 THEN 1 ELSE 0 END), 0) AS Janvier,
                         ISNULL(SUM(CASE WHEN MONTH(Dateeng) = 2 THEN 1 ELSE 0 END), 0) AS Février,
                         ISNULL(SUM(CASE WHEN MONTH(Dateeng) = 3 THEN 1 ELSE 0 END), 0) AS Mars,
@@ -84,7 +84,9 @@ Partial Public Class FrmFC
                         ISNULL(SUM(CASE WHEN MONTH(DAtea) = 10 THEN pu*qte ELSE 0 END), 0) AS Octobre,
                         ISNULL(SUM(CASE WHEN MONTH(DAtea) = 11 THEN pu*qte ELSE 0 END), 0) AS Novembre,
                         ISNULL(SUM(CASE WHEN MONTH(DAtea) = 12 THEN pu*qte ELSE 0 END), 0) AS Décembre
-                    FROM  AchatPH   WHERE   YEAR(datea) =" & YR
+                    FROM  AchatPH   WHERE   YEAR(datea) =" & YR & ") AS T
+                    ORDER BY CASE Libelle WHEN 'Nouveaux patients' THEN 1 WHEN 'Nombre de soins' THEN 2
+                        WHEN 'Chiffre d''affaire' THEN 3 WHEN 'Charges' THEN 4 ELSE 5 END"
                 ConnDT(DataSRC, SSQL)
                 Dim DASoins As New SqlClient.SqlDataAdapter(CMD)
                 Dim DTSoins As New DataTable
@@ -116,8 +118,7 @@ Partial Public Class FrmFC
                     .FixedAlignment(n) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
                     ' Net profit is row 3 minus rows 4 and 5. For example, 500,000 revenue,
                     ' 120,000 charges and 80,000 pharmacy gives 300,000. These indices depend on
-                    ' the row order of the result, so reordering the SELECT branches changes what
-                    ' is subtracted.
+                    ' the row order set by the ORDER BY at the end of the query.
                     .TextMatrix(.Rows - 1, n) = .TextMatrix(3, n) - .TextMatrix(4, n) - .TextMatrix(5, n)
                     ' Only rows 1 to 3 are coloured against the long-run averages. Charges,
                     ' pharmacy and net profit keep the default colour.
@@ -166,9 +167,9 @@ Partial Public Class FrmFC
                 .Row = 0
             End With
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
-        ' The Catch block is empty, so an error leaves the grid as far as it got. The connection
+        ' An error is shown and leaves the grid as far as it got. The connection
         ' is still closed here in both cases.
         Con.Close()
     End Sub
@@ -179,8 +180,7 @@ Partial Public Class FrmFC
     ''' </summary>
     Private Function AvrPatMois()
         Dim AVGPATM As Object = 0
-        ' An empty table makes AVG return NULL, so the value returned is DBNull, not the default
-        ' 0.
+        ' An empty table makes AVG return NULL, in which case the default 0 is returned.
         SSQL = "SELECT 
                 ROUND(AVG(CAST(MonthlyCount AS FLOAT)), 0) AS AveragePatientsPerMonth
                 FROM (
@@ -188,7 +188,7 @@ Partial Public Class FrmFC
                 ) AS MonthlyCounts;"
         Conn(DataSRC, SSQL)
         RD.Read()
-        If RD.HasRows Then
+        If RD.HasRows AndAlso Not IsDBNull(RD(0)) Then
             AVGPATM = RD(0)
         End If
         Return AVGPATM
@@ -202,11 +202,11 @@ Partial Public Class FrmFC
         SSQL = "SELECT 
                 ROUND(AVG(CAST(MonthlyCount AS FLOAT)), 0) AS AveragePatientsPerMonth
                 FROM (
-                SELECT sum(vers) AS MonthlyCount FROM  Soins GROUP BY  YEAR(dates), MONTH(dates)
+                SELECT sum(vers) AS MonthlyCount FROM  Soins WHERE soins.del=0 GROUP BY  YEAR(dates), MONTH(dates)
                 ) AS MonthlyCounts;"
         Conn(DataSRC, SSQL)
         RD.Read()
-        If RD.HasRows Then
+        If RD.HasRows AndAlso Not IsDBNull(RD(0)) Then
             AVGSOINSM = RD(0)
         End If
         Return AVGSOINSM
@@ -222,10 +222,10 @@ Partial Public Class FrmFC
         SSQL = "SELECT 
                 ROUND(AVG(CAST(MonthlyCount AS FLOAT)), 0) AS AveragePatientsPerMonth
                 FROM (
-                SELECT  COUNT(*) AS MonthlyCount FROM   Soins  GROUP BY   YEAR(dates),   MONTH(dates)) AS MonthlyCounts;"
+                SELECT  COUNT(*) AS MonthlyCount FROM   Soins  WHERE soins.del=0 GROUP BY   YEAR(dates),   MONTH(dates)) AS MonthlyCounts;"
         Conn(DataSRC, SSQL)
         RD.Read()
-        If RD.HasRows Then
+        If RD.HasRows AndAlso Not IsDBNull(RD(0)) Then
             AVGSOINSM = RD(0)
         End If
         Return AVGSOINSM
