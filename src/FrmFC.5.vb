@@ -69,8 +69,8 @@ Partial Public Class FrmFC
             RD = ConnLocal(DataSRC, "WITH 
             StatsHistoriques AS (
                 SELECT 
-                    COUNT(DISTINCT Codep) AS TotalRDV,
-                    CAST(1.0 * COUNT(DISTINCT Codep) / NULLIF(DATEDIFF(WEEK, MIN(DRDV), MAX(DRDV)) + 1, 0) AS DECIMAL(10,2)) AS MoyenneHebdo
+                    COUNT(DISTINCT CONCAT(Codep, '|', DATEDIFF(WEEK, 0, DRDV))) AS TotalRDV,
+                    CAST(1.0 * COUNT(DISTINCT CONCAT(Codep, '|', DATEDIFF(WEEK, 0, DRDV))) / NULLIF(DATEDIFF(WEEK, MIN(DRDV), MAX(DRDV)) + 1, 0) AS DECIMAL(10,2)) AS MoyenneHebdo
                 FROM Planning
             ),
             SemaineEnCours AS (
@@ -117,7 +117,7 @@ Partial Public Class FrmFC
                     SUM(CASE WHEN s.codep IS NOT NULL THEN 1 ELSE 0 END) AS RDVAvecSoins
                 FROM Planning p
                 LEFT JOIN Soins s ON p.drdv = s.dates AND p.codep = s.codep
-                WHERE p.drdv >= DATEADD(DAY, -30, CAST(GETDATE() AS date))
+                WHERE p.drdv >= DATEADD(DAY, -30, CAST(GETDATE() AS date)) AND p.drdv <= GETDATE()
             ) AS stats")
 
             ' An appointment counts as kept when Soins has a row with the same patient code and
@@ -232,6 +232,7 @@ Partial Public Class FrmFC
             If RD IsNot Nothing Then RD.Close()
 
         Catch ex As Exception
+            If RD IsNot Nothing AndAlso Not RD.IsClosed Then RD.Close()
             Pat = "Erreur : " & ex.Message
         End Try
 
@@ -260,20 +261,22 @@ Partial Public Class FrmFC
     ''' <summary>
     ''' Opens a new connection per query and returns a reader that owns it.
     ''' CommandBehavior.CloseConnection closes the connection when the reader closes. Any failure
-    ''' while opening or executing returns Nothing, so every caller must test for Nothing before
-    ''' reading. The local C here is a SqlConnection and hides the form's Color field of the same
+    ''' while opening or executing releases the connection and is raised to the caller.
+    ''' The local C here is a SqlConnection and hides the form's Color field of the same
     ''' name.
     ''' </summary>
     Private Function ConnLocal(dataSource As String, sql As String) As SqlClient.SqlDataReader
+        Dim C As SqlClient.SqlConnection = Nothing
         Try
-            Dim C As New SqlClient.SqlConnection(dataSource)
+            C = New SqlClient.SqlConnection(dataSource)
             C.Open()
 
             Dim CMD As New SqlClient.SqlCommand(sql, C)
             Return CMD.ExecuteReader(CommandBehavior.CloseConnection)
 
         Catch ex As Exception
-            Return Nothing
+            If C IsNot Nothing Then C.Dispose()
+            Throw
         End Try
     End Function
 #End Region
@@ -371,7 +374,7 @@ Partial Public Class FrmFC
 
             ' Column 4 is Bénéfice. Anything below 1, including zero, turns red.
             For I = 1 To .Rows - 1
-                If .TextMatrix(I, 4) < 1 Then
+                If Val(.TextMatrix(I, 4)) < 1 Then
                     .SetCellStyle(I, 4, CSNeg)
                 Else
                     .SetCellStyle(I, 4, CSPos)
