@@ -76,10 +76,10 @@ Partial Public Class FrmFC
                     .ColWidth(C) = (.Width / 2)
                 Next
                 ' Rows 0 and 1 are the two header rows. Rows 2 and 3 share the remaining height,
-                ' which assumes two data rows. With fewer rows, indexing row 3 throws and the
-                ' outer Catch skips the remaining statistics.
-                .RowHeight(2) = (.Height - .RowHeight(0) - .RowHeight(1)) / 2
-                .RowHeight(3) = .RowHeight(2)
+                ' which assumes two data rows. Rows that the query did not return are left
+                ' alone.
+                If .Rows > 2 Then .RowHeight(2) = (.Height - .RowHeight(0) - .RowHeight(1)) / 2
+                If .Rows > 3 Then .RowHeight(3) = .RowHeight(2)
                 If .Rows > 0 Then .Row = 0
             End With
 
@@ -133,12 +133,12 @@ Partial Public Class FrmFC
                     .ColAlignment(C) = AlignmentSettings.flexAlignCenterCenter
                     .ColWidth(C) = .Width / 2
                 Next
-                ' The four age bands share the height left under the two header rows, which
-                ' assumes all four bands came back from the query.
-                .RowHeight(2) = (.Height - .RowHeight(0) - .RowHeight(1)) / 4
-                .RowHeight(3) = .RowHeight(2)
-                .RowHeight(4) = .RowHeight(2)
-                .RowHeight(5) = .RowHeight(2)
+                ' The four age bands share the height left under the two header rows. Bands
+                ' missing from the query result are skipped.
+                If .Rows > 2 Then .RowHeight(2) = (.Height - .RowHeight(0) - .RowHeight(1)) / 4
+                If .Rows > 3 Then .RowHeight(3) = .RowHeight(2)
+                If .Rows > 4 Then .RowHeight(4) = .RowHeight(2)
+                If .Rows > 5 Then .RowHeight(5) = .RowHeight(2)
                 .Row = 0
             End With
 
@@ -217,9 +217,9 @@ Partial Public Class FrmFC
             If RD.HasRows Then
 
 
-                TxtPat0.Text = Format(RD(0), "#,##")
-                TxtPat1.Text = Format(RD(1), "#,##")
-                TxtPat2.Text = RD(2)
+                TxtPat0.Text = Format(RD(0), "#,##0")
+                TxtPat1.Text = Format(If(IsDBNull(RD(1)), 0, RD(1)), "#,##0")
+                TxtPat2.Text = If(IsDBNull(RD(2)), "0", RD(2).ToString())
 
             End If
 
@@ -402,9 +402,13 @@ Partial Public Class FrmFC
                         .Add("@charge", SqlDbType.VarChar, 200).Value = TxtCH2.Text.Trim()
                         .Add("@benif", SqlDbType.VarChar, 50).Value = TxtCH3.Text.Trim()
                         Dim cout As Integer
-                        ' If parsing fails, cout stays 0, so a cost such as "12,50" or any
-                        ' non-numeric text is saved as 0.
-                        Integer.TryParse(TxtCH1.Text.Trim(), cout)
+                        ' An empty cost is saved as 0. Any other text that is not a whole
+                        ' number, such as "12,50", stops the save.
+                        If Not Integer.TryParse(TxtCH1.Text.Trim(), cout) AndAlso TxtCH1.Text.Trim() <> "" Then
+                            MsgBox("Saisissez un coût valide.")
+                            TxtCH1.Focus()
+                            Exit Sub
+                        End If
                         .Add("@cout", SqlDbType.Int).Value = cout
                         .Add("@obs", SqlDbType.VarChar, 300).Value = TxtCH4.Text.Trim()
                         .Add("@fourn", SqlDbType.VarChar, 200).Value = TxtCH5.Text.Trim()
@@ -428,7 +432,7 @@ Partial Public Class FrmFC
                 If RD.HasRows Then
                     RD.Read()
 
-                    CopyFileCharge(RD(0), DocChargeSource)
+                    CopyFileCharge(NumCharge, DocChargeSource)
 
                 End If
 
@@ -437,15 +441,15 @@ Partial Public Class FrmFC
         Catch ex As SqlException
 
             MsgBox("Erreur SQL : " & ex.Message)
-
+            Exit Sub
 
         Catch ex As Exception
 
             MsgBox("Erreur : " & ex.Message)
-
+            Exit Sub
 
         End Try
-        ' This runs whether or not the save succeeded, so the form is reset even after an error
+        ' This runs only after a successful save, so the form keeps its input after an error
         ' message.
         VideChampCharge()
         FlexChargeRef()
