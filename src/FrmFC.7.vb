@@ -49,7 +49,7 @@ Partial Public Class FrmFC
             .ColWidth(4) = CInt(.Width * 0.1)
             .TextMatrix(0, 5) = "Coût"
             .ColWidth(5) = CInt(.Width * 0.05)
-            .ColAlignment(4) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignRightCenter
+            .ColAlignment(5) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignRightCenter
             .ColFormat(5) = "#,##"
             .TextMatrix(0, 6) = "Observation"
             .ColWidth(6) = CInt(.Width * 0.2)
@@ -110,13 +110,16 @@ Partial Public Class FrmFC
                 Exit Sub
             End If
             NumCharge = CInt(.TextMatrix(.Row, 0))
+            ' The list and the history search load Charge in different column orders, so the
+            ' columns that move are read by name.
+            Dim Champ = Function(nom As String) .TextMatrix(.Row, CType(.DataSource, DataTable).Columns(nom).Ordinal)
             TxtCH0.Text = .TextMatrix(.Row, 1)
-            TxtCH1.Text = Val(.TextMatrix(.Row, 6))
+            TxtCH1.Text = Val(Champ("cout"))
             TxtCH2.Text = .TextMatrix(.Row, 2)
             TxtCH3.Text = .TextMatrix(.Row, 4)
-            TxtCH4.Text = .TextMatrix(.Row, 5)
-            TxtCH5.Text = .TextMatrix(.Row, 3)
-            TxtCH6.Text = .TextMatrix(.Row, 7)
+            TxtCH4.Text = Champ("obs")
+            TxtCH5.Text = Champ("fourn")
+            TxtCH6.Text = Champ("detail")
             ChargerDocCharge()
         End With
     End Sub
