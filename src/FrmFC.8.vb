@@ -453,7 +453,7 @@ Partial Public Class FrmFC
         End If
 
         ' --- 4. Suppression de l'ancien fichier ---
-        If OldFile <> "" AndAlso System.IO.File.Exists(OldFile) Then
+        If OldFile <> "" AndAlso Trim(N) = "" AndAlso System.IO.File.Exists(OldFile) Then
             Try
                 ' Clearing the attributes lets a read-only file be deleted. If deleting fails,
                 ' nothing is copied.
@@ -473,7 +473,20 @@ Partial Public Class FrmFC
             ' 15 and "scan.PDF" become "15.PDF" in the Charges share on ServerName.
             Dim DestPath As String = System.IO.Path.Combine("\\" & PublicVar.ServerName & "\Fennedex\Charges", N & toto)
             Try
-                System.IO.File.Copy(SourcePath, DestPath, True)
+                If Not String.Equals(System.IO.Path.GetFullPath(SourcePath), System.IO.Path.GetFullPath(DestPath), StringComparison.OrdinalIgnoreCase) Then
+                    If System.IO.File.Exists(DestPath) Then System.IO.File.SetAttributes(DestPath, IO.FileAttributes.Normal)
+                    System.IO.File.Copy(SourcePath, DestPath, True)
+                End If
+                ' The old file is only removed once the new one is in place.
+                If OldFile <> "" AndAlso System.IO.File.Exists(OldFile) AndAlso Not String.Equals(System.IO.Path.GetFullPath(OldFile), System.IO.Path.GetFullPath(DestPath), StringComparison.OrdinalIgnoreCase) Then
+                    Try
+                        System.IO.File.SetAttributes(OldFile, IO.FileAttributes.Normal)
+                        System.IO.File.Delete(OldFile)
+                    Catch ex2 As Exception
+                        MessageBox.Show("Impossible de supprimer l'ancien fichier :" & vbCrLf & ex2.Message,
+                                    "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End Try
+                End If
                 ' The preview is only reloaded after a successful copy.
                 ChargerDocCharge()
             Catch ex As UnauthorizedAccessException
