@@ -8,7 +8,7 @@ Public Class FrmFact
     End Sub
 
     Sub LoadPatInfo()
-        SSQL = "select patient , concat(year(getdate()) - year(ddn), ' ans') as age , concat('Adresse : ' ,  adr) as adresse  , tel from patient  where code=" & Val(FNPat)
+        SSQL = "select patient , concat(year(getdate()) - year(ddn) - case when dateadd(year, year(getdate()) - year(ddn), ddn) > cast(getdate() as date) then 1 else 0 end, ' ans') as age , concat('Adresse : ' ,  adr) as adresse  , tel from patient  where code=" & Val(FNPat)
         Conn(DataSRC, SSQL)
         RD.Read()
         ' With no matching patient the label keeps its previous text, but the history is still
@@ -109,6 +109,7 @@ Public Class FrmFact
                 End If
                 ' The invoice is rebuilt from every marked row on each click, not appended to.
                 Call FlexFactInit()
+                If FlexFact.Rows < .Rows Then FlexFact.Rows = .Rows
                 For i As Integer = 1 To .Rows - 1
                     ' Whether a row is marked lives only in its back color. Marking colors the
                     ' whole row, so reading the current column works for every row.
