@@ -71,8 +71,8 @@ Public Class FrmInfoRDVPat
             Else
                 For i As Integer = 0 To .Rows - 1
                     ' Column 0 is the date and column 5 the attendance, following the SELECT
-                    ' order. Future appointments lose their attendance mark.
-                    If .TextMatrix(i, 0) > Date.Now Then .TextMatrix(i, 5) = ""
+                    ' order. Future appointments, and today's ones not yet attended, lose their attendance mark.
+                    If .TextMatrix(i, 0) > Date.Today OrElse (.TextMatrix(i, 0) = Date.Today AndAlso .TextMatrix(i, 5) = "Raté") Then .TextMatrix(i, 5) = ""
                     If .TextMatrix(i, 5) = "Raté" Then
                         .SetCellStyle(i, 5, StyleRed)
                     Else
