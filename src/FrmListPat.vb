@@ -10,6 +10,7 @@ Public Class FrmListPat
 
     Dim RInfo As New Integer
     Public NumPatFind
+    Private SearchPending As Boolean
     Private Sub FrlListPat_Closed(sender As Object, e As EventArgs) Handles Me.Closed
     End Sub
 
@@ -66,7 +67,7 @@ Public Class FrmListPat
                     "                            Patient.sexe, " & vbCrLf &
                     "                            ISNULL(Patient.patient, '') + ' - ' + CAST(Patient.code AS varchar(10)) " & vbCrLf &
                     "                            + CHAR(13) + CHAR(10) " & vbCrLf &
-                    "                            + CAST(DATEDIFF(YEAR, Patient.ddn, GETDATE()) AS varchar(3)) + ' ans' " & vbCrLf &
+                    "                            + ISNULL(CAST(DATEDIFF(YEAR, Patient.ddn, GETDATE()) - CASE WHEN DATEADD(YEAR, DATEDIFF(YEAR, Patient.ddn, GETDATE()), Patient.ddn) > GETDATE() THEN 1 ELSE 0 END AS varchar(3)) + ' ans', '') " & vbCrLf &
                     "                            " + PhoneNumberPart + vbCrLf &
                     "                            + CHAR(13) + CHAR(10) " & vbCrLf &
                     "                            + ISNULL(Patient.adr, '') " & vbCrLf &
@@ -146,6 +147,11 @@ Public Class FrmListPat
 
     Private Sub BKWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BKWorker.RunWorkerCompleted
         ' This runs on the UI thread, so the grid can be bound here.
+        If SearchPending Then
+            SearchPending = False
+            BKWorker.RunWorkerAsync()
+            Exit Sub
+        End If
         If e.Error IsNot Nothing Then
             MessageBox.Show("Error: " & e.Error.Message)
         Else
@@ -169,7 +175,7 @@ Public Class FrmListPat
             .ColAlignment(1) = AlignmentSettings.flexAlignLeftTop
 
             ' With the "# ##0" format, 1234 rows show as "1 234 trouvés".
-            lblttl.Text = .Rows.ToString("# ##0") & " trouvés"
+            lblttl.Text = (.Rows - .FixedRows).ToString("# ##0") & " trouvés"
         End With
         ListPat.Visible = True
     End Sub
@@ -184,10 +190,12 @@ Public Class FrmListPat
         ListPat.Redraw = RedrawSettings.flexRDNone
         ListPat.Visible = False
 
-        ' A keystroke while a search is running starts no new one, so the list can reflect earlier
-        ' text.
+        ' A keystroke while a search is running queues one more search, started when the current
+        ' one completes.
         If Not BKWorker.IsBusy() Then
             BKWorker.RunWorkerAsync()
+        Else
+            SearchPending = True
         End If
         ListPat.Redraw = True
         ListPat.ColAlignment(1) = AlignmentSettings.flexAlignCenterCenter
@@ -291,6 +299,12 @@ Public Class FrmListPat
                     e.Graphics.DrawString(lines(i), mypFont, solidBrush, e.Bounds.Left + rectMargin, currentY)
                     currentY += e.Graphics.MeasureString(lines(i), mypFont).Height
                 Next
+
+                mypFont.Dispose()
+                myFontBold.Dispose()
+                solidBrush.Dispose()
+                redBrush.Dispose()
+                myPen.Dispose()
 
                 e.Handled = True
 
