@@ -240,6 +240,7 @@ Partial Public Class FrmPharm
         Else
             TxtDist1.Text = RD(0)
         End If
+        RD.Close()
     End Sub
 
     Private Sub TxtArt0_TextChanged(sender As Object, e As EventArgs) Handles TxtArt0.TextChanged
