@@ -159,7 +159,7 @@ Partial Public Class FrmPharm
 
         ' The gap between the counted and the shown stock is added to the article's purchase line
         ' numbered 1. Shown 10 and counted 7 gives qte = qte + -3.
-        SSQL = "Update achatph set qte=qte+" & xStock - ValInt(TxtArt3.Text) & " Where numartph=" & ValInt(NumArt.Text) & " and  numachat=1"
+        SSQL = "Update achatph set qte=qte+" & CDbl(xStock - ValInt(TxtArt3.Text)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where numartph=" & ValInt(NumArt.Text) & " and  numachat=1"
         Using SQLCnn As New SqlConnection(DataSRC)
             SQLCnn.Open()
             Using SQLCmd = New SqlCommand(SSQL, SQLCnn)
