@@ -28,16 +28,16 @@ Partial Public Class FrmPharm
             ' items differ in dated or benif appears on several lines. Ties on dated have no fixed
             ' order.
             Dim sql As String = "SELECT bon, dated, benif, SUM(qte*pu) AS glb FROM DistPH " &
-                                "WHERE dated >= @d1 AND dated <= @d2 " &
+                                "WHERE dated >= @d1 AND dated < @d2 " &
                                 "GROUP BY bon, dated, benif " &
                                 "ORDER BY dated"
             _dtDist = New DataTable()
             Using conn As New SqlConnection(DataSRC)
                 Using da As New SqlDataAdapter(sql, conn)
                     da.SelectCommand.Parameters.Add("@d1", SqlDbType.DateTime).Value = _d1Dist
-                    ' The upper bound is the last second of the end day, so the whole of that day
-                    ' is included. For example, 31/03/2024 becomes 31/03/2024 23:59:59.
-                    da.SelectCommand.Parameters.Add("@d2", SqlDbType.DateTime).Value = _d2Dist.AddDays(1).AddSeconds(-1)
+                    ' The upper bound is midnight after the end day and is excluded, so the whole of
+                    ' that day is included. For example, 31/03/2024 becomes 01/04/2024 00:00:00.
+                    da.SelectCommand.Parameters.Add("@d2", SqlDbType.DateTime).Value = _d2Dist.AddDays(1)
                     da.Fill(_dtDist)
                 End Using
             End Using
