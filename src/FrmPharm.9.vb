@@ -124,7 +124,7 @@ Partial Public Class FrmPharm
             ' --- TOTAL BOX ---
             If _rowIdxBonA >= _dtBonA.Rows.Count Then
                 Dim tH As Single = fVal.GetHeight(g) * 2.2F
-                If y + tH + 20 <= m.Bottom Then
+                If y + 16 + tH + 8 + 16 <= m.Bottom Then
                     y += 16
                     Dim tW As Single = mW * 0.42F
                     Dim tX As Single = mL + mW - tW
