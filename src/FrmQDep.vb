@@ -74,9 +74,13 @@ Public Class FrmQDep
                     cmdIns.Parameters.Add("@benif", SqlDbType.VarChar, 50).Value = TxtCH3.Text.Trim()
 
                     Dim cout As Integer
-                    ' If parsing fails, cout stays 0, so text such as "12,50" or "abc" is saved as
-                    ' an amount of 0.
-                    Integer.TryParse(TxtCH1.Text.Trim(), cout)
+                    ' An empty amount is saved as 0; any other text that is not a whole number
+                    ' stops the save with a message.
+                    If Not Integer.TryParse(TxtCH1.Text.Trim(), cout) AndAlso TxtCH1.Text.Trim() <> "" Then
+                        MsgBox("Montant invalide.")
+                        TxtCH1.Focus()
+                        Exit Sub
+                    End If
                     cmdIns.Parameters.Add("@cout", SqlDbType.Int).Value = cout
                     cmdIns.Parameters.Add("@obs", SqlDbType.VarChar, 300).Value = TxtCH4.Text.Trim()
                     cmdIns.Parameters.Add("@fourn", SqlDbType.VarChar, 200).Value = TxtCH5.Text.Trim()
@@ -103,12 +107,14 @@ Public Class FrmQDep
 
         Catch ex As SqlException
             MsgBox("Erreur SQL : " & ex.Message)
+            Exit Sub
         Catch ex As Exception
             MsgBox("Erreur : " & ex.Message)
+            Exit Sub
         End Try
 
-        ' The form closes after the insert and also after a caught error, so the input is lost
-        ' either way.
+        ' The form closes after the insert; after a caught error it stays open with the input
+        ' kept.
         Me.Close()
 
     End Sub
