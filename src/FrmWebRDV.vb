@@ -80,7 +80,6 @@ Public Class FrmWebRDV
         Await LoadOnLineRDV()
 
         Cursor = Cursors.Default
-        LblInfo0.Text = "Chargement en cours ..."
 
         ' Rows counts the header row. With Rows = 4 the label reads "3 demandes de rendez-vous en
         ' ligne."
@@ -151,7 +150,7 @@ Public Class FrmWebRDV
                                 .SetData(i, 2, rd1("tel").ToString)
                                 ' The birth date and the appointment date are shown as dd/MM/yyyy,
                                 ' so 7 March 1985 appears as "07/03/1985".
-                                .SetData(i, 3, Format(CDate(rd1("ddn")), "dd/MM/yyyy"))
+                                .SetData(i, 3, If(IsDBNull(rd1("ddn")), "", Format(CDate(rd1("ddn")), "dd/MM/yyyy")))
                                 .SetData(i, 4, Format(CDate(rd1("date_rdv")), "dd/MM/yyyy"))
                                 .SetData(i, 5, rd1("heure_rdv").ToString)
                                 .SetData(i, 6, rd1("motif").ToString)
@@ -195,8 +194,9 @@ Public Class FrmWebRDV
                 End Using
             End Using
         Catch exc As Exception
-            ' On any failure only the message is shown, and the grid keeps whatever rows were
-            ' already added.
+            ' On any failure repainting is turned back on and the message is shown, and the grid
+            ' keeps whatever rows were already added.
+            FlexRDV.Redraw = True
             MessageBox.Show(exc.Message)
         End Try
 
@@ -247,16 +247,18 @@ Public Class FrmWebRDV
                 If reponse = MsgBoxResult.No Then
                     Exit Sub
                 End If
-                ' Only the clinic, the name and the phone are matched, with no space stripping.
-                ' Every request of this clinic with that exact name and phone is removed, whatever
-                ' its date or time.
-                Dim sSQL As String = "DELETE FROM rdvweb WHERE id_clinic=@id_clinic AND patient=@patient AND tel=@tel"
+                ' The clinic, the name, the phone, the date and the time are matched, with no space
+                ' stripping. Every request of this clinic with that exact name, phone, date and time
+                ' is removed.
+                Dim sSQL As String = "DELETE FROM rdvweb WHERE id_clinic=@id_clinic AND patient=@patient AND tel=@tel AND DATE(date_rdv)=@date_rdv AND heure_rdv=@heure_rdv"
                 Using cnx3 As New MySqlConnection(PublicVar.MySQLSRC2)
                     Await cnx3.OpenAsync()
                     Using cmd As New MySqlCommand(sSQL, cnx3)
                         cmd.Parameters.AddWithValue("@id_clinic", PublicVar.IdClinic)
                         cmd.Parameters.AddWithValue("@patient", .GetData(row, 0))
                         cmd.Parameters.AddWithValue("@tel", .GetData(row, 2))
+                        cmd.Parameters.AddWithValue("@date_rdv", Date.ParseExact(.GetData(row, 4).ToString, "dd/MM/yyyy", Nothing))
+                        cmd.Parameters.AddWithValue("@heure_rdv", .GetData(row, 5).ToString)
                         Await cmd.ExecuteNonQueryAsync()
                     End Using
                 End Using
