@@ -266,8 +266,9 @@ Public Module Print
                 Dim openItem As New ToolStripMenuItem("Ouvrir") With {
                 .Tag = pictureBox.Tag
             }
-                AddHandler openItem.Click, AddressOf PictureBoxP_Click
+                AddHandler openItem.Click, Sub(s, a) PictureBoxP_Click(pictureBox, a)
                 contextMenu.Items.Add(openItem)
+                AddHandler contextMenu.Closed, Sub() contextMenu.BeginInvoke(New Action(AddressOf contextMenu.Dispose))
 
                 contextMenu.Show(pictureBox, e.Location)
             End If
@@ -431,8 +432,9 @@ Public Module Print
                 Dim openItem As New ToolStripMenuItem("Ouvrir") With {
                 .Tag = pictureBox.Tag
             }
-                AddHandler openItem.Click, AddressOf PictureBoxR_Click
+                AddHandler openItem.Click, Sub(s, a) PictureBoxR_Click(pictureBox, a)
                 contextMenu.Items.Add(openItem)
+                AddHandler contextMenu.Closed, Sub() contextMenu.BeginInvoke(New Action(AddressOf contextMenu.Dispose))
 
                 contextMenu.Show(pictureBox, e.Location)
             End If
