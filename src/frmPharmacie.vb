@@ -81,6 +81,7 @@ Partial Public Class FrmPharm
         End If
 
         If Trim(HistoFourn.Text) <> "" Then
+            Mt = 0
             SSQL = "SELECT AchatPH.num, AchatPH.numachat, AchatPH.datea, ArticlePH.art, AchatPH.pu, AchatPH.qte, AchatPH.pu * AchatPH.qte AS Total" &
                     " FROM AchatPH INNER JOIN" &
                     " ArticlePH ON AchatPH.numartph = ArticlePH.num where datea>='" & t1.ToString(FDT) & "' And datea<='" & t2.ToString(FDT) &
@@ -163,7 +164,8 @@ Partial Public Class FrmPharm
                 .DataSource = Dt4
                 ' In this query num is the last column, not the first, so the column layout
                 ' differs from the two searches above.
-                .ColHidden(6) = False
+                .ColHidden(0) = False
+                .ColHidden(6) = True
                 .TextMatrix(0, 0) = "N° du bon"
                 .ColWidth(0) = .Width * 0.1
                 .ColAlignment(0) = 5
@@ -220,8 +222,10 @@ Partial Public Class FrmPharm
     End Sub
 
     Private Sub HistoArt_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles HistoArt.SelectedIndexChanged
-        HistoFourn.Text = ""
-        HistoBenif.Text = ""
+        If HistoArt.Focused = True Then
+            HistoFourn.Text = ""
+            HistoBenif.Text = ""
+        End If
     End Sub
 
     ''' <summary>
