@@ -17,12 +17,18 @@ Public Class BioTests
             Bmp.Save("temp.jpg", ImageFormat.Jpeg)
         End Using
         Dim F As New FrmBio()
-        F.Show()
-        F.Button1.PerformClick()
-        Assert.Equal("بن علي كريم", F.TextBoxNom.Text)
-        Assert.Equal("Ben Ali Krim", F.TextBoxNomFr.Text)
-        Assert.Equal("12/03/1990", F.TextBoxDateNaissance.Text)
-        F.Close()
+        Try
+            F.Show()
+            F.Button1.PerformClick()
+            Assert.Equal("بن علي كريم", F.TextBoxNom.Text)
+            Assert.Equal("Ben Ali Krim", F.TextBoxNomFr.Text)
+            Assert.Equal("12/03/1990", F.TextBoxDateNaissance.Text)
+            F.Close()
+        Finally
+            ' Une image laissée dans le dossier des tests y fait créer une vignette par la boîte de
+            ' choix de fichier de Mono, qui peut alors se bloquer en se fermant (tests suivants).
+            File.Delete("temp.jpg")
+        End Try
     End Sub
 
     <Fact>
