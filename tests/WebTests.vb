@@ -117,20 +117,22 @@ Public Class WebTests
     <Fact>
     Public Sub RefusSupprimeLaDemande()
         Demande("Saidi Amel", "0770222333")
+        ' Sa seconde demande, trois jours plus tard, n'est pas celle refusée : elle reste
+        Web("INSERT INTO rdvweb (id_clinic, patient, tel, ddn, date_rdv, heure_rdv) VALUES (@p0, 'Saidi Amel', '0770222333', '1990-05-12', @p1, '10:30')", Clinique, Date.Today.AddDays(5))
         Dim F As FrmWebRDV = Nothing
         Dim R = Demandes(F, "Saidi Amel")
         Dim G As Control = Membre(F, "FlexRDV")
         Try
             Dim Textes = Harness.Dialogues(Sub()
                                                Clic(G, R, 7)
-                                               Pomper(Function() Web("SELECT id FROM rdvweb WHERE id_clinic=@p0", Clinique).Rows.Count = 0, 10)
+                                               Pomper(Function() Web("SELECT id FROM rdvweb WHERE id_clinic=@p0", Clinique).Rows.Count < 2, 10)
                                            End Sub,
                                            Sub(B) B.DialogResult = DialogResult.Yes)
             ' La question Oui/Non est posée une fois (Mono dessine le texte des MsgBox : seuls les boutons se lisent)
             Assert.Single(Textes)
-            Assert.Equal(0, Web("SELECT id FROM rdvweb WHERE id_clinic=@p0", Clinique).Rows.Count)
-            Pomper(Function() CStr(Membre(F, "LblInfos0").Text) = "Aucune demande de rendez-vous en ligne.", 10)
-            Assert.Equal(1, CType(G, C1FlexGridClassic).Rows)
+            Assert.Equal(Date.Today.AddDays(5), CDate(Web("SELECT date_rdv FROM rdvweb WHERE id_clinic=@p0", Clinique).Rows.Cast(Of DataRow).Single()(0)))
+            Pomper(Function() CStr(Membre(F, "LblInfos0").Text) = "Une demande de rendez-vous en ligne.", 10)
+            Assert.Equal(2, CType(G, C1FlexGridClassic).Rows)
         Finally
             F.Close()
         End Try
