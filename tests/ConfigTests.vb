@@ -255,6 +255,9 @@ Public Class ConfigTests
         F.Show()
         Cliquer("CmdSendRep")
         Assert.Contains("<Name>ANNUAIRE Nadir</Name>" & vbCrLf & "<Telephone>0770 10 20 30</Telephone>", File.ReadAllText("c:\Contact.xml"))
+        ' Une seconde exportation remplace l'annuaire, qui reste un seul document XML
+        Cliquer("CmdSendRep")
+        Assert.Single(Xml.Linq.XDocument.Load("c:\Contact.xml").Root.Elements("DirectoryEntry").Where(Function(E) E.Element("Name").Value = "ANNUAIRE Nadir"))
     End Sub
 
     <Fact>
