@@ -126,7 +126,7 @@ Public Class SlipsTests
         Dim Med = "DR PERF " & U
         Dim Code = PatientAvecSoin("TABLEAU " & U, "Obturation " & U, 5000, 2000, Med)
         Exec("UPDATE Soins SET partm = 800 WHERE codep = @p0", Code)
-        Exec("INSERT INTO Charge (datec, charge, benif, cout, obs, fourn) VALUES (@p0, @p1, 'Cabinet', 4500, '', 'Sonelgaz')", Date.Today, "Électricité " & U)
+        Exec("INSERT INTO Charge (datec, charge, benif, cout, obs, fourn) VALUES (@p0, @p1, 'Cabinet', 4500, 'Mars', 'Sonelgaz')", Date.Today, "Électricité " & U)
         Dim F As New FrmFC
         Try
             F.Show()
@@ -142,6 +142,11 @@ Public Class SlipsTests
             ' Charges
             F.CmdAchat.PerformClick()
             Assert.True(Contient(F.FlexCharge, "Électricité " & U))
+            ' La charge cliquée dans l'historique remplit la fiche (coût, observation, fournisseur)
+            F.TxtCHH0.Value = Date.Today : F.TxtCHH1.Value = Date.Today
+            Cliquer(F, "CmdChrHistoFind_Click")
+            Souris(F.FlexCharge, Ligne(F.FlexCharge, 2, "Électricité " & U), 2, MouseButtons.Left, "Click")
+            Assert.Equal("4500|Mars|Sonelgaz", F.TxtCH1.Text & "|" & F.TxtCH4.Text & "|" & F.TxtCH5.Text)
             ' Performance : la liste des praticiens (menuMed)
             F.CmdMed.PerformClick()
             Cliquer(F, "SMListMed_Click")
