@@ -262,14 +262,14 @@ Public Class CoreTests
             Dim G = F.FlexCaisse
             Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.TextMatrix(I, 2) = "Radio")
             Dim Num = CInt(G.TextMatrix(R, 0))
-            ' Clic sur la cellule "Vers." puis frappe du montant et Entrée
+            ' Clic sur la cellule "Vers." puis frappe du montant (centimes après la virgule) et Entrée
             G.Row = R : G.Col = 6
             Clic(G)
             Appel(G, "OnKeyPress", New KeyPressEventArgs("8"c))
-            G.Controls.OfType(Of TextBox)().Single().Text = "800"
+            G.Controls.OfType(Of TextBox)().Single().Text = "800,5"
             Appel(G, "ProcessCmdKey", New Message(), Keys.Enter)
             Dim L = Table("SELECT vers, agent FROM Soins WHERE num = @p0", Num).Rows(0)
-            Assert.Equal(800D, CDec(L(0)))
+            Assert.Equal(800.5D, CDec(L(0)))
             Assert.Equal("ADMIN", L(1))
         Finally
             F.Hide()
