@@ -31,14 +31,14 @@ Partial Public Class FrmPharm
                 .ColHidden(j) = True
             Next j
             For j = 0 To .Cols - 1
-                .FixedAlignment(j) = AlignmentSettings.flxAlignCenterCenter
+                .FixedAlignment(j) = AlignmentSettings.flexAlignCenterCenter
             Next j
 
             For j = 2 To 4
-                .ColAlignment(j) = AlignmentSettings.flxAlignCenterBottom
+                .ColAlignment(j) = AlignmentSettings.flexAlignCenterBottom
             Next
             For j = 5 To 7
-                .ColAlignment(j) = AlignmentSettings.flxAlignRightTop
+                .ColAlignment(j) = AlignmentSettings.flexAlignRightTop
             Next
             For j = 5 To 8
                 .ColFormat(j) = "#,##0.00"

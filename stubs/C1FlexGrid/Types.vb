@@ -208,7 +208,7 @@ Namespace C1.Win.C1FlexGrid
 End Namespace
 
 Namespace C1.Win.C1FlexGrid.Classic
-    ' Valeurs numériques de VSFlexGrid ; les alias courts et les fautes flx… sont ceux du programme
+    ' Valeurs numériques de VSFlexGrid
     Public Enum AlignmentSettings
         flexAlignLeftTop = 0
         flexAlignLeftCenter = 1
@@ -220,9 +220,6 @@ Namespace C1.Win.C1FlexGrid.Classic
         flexAlignRightCenter = 7
         flexAlignRightBottom = 8
         flexAlignGeneral = 9
-        flxAlignCenterCenter = 4
-        flxAlignCenterBottom = 5
-        flxAlignRightTop = 6
     End Enum
     Public Enum CellPropertySettings
         flexcpText = 0
