@@ -84,16 +84,16 @@ Public Class FrmAddRDV
             .DataSource = dt
 
             .ColWidth(0) = .Width * (12 / 100)
-            .ColAlignment(0) = 5
+            .ColAlignment(0) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterBottom
             .ColWidth(1) = .Width * (18 / 100)
             .ColWidth(2) = .Width * (48 / 100)
             .ColWidth(3) = .Width * (10 / 100)
-            .ColAlignment(3) = 7
+            .ColAlignment(3) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignRightCenter
             .ColWidth(4) = .Width * (10 / 100)
-            .ColAlignment(4) = 7
+            .ColAlignment(4) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignRightCenter
 
             For co = 0 To .Cols - 1
-                .FixedAlignment(co) = 5
+                .FixedAlignment(co) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterBottom
             Next
 
             .ColFormat(3) = "#,##"

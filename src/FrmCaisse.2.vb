@@ -64,17 +64,17 @@ Partial Public Class FrmCaisse
                 .ColWidth(8) = CType(FlexCaisse.Width * 0.05, Integer)
                 .TextMatrix(0, 9) = "Heure"
                 .ColWidth(9) = CType(FlexCaisse.Width * 0.05, Integer)
-                .ColAlignment(9) = 4
+                .ColAlignment(9) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
                 .TextMatrix(0, 10) = "Agent"
                 .ColWidth(10) = CType(FlexCaisse.Width * 0.1, Integer)
                 .RowHeight(0) = 30
                 For i = 5 To 8
-                    .ColAlignment(i) = 7
+                    .ColAlignment(i) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignRightCenter
                     .ColFormat(i) = "#,##0"
                 Next
                 .ColFormat(9) = "HH:mm"
                 For i = 0 To .Cols - 1
-                    .FixedAlignment(i) = 4
+                    .FixedAlignment(i) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
                     .SetCellStyle(0, i, style)
                 Next
                 ' Row 0 is the header, so this shows the number of treatment rows.
@@ -95,9 +95,9 @@ Partial Public Class FrmCaisse
                 .ColWidth(1) = CType(FlexCaisse.Width * 0.35, Integer)
                 .TextMatrix(0, 2) = "Total"
                 .ColWidth(2) = CType(FlexCaisse.Width * 0.3, Integer)
-                .ColAlignment(2) = 7
+                .ColAlignment(2) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignRightCenter
                 For i = 0 To .Cols - 1
-                    .FixedAlignment(i) = 5
+                    .FixedAlignment(i) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterBottom
                 Next
                 For i = 1 To .Rows - 1
                     recd += .TextMatrix(i, 2)
@@ -120,7 +120,7 @@ Partial Public Class FrmCaisse
                     Next
                 End If
                 For i = 0 To .Cols - 1
-                    .FixedAlignment(i) = 5
+                    .FixedAlignment(i) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterBottom
                 Next
                 For i = 1 To .Rows - 1
                     recd += Val(.TextMatrix(i, .Cols - 1).ToString)
@@ -275,7 +275,7 @@ Partial Public Class FrmCaisse
         Dim DSoin = CDate(TxtCaisse1.Value.ToString(FDT))
         Dim DateAcc = CDate(Date.Now.Date.ToString(FDT))
         With FlexCaisse
-            .Editable = 0
+            .Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDNone
             If .Row >= 0 Then
                 If .Col = 6 Then
                     ' User type 3 can edit only on today's date. An empty or zero payment can
@@ -284,15 +284,15 @@ Partial Public Class FrmCaisse
                     If UserType = 3 Then
                         If DSoin <> DateAcc Then Exit Sub
                         If Val(.TextMatrix(.Row, 6)) = 0 Then
-                            .Editable = 2
+                            .Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse
                         ElseIf Not LockModifVers Then
                             If Not (.TextMatrix(.Row, 10) <> UserName) Then
-                                .Editable = 2
+                                .Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse
                             End If
                         End If
                     Else
                         ' All other user types can edit any payment on any date.
-                        .Editable = 2
+                        .Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse
                     End If
                 End If
             End If

@@ -11,17 +11,17 @@ Public Class FrmCmd
             .Rows = 50
             .TextMatrix(0, 0) = "N°"
             .ColWidth(0) = .Width * 0.1
-            .ColAlignment(0) = 5
+            .ColAlignment(0) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterBottom
             .TextMatrix(0, 1) = "Article"
             .ColWidth(1) = .Width * 0.58
             .TextMatrix(0, 2) = "Quantité demandée"
             .ColWidth(2) = .Width * 0.2
-            .ColAlignment(2) = 4
+            .ColAlignment(2) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
             .TextMatrix(0, 3) = "Disponibilité"
             .ColWidth(3) = .Width * 0.1
-            .ColAlignment(3) = 4
+            .ColAlignment(3) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
             For i = 0 To .Cols - 1
-                .FixedAlignment(i) = 5
+                .FixedAlignment(i) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterBottom
             Next
 
             ' Builds one pipe-separated list of all articles for the column 1 drop-down, capped at
@@ -51,18 +51,18 @@ Public Class FrmCmd
             If R < 1 Then Exit Sub
 
             ' Resets to read-only first, so columns 0 and 3 never become editable.
-            .Editable = 0
+            .Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDNone
 
             ' A cell only opens when the cell above it in the same column is filled, so rows are
             ' entered top down.
             If R > 1 And .TextMatrix(R - 1, C) = "" Then Exit Sub
             If .MouseCol = 1 Then
                 .ComboList = Lst
-                .Editable = 2
+                .Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse
             End If
             If .MouseCol = 2 Then
                 .ComboList = N
-                .Editable = 1
+                .Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbd
             End If
             .Refresh()
         End With

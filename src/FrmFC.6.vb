@@ -72,7 +72,7 @@ Partial Public Class FrmFC
                 .TextMatrix(1, 1) = "Nombre de patients"
                 For C As Integer = 0 To .Cols - 1
                     .FixedAlignment(C) = AlignmentSettings.flexAlignCenterCenter
-                    .ColAlignment(C) = 4
+                    .ColAlignment(C) = AlignmentSettings.flexAlignCenterCenter
                     .ColWidth(C) = (.Width / 2)
                 Next
                 ' Rows 0 and 1 are the two header rows. Rows 2 and 3 share the remaining height,

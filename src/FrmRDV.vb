@@ -99,19 +99,19 @@ Public Class FrmRDV
             .ColWidth(1) = 40
             .RowHeight(0) = 40
 
-            .ColAlignment(0) = 4
-            .ColAlignment(1) = 4
+            .ColAlignment(0) = AlignmentSettings.flexAlignCenterCenter
+            .ColAlignment(1) = AlignmentSettings.flexAlignCenterCenter
 
             For iCol = 2 To .Cols - 1
                 If iCol > 1 Then
-                    .ColAlignment(iCol) = 4
+                    .ColAlignment(iCol) = AlignmentSettings.flexAlignCenterCenter
                     ' 80 is the two 40-pixel fixed columns; the rest is split across the seven day
                     ' columns.
                     .ColWidth(iCol) = (FlexRDV.Width - 80) / 7
                 End If
 
                 .MergeCol(iCol) = True
-                .FixedAlignment(iCol) = 4
+                .FixedAlignment(iCol) = AlignmentSettings.flexAlignCenterCenter
             Next
 
             For iRows = 1 To .Rows - 1
@@ -568,16 +568,16 @@ Public Class FrmRDV
 
 
 
-                    .ColAlignment(0) = 4
+                    .ColAlignment(0) = AlignmentSettings.flexAlignCenterCenter
 
                     For iCol = 3 To .Cols - 1
                         W = W + .ColWidth(iCol)
-                        .ColAlignment(iCol) = 4
+                        .ColAlignment(iCol) = AlignmentSettings.flexAlignCenterCenter
 
                         .ColWidth(iCol) = (FlexRDVJ.Width - 80) / FlexRDVJ.Cols - 2
 
                         .MergeCol(iCol) = True
-                        .FixedAlignment(iCol) = 4
+                        .FixedAlignment(iCol) = AlignmentSettings.flexAlignCenterCenter
                         .AutoSizeCol(iCol)
                         .SetCellStyle(0, iCol, styleX)
                     Next

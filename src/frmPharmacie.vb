@@ -39,29 +39,29 @@ Partial Public Class FrmPharm
                 .ColHidden(0) = True
                 .TextMatrix(0, 1) = "N° du bon"
                 .ColWidth(1) = .Width * 0.1
-                .ColAlignment(1) = 5
+                .ColAlignment(1) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 2) = "Date"
                 .ColWidth(2) = .Width * 0.1
-                .ColAlignment(2) = 5
+                .ColAlignment(2) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 3) = "Article"
                 .ColWidth(3) = .Width * 0.4
 
                 .TextMatrix(0, 4) = "P.U"
                 .ColWidth(4) = .Width * 0.1
-                .ColAlignment(4) = 6
+                .ColAlignment(4) = AlignmentSettings.flexAlignRightTop
 
                 .TextMatrix(0, 5) = "Qte"
                 .ColWidth(5) = .Width * 0.1
-                .ColAlignment(5) = 5
+                .ColAlignment(5) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 6) = "Total"
                 .ColWidth(6) = .Width * 0.15
-                .ColAlignment(6) = 6
+                .ColAlignment(6) = AlignmentSettings.flexAlignRightTop
 
                 For I = 0 To .Cols - 1
-                    .FixedAlignment(I) = 5
+                    .FixedAlignment(I) = AlignmentSettings.flexAlignCenterBottom
                 Next I
 
                 ' Row 0 is the header, so summing starts at row 1. Column 6 is pu*qte. For
@@ -97,29 +97,29 @@ Partial Public Class FrmPharm
                 .ColHidden(0) = True
                 .TextMatrix(0, 1) = "N° du bon"
                 .ColWidth(1) = .Width * 0.1
-                .ColAlignment(1) = 5
+                .ColAlignment(1) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 2) = "Date"
                 .ColWidth(2) = .Width * 0.1
-                .ColAlignment(2) = 5
+                .ColAlignment(2) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 3) = "Article"
                 .ColWidth(3) = .Width * 0.4
 
                 .TextMatrix(0, 4) = "P.U"
                 .ColWidth(4) = .Width * 0.1
-                .ColAlignment(4) = 6
+                .ColAlignment(4) = AlignmentSettings.flexAlignRightTop
 
                 .TextMatrix(0, 5) = "Qte"
                 .ColWidth(5) = .Width * 0.1
-                .ColAlignment(5) = 5
+                .ColAlignment(5) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 6) = "Total"
                 .ColWidth(6) = .Width * 0.15
-                .ColAlignment(6) = 6
+                .ColAlignment(6) = AlignmentSettings.flexAlignRightTop
 
                 For I = 0 To .Cols - 1
-                    .FixedAlignment(I) = 5
+                    .FixedAlignment(I) = AlignmentSettings.flexAlignCenterBottom
                 Next I
 
                 For I = 1 To .Rows - 1
@@ -168,28 +168,28 @@ Partial Public Class FrmPharm
                 .ColHidden(6) = True
                 .TextMatrix(0, 0) = "N° du bon"
                 .ColWidth(0) = .Width * 0.1
-                .ColAlignment(0) = 5
+                .ColAlignment(0) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 1) = "Date"
                 .ColWidth(1) = .Width * 0.1
-                .ColAlignment(1) = 5
+                .ColAlignment(1) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 2) = "Client/Fournis."
                 .ColWidth(2) = .Width * 0.4
 
                 .TextMatrix(0, 3) = "Qte"
                 .ColWidth(3) = .Width * 0.1
-                .ColAlignment(3) = 5
+                .ColAlignment(3) = AlignmentSettings.flexAlignCenterBottom
 
                 .TextMatrix(0, 4) = "PU"
                 .ColWidth(4) = .Width * 0.1
-                .ColAlignment(4) = 6
+                .ColAlignment(4) = AlignmentSettings.flexAlignRightTop
 
                 .TextMatrix(0, 5) = "Type"
                 .ColWidth(5) = .Width * 0.2
 
                 For I = 0 To .Cols - 1
-                    .FixedAlignment(I) = 5
+                    .FixedAlignment(I) = AlignmentSettings.flexAlignCenterBottom
                 Next I
 
                 .ColFormat(4) = "#,##"
