@@ -273,7 +273,6 @@ Public Class FrmErrConnect
             Next
             End Using
         Catch ex As Exception
-            Dim ss = ex
         End Try
         Return tempList
     End Function

@@ -468,10 +468,10 @@ Partial Public Class FrmFC
 
         ' --- 5. Copie du nouveau fichier ---
         If Trim(N) <> "" Then
-            Dim toto As String = System.IO.Path.GetExtension(SourcePath)
+            Dim Extension As String = System.IO.Path.GetExtension(SourcePath)
             ' The stored name is the charge number plus the source extension. For example, charge
             ' 15 and "scan.PDF" become "15.PDF" in the Charges share on ServerName.
-            Dim DestPath As String = System.IO.Path.Combine("\\" & PublicVar.ServerName & "\Fennedex\Charges", N & toto)
+            Dim DestPath As String = System.IO.Path.Combine("\\" & PublicVar.ServerName & "\Fennedex\Charges", N & Extension)
             Try
                 If Not String.Equals(System.IO.Path.GetFullPath(SourcePath), System.IO.Path.GetFullPath(DestPath), StringComparison.OrdinalIgnoreCase) Then
                     If System.IO.File.Exists(DestPath) Then System.IO.File.SetAttributes(DestPath, IO.FileAttributes.Normal)
@@ -511,10 +511,10 @@ Partial Public Class FrmFC
     ''' </summary>
     Private Sub CopyFileCharge(N, sSourceFile)
         Dim sDestFile As String
-        Dim sourcePath2 As String
-        sourcePath2 = System.IO.Path.GetExtension(sSourceFile)
+        Dim Extension As String
+        Extension = System.IO.Path.GetExtension(sSourceFile)
 
-        sDestFile = System.IO.Path.Combine("\\" & PublicVar.ServerName & "\Fennedex\Charges", N & sourcePath2)
+        sDestFile = System.IO.Path.Combine("\\" & PublicVar.ServerName & "\Fennedex\Charges", N & Extension)
         Try
             System.IO.File.Copy(sSourceFile, sDestFile, True)
             MessageBox.Show("Document copié avec succès :" & vbCrLf & sDestFile, "Succès", MessageBoxButtons.OK,

@@ -11,10 +11,10 @@ Public Class FrmListPat
     Dim RInfo As New Integer
     Public NumPatFind
     Private SearchPending As Boolean
-    Private Sub FrlListPat_Closed(sender As Object, e As EventArgs) Handles Me.Closed
+    Private Sub FrmListPat_Closed(sender As Object, e As EventArgs) Handles Me.Closed
     End Sub
 
-    Private Sub FrlListPat_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub FrmListPat_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Column 1 width follows the grid width, so it is recomputed on every resize.
         FlexPatRef()
     End Sub
