@@ -104,7 +104,7 @@ Partial Public Class FrmFC
 
                 Dim W As Double = .Width
                 ' Width left for the twelve month columns once the label column is taken out.
-                Dim WH As Integer = W - Val(.ColWidth(0).ToString)
+                Dim WH As Integer = W - .ColWidth(0)
 
                 Dim PatMois As Double = AvrPatMois()
                 Dim SoinMois As Double = AvrSoinsMois()
