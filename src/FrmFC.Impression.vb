@@ -452,21 +452,7 @@ Partial Public Class FrmFC
             old.Dispose()
         End If
 
-        ' --- 4. Suppression de l'ancien fichier ---
-        If OldFile <> "" AndAlso Trim(N) = "" AndAlso System.IO.File.Exists(OldFile) Then
-            Try
-                ' Clearing the attributes lets a read-only file be deleted. If deleting fails,
-                ' nothing is copied.
-                System.IO.File.SetAttributes(OldFile, IO.FileAttributes.Normal)
-                System.IO.File.Delete(OldFile)
-            Catch ex As Exception
-                MessageBox.Show("Impossible de supprimer l'ancien fichier :" & vbCrLf & ex.Message,
-                            "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
-            End Try
-        End If
-
-        ' --- 5. Copie du nouveau fichier ---
+        ' --- 4. Copie du nouveau fichier, puis suppression de l'ancien ---
         If Trim(N) <> "" Then
             Dim Extension As String = System.IO.Path.GetExtension(SourcePath)
             ' The stored name is the charge number plus the source extension. For example, charge
