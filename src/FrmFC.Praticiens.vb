@@ -102,9 +102,6 @@ Partial Public Class FrmFC
 
                 'Définition des largeurs de colonnes
                 'Formatage des Cols
-                .ColWidth(0) = .Width * 0.3
-                .ColWidth(1) = .Width * 0.3
-                .ColWidth(2) = .Width * 0.4
                 .ColAlignment(1) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
 
                 ' Each column takes a third of the grid width and each row a fifth of its height.
