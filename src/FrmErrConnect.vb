@@ -34,8 +34,9 @@ Public Class FrmErrConnect
     ' Test en arriere plan
     Private Sub BKG_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BKG.DoWork
         ' This loop runs until the form closes and cancels the worker, so the worker stays busy
-        ' from the first tick on. Later ticks and StartTest do not start a new pass. The running loop reads ServerName and DataSRC again
-        ' on its next pass, so a new choice shows up within one cycle.
+        ' from the first tick on. Later ticks and StartTest do not start a new pass. The running
+        ' loop reads ServerName and DataSRC again on its next pass, so a new choice shows up within
+        ' one cycle.
         Do While Not BKG.CancellationPending
             ' Flags start False on every pass, so a link that drops is reported as down and not
             ' carried over from the previous pass.
