@@ -66,9 +66,9 @@ Public Class WebTests
         Return CInt(Harness.Scalar("INSERT INTO Patient (patient, tel, adr, ddn) VALUES (@p0, @p1, 'Oran', '1985-03-07'); SELECT MAX(code) FROM Patient", Nom, Tel))
     End Function
 
-    Private Shared Sub Demande(Nom As String, Tel As String)
+    Private Shared Sub Demande(Nom As String, Tel As String, Optional Jours As Integer = 2)
         Web("INSERT INTO rdvweb (id_clinic, patient, adr, tel, ddn, date_rdv, heure_rdv, motif) VALUES (@p0, @p1, 'Rue des Oliviers', @p2, '1990-05-12', @p3, '10:30', 'Détartrage')",
-            Clinique, Nom, Tel, Date.Today.AddDays(2))
+            Clinique, Nom, Tel, Date.Today.AddDays(Jours))
     End Sub
 
     ' FrmWebRDV ouvert et chargé ; ligne de la demande Nom
@@ -118,7 +118,7 @@ Public Class WebTests
     Public Sub RefusSupprimeLaDemande()
         Demande("Saidi Amel", "0770222333")
         ' Sa seconde demande, trois jours plus tard, n'est pas celle refusée : elle reste
-        Web("INSERT INTO rdvweb (id_clinic, patient, tel, ddn, date_rdv, heure_rdv) VALUES (@p0, 'Saidi Amel', '0770222333', '1990-05-12', @p1, '10:30')", Clinique, Date.Today.AddDays(5))
+        Demande("Saidi Amel", "0770222333", 5)
         Dim F As FrmWebRDV = Nothing
         Dim R = Demandes(F, "Saidi Amel")
         Dim G As Control = Membre(F, "FlexRDV")
