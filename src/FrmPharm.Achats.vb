@@ -88,7 +88,7 @@ Partial Public Class FrmPharm
 
                     If Trim(.TextMatrix(.Row, 9)) = "" Then
                         SSQL = "INSERT INTO AchatPH ( numachat, datea, numartph, qte, pu, fourni, bc, bl, fact) " & _
-                       " VALUES(" & Me.NumAchat.Text & ",'" & Dt.ToString(FDT) & "','" & numachat & "','" & ValInt(.TextMatrix(.Row, 3)) & "','" & nvxprix & "',@fourni,@bc,@bl,@fact) " & vbCrLf & _
+                       " VALUES(" & Me.NumAchat.Text & ",'" & Dt.ToString(FDT) & "','" & numachat & "','" & ValInt(.TextMatrix(.Row, 3)) & "',@pu,@fourni,@bc,@bl,@fact) " & vbCrLf & _
                        "                   Update ArticlePH Set  stock='" & ValInt(.TextMatrix(.Row, 4)) & "', pu='" & ValInt(.TextMatrix(.Row, 7)) & "', fourn =@fourni, upd='" & Dt.ToString(FDT) & "' where ArticlePH.num='" & numachat & "'"
 
 
@@ -96,7 +96,7 @@ Partial Public Class FrmPharm
 
 
                         SSQL = "Update AchatPH Set numartph='" & numachat & "', qte='" & ValInt(.TextMatrix(.Row, 3)) & "', " & vbCrLf & _
-                        "                        pu='" & Val(.TextMatrix(.Row, 6)) & "' Where AchatPH.num=@num"
+                        "                        pu=@pu Where AchatPH.num=@num"
 
                     End If
 
@@ -108,16 +108,19 @@ Partial Public Class FrmPharm
                             cmr.Parameters.AddWithValue("@bl", TxtAchat3.Text)
                             cmr.Parameters.AddWithValue("@fact", TxtAchat4.Text)
                             cmr.Parameters.AddWithValue("@num", Trim(.TextMatrix(.Row, 9)))
+                            cmr.Parameters.AddWithValue("@pu", nvxprix)
                             cmr.ExecuteNonQuery()
                         End Using
                     End Using
 
                     UpdateArticlePH(numachat)
-                    SSQL = "Update Articleph set pu=" & pum & " where num=" & numachat
+                    SSQL = "Update Articleph set pu=@pu where num=@num"
 
                     Using cn As New SqlConnection(DataSRC)
                         cn.Open()
                         Using cmr As New SqlCommand(SSQL, cn)
+                            cmr.Parameters.AddWithValue("@pu", pum)
+                            cmr.Parameters.AddWithValue("@num", numachat)
                             cmr.ExecuteNonQuery()
                         End Using
                     End Using

@@ -166,6 +166,7 @@ Partial Public Class FrmPharm
         If TxtArt4.Text = "" Then TxtArt4.Text = "0"
         If TxtArt7.Text = "" Then TxtArt7.Text = "0"
         Dim TmpNum As Integer = ValInt(NumArt.Text)
+        Dim NewNum As Object = Nothing
 
         ' The updlock and serializable hints hold the lock on the num key from the existence check
         ' through the update or insert. Two saves of the same number therefore cannot both take
@@ -182,6 +183,7 @@ Partial Public Class FrmPharm
             "Else begin " & _
             "INSERT INTO ArticlePH ( ref, barcode, art, famille, stock, stocka, pu, fourn, autre,  dper, nlot) " & _
             " VALUES(@ref,@barcode,@art,@famille,@stock,@stocka,@puins,@fourn,@autre,@dper,@nlot)" & _
+            " SELECT SCOPE_IDENTITY() " & _
             "End " & _
            " commit tran "
 
@@ -195,24 +197,19 @@ Partial Public Class FrmPharm
                 CMD.Parameters.AddWithValue("@stock", ValInt(TxtArt3.Text))
                 CMD.Parameters.AddWithValue("@stocka", ValInt(TxtArt4.Text))
                 CMD.Parameters.AddWithValue("@pu", TmpPU)
-                ' The insert branch takes the price as @puins, which goes through ValInt. The
-                ' update branch takes @pu, the ValDec value read above.
-                CMD.Parameters.AddWithValue("@puins", ValInt(TmpPU))
+                ' Both branches take the ValDec value read above.
+                CMD.Parameters.AddWithValue("@puins", TmpPU)
                 CMD.Parameters.AddWithValue("@fourn", TxtArt10.Text)
                 CMD.Parameters.AddWithValue("@autre", TxtArt8.Text)
                 CMD.Parameters.AddWithValue("@dper", TxtArt11.Text)
                 CMD.Parameters.AddWithValue("@nlot", TxtArt12.Text)
-                CMD.ExecuteNonQuery()
+                NewNum = CMD.ExecuteScalar()
             End Using
         End Using
-        ' A new record's number is read back so that NumArt holds it. The next save of this form
-        ' then takes the update branch instead of inserting again.
+        ' A new record's number, from its own insert, is read back so that NumArt holds it. The
+        ' next save of this form then takes the update branch instead of inserting again.
         If TmpNum = 0 Then
-            SSQL = "SELECT Max(num) FROM ArticlePH "
-            Conn(DataSRC, SSQL)
-            RD.Read()
-            NumArt.Text = RD.Item(0)
-            RD.Close()
+            NumArt.Text = NewNum
         End If
         ' Saving stays disabled until an article is picked or New is pressed.
         ArtCmdSave.Enabled = False

@@ -66,7 +66,7 @@ Partial Public Class FrmPharm
                 ' quantity 0 and the article's cost as unit price.
                 If .TextMatrix(.Row, 6) = "" Then
                     SSQL = "Insert into distph (bon , dated,benif,numartph,qte,pu,agent)
-                        VALUES (@bon,'" & d.ToString(FDT) & "',@benif,'" & GetNumArtPH(.Text) & "','0','" & ArtCout(.Text) & "',@agent)"
+                        VALUES (@bon,'" & d.ToString(FDT) & "',@benif,'" & GetNumArtPH(.Text) & "','0',@pu,@agent)"
                 Else
                     SSQL = "Update DistPH set numartph='" & GetNumArtPH(.TextMatrix(.Row, 1)) & "', DistPH.qte=" & ValInt(.TextMatrix(.Row, 3)) & " where num=@num"
                 End If
@@ -77,6 +77,7 @@ Partial Public Class FrmPharm
                         SQLCmd.Parameters.AddWithValue("@benif", TxtDist2.Text)
                         SQLCmd.Parameters.AddWithValue("@agent", UserName)
                         SQLCmd.Parameters.AddWithValue("@num", .TextMatrix(.Row, 6))
+                        SQLCmd.Parameters.AddWithValue("@pu", ArtCout(.TextMatrix(.Row, 1)))
                         SQLCmd.ExecuteNonQuery()
                     End Using
                 End Using

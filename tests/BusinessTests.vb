@@ -90,10 +90,10 @@ Public Class BusinessTests
             Saisir(F, F.FlexAchat, "FlexAchat_AfterEdit", 1, 1, Art)
             Dim R = Ligne(F.FlexAchat, 1, Art)
             Saisir(F, F.FlexAchat, "FlexAchat_AfterEdit", R, 3, "50")
-            Saisir(F, F.FlexAchat, "FlexAchat_AfterEdit", R, 6, "320")
+            Saisir(F, F.FlexAchat, "FlexAchat_AfterEdit", R, 6, "320,5")
             Dim L = Table("SELECT qte, pu, fourni FROM AchatPH WHERE numachat = @p0", NumAchat).Rows(0)
-            Assert.Equal("50|320|PHARMA " & U, L("qte") & "|" & CDec(L("pu")).ToString("0") & "|" & L("fourni"))
-            Assert.Equal(50, CInt(Scalar("SELECT stock FROM ArticlePH WHERE num = @p0", A)))
+            Assert.Equal("50|320,5|PHARMA " & U, L("qte") & "|" & CDbl(L("pu")) & "|" & L("fourni"))
+            Assert.Equal("50|320,5", Scalar("SELECT stock FROM ArticlePH WHERE num = @p0", A) & "|" & CDbl(Scalar("SELECT pu FROM ArticlePH WHERE num = @p0", A)))
             ' Distribution : nouveau bon, bénéficiaire, article puis quantité livrée
             F.CmdOpenDist.PerformClick()
             F.DistCmdNew.PerformClick()
@@ -101,7 +101,7 @@ Public Class BusinessTests
             Saisir(F, F.FlexDist, "FlexDist_AfterEdit", 1, 1, Art)
             R = Ligne(F.FlexDist, 1, Art)
             Saisir(F, F.FlexDist, "FlexDist_AfterEdit", R, 3, "8")
-            Assert.Equal(8, CInt(Scalar("SELECT qte FROM DistPH WHERE numartph = @p0", A)))
+            Assert.Equal("8|320,5", Scalar("SELECT qte FROM DistPH WHERE numartph = @p0", A) & "|" & CDbl(Scalar("SELECT pu FROM DistPH WHERE numartph = @p0", A)))
             Assert.Equal(42, CInt(Scalar("SELECT stock FROM ArticlePH WHERE num = @p0", A)))
             Assert.Equal("42", F.FlexDist.TextMatrix(R, 2))
         Finally
@@ -120,6 +120,25 @@ Public Class BusinessTests
             F.AchatCmdNew.PerformClick()
             Dialogues(Sub() Cliquer(F, "pic2_DoubleClick"), Sub(B) Choisir(B, Doc))
             Assert.Equal("%PDF-1.4", File.ReadAllText("\\" & PublicVar.ServerName & "\fennedex\stock\docs\" & F.NumAchat.Text & "-pic2.pdf"))
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NouvelArticleEnregistreAvecSonPrixEtSonNumero()
+        Dim Art = "Fraises " & U
+        Dim F As New FrmPharm
+        Try
+            Dialogues(Sub() F.Show())
+            F.CmdOpenArt.PerformClick()
+            F.ArtCmdNew.PerformClick()
+            F.TxtArt0.Text = "FR1"
+            F.TxtArt2.Text = Art
+            F.TxtArt7.Text = "12,5"
+            F.ArtCmdSave.PerformClick()
+            Dim L = Table("SELECT num, pu FROM ArticlePH WHERE art = @p0", Art).Rows(0)
+            Assert.Equal(L("num") & "|12,5", F.NumArt.Text & "|" & CDbl(L("pu")))
         Finally
             F.Dispose()
         End Try
