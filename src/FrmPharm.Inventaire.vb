@@ -97,6 +97,7 @@ Partial Public Class FrmPharm
                 SqlCmd.ExecuteNonQuery()
             End Using
         End Using
+        ConnDT(DataSRC, "Select * from inventairePH")
         Dim dataAdapter As New SqlDataAdapter(cmd)
         Dim table As New DataTable()
         dataAdapter.Fill(table)
@@ -172,7 +173,7 @@ Partial Public Class FrmPharm
             ' command with no transaction, so an exception partway leaves earlier rows updated and
             ' the wait cursor on.
             For I As Integer = 1 To .Rows - 1
-                If IsDBNull(.TextMatrix(I, 4)) Then Continue For
+                If .TextMatrix(I, 4) = "" Then Continue For
                 SSQL = "Update ArticlePH Set Stock=@stock where ArticlePH.art=@art"
                 Using Conn = New SqlConnection(PublicVar.DataSRC)
                     Conn.Open()

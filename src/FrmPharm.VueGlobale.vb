@@ -38,13 +38,13 @@ Partial Public Class FrmPharm
             .ValueMember = "famille"
             .DisplayMember = "famille"
             .DataSource = dt
-            ' TxtArt5 and ListFamInv share this one DataTable.
             .SelectedIndex = -1
         End With
+        ' ListFamInv gets its own copy, so a choice in one box does not move the other.
         With ListFamInv
             .ValueMember = "famille"
             .DisplayMember = "famille"
-            .DataSource = dt
+            .DataSource = dt.Copy()
             .SelectedIndex = -1
         End With
     End Sub
@@ -100,8 +100,7 @@ Partial Public Class FrmPharm
         LblNArt.Parent = TxtSearchArt
     End Sub
     ''' <summary>
-    ''' Any exception is swallowed, so a failed query leaves the value and alert labels as they
-    ''' were.
+    ''' Any exception is swallowed, so a failed query leaves the labels after it as they were.
     ''' </summary>
     Private Sub Alert()
         'Pharmacie Total and Stock
@@ -127,7 +126,9 @@ Partial Public Class FrmPharm
 
             ' Alert stock limit
             TxtAlertStockL.ForeColor = Color.Black
-            TxtAlertStockL.ForeColor = Color.Black
+            TxtAlertStockR.ForeColor = Color.Black
+            TxtAlertStockL.Text = "0 Articles en stock limite" : StockA = ""
+            TxtAlertStockR.Text = "0 Articles en rupture de stock " : StockR = ""
 
             ' COUNT(*) OVER() repeats the total number of matching rows on every row, so the label
             ' gets the full count from whichever row is read last. Zero stock is excluded here
@@ -137,9 +138,8 @@ Partial Public Class FrmPharm
                 WHERE stock <= stocka AND stock > 0 ORDER BY art"
             Conn(DataSRC, SSQL)
             Do While RD.Read = True
-                ' Lines are appended to StockA and are not cleared here. The label text and colour
-                ' change only when at least one row comes back; otherwise they keep their previous
-                ' values.
+                ' Lines are appended to StockA, emptied above like the labels, which show 0 in
+                ' black when no row comes back.
                 StockA += vbCrLf & RD(0)
                 TxtAlertStockL.Text = RD(1) & "  " & "Articles en stock limite"
                 TxtAlertStockL.ForeColor = Color.Red

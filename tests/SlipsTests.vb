@@ -282,6 +282,14 @@ Public Class SlipsTests
         Dim F As New FrmPharm
         Try
             Assert.DoesNotContain(Dialogues(Sub() F.Show()), Function(T) T.StartsWith("Alerte du stock"))
+            ' Un article passe en stock limite, puis il est réapprovisionné : la vue globale revient à 0
+            Dim Art = "Seringues " & U
+            Exec("INSERT INTO ArticlePH (ref, art, famille, stock, stocka, pu) VALUES ('S1', @p0, 'Consommable', 2, 5, 10)", Art)
+            F.CmdOpenGlobal.PerformClick()
+            Assert.StartsWith("1 ", F.TxtAlertStockL.Text)
+            Exec("UPDATE ArticlePH SET stock = 20 WHERE art = @p0", Art)
+            F.CmdOpenGlobal.PerformClick()
+            Assert.StartsWith("0 ", F.TxtAlertStockL.Text)
         Finally
             F.Dispose()
         End Try
@@ -305,12 +313,13 @@ Public Class SlipsTests
     <Fact>
     Public Sub InventaireEtSuppressionDuFournisseur()
         Dim Art = "Compresses " & U
-        Exec("INSERT INTO ArticlePH (ref, art, famille, stock, pu) VALUES ('C1', @p0, 'Consommable', 10, 50)", Art)
+        Dim NonCompte = "Coton " & U
+        Exec("INSERT INTO ArticlePH (ref, art, famille, stock, pu) VALUES ('C1', @p0, 'Consommable', 10, 50), ('C2', @p1, 'Consommable', 4, 30)", Art, NonCompte)
         Dim F As New FrmPharm
         Try
             F.Show()
-            ' Inventaire : nouveau comptage, saisie du compté, écart enregistré dans InventairePH
-            F.CmdOpenInv.PerformClick()
+            ' Inventaire, ouvert par le menu qui ne charge rien : nouveau comptage, saisie du compté, écart enregistré dans InventairePH
+            F.CmdOpenInvt.PerformClick()
             F.CmdInvN.PerformClick()
             Dim R = Ligne(F.FlexInv, 1, Art)
             Assert.True(R > 0)
@@ -319,6 +328,13 @@ Public Class SlipsTests
             Cliquer(F, "FlexInv_AfterEdit", New C1.Win.C1FlexGrid.RowColEventArgs(R, 4))
             Dim T = Table("SELECT inv, dif FROM InventairePH WHERE art = @p0", Art)
             Assert.Equal("7|3", T.Rows(0)("inv") & "|" & T.Rows(0)("dif"))
+            ' Inventaire rouvert puis validé : le compté devient le stock, l'article non compté garde le sien
+            F.CmdOpenInv.PerformClick()
+            Dialogues(Sub() F.CmdInvVal.PerformClick(), Bouton("Yes"))
+            Assert.Equal("7|4", Scalar("SELECT stock FROM ArticlePH WHERE art = @p0", Art) & "|" & Scalar("SELECT stock FROM ArticlePH WHERE art = @p0", NonCompte))
+            ' Une famille choisie dans la liste de l'inventaire ne change pas celle de la fiche article
+            F.ListFamInv.SelectedIndex = F.ListFamInv.Items.Count - 1
+            Assert.Equal(-1, F.TxtArt5.SelectedIndex)
             ' Fournisseurs : la suppression prend la ligne courante, quelle que soit la colonne
             Exec("INSERT INTO Fournis (nom, cat) VALUES (@p0, 'Comptoir'), (@p1, 'Comptoir')", "FOURN A " & U, "FOURN B " & U)
             F.CmdOpenFour.PerformClick()
