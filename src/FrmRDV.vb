@@ -190,7 +190,7 @@ Public Class FrmRDV
                 X = 4
                 LblrdvToday.Text = "0"
                 If .Cols = 0 Then Exit Sub
-                If Trim(TxtRdvMed.Text) = "" Then Exit Sub
+                If Trim(TxtRdvMed.Text) = "" Then .Visible = True : Exit Try
 
                 ' The week runs Saturday to Friday. D is the number of days since the last
                 ' Saturday: Saturday becomes -1 and then 0, Monday (1) becomes 2, and Friday (5)
@@ -207,7 +207,6 @@ Public Class FrmRDV
                          FROM            Patient RIGHT OUTER JOIN
                          Planning ON Patient.code = Planning.codep  where drdv>='" & DS.ToString(FDT) & "'  and drdv<='" & DE.ToString(FDT) & "' And Planning.med='" & Replace(TxtRdvMed.Text, "'", "''") & "'"
 
-                Clipboard.SetText(SB)
                 Call Conn(DataSRC, SB)
                 X = 6
                 Do While RD.Read
@@ -313,7 +312,7 @@ Public Class FrmRDV
             Cono.Rows.Add(newRow)
             FlexRDVJ.DataSource = Cono
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
         TABRDV.TabPages(1).Text = "Planning du " & CDate(Cld1.SelectedDate.ToString)
         FlexRDVJRef()
@@ -881,7 +880,7 @@ Public Class FrmRDV
             Me.Cursor = Cursors.Hand
             ' The No cursor shows over occupied cells; the left-button drop in MouseUp is refused
             ' on those cells.
-            If FlexRDV.TextMatrix(tRow, tCol) <> "" Then
+            If tRow >= 0 AndAlso tCol >= 0 AndAlso FlexRDV.TextMatrix(tRow, tCol) <> "" Then
                 Me.Cursor = Cursors.No
             End If
 
