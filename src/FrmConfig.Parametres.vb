@@ -129,7 +129,7 @@ Partial Public Class FrmConfig
     Private Async Sub CmdNewCodeApp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdNewCodeApp.Click
         ' A label value of 0 means the user has not been saved yet.
         If Val(lblUserNum.Text) = 0 Then
-            MsgBox("Veuillez enregistrer les informations de l'utilisateur avant de générer son code d’application.", vbObjectError)
+            MsgBox("Veuillez enregistrer les informations de l'utilisateur avant de générer son code d’application.", vbExclamation)
             Exit Sub
         End If
 
