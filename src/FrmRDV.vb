@@ -854,7 +854,7 @@ Public Class FrmRDV
     End Sub
 
     Private Sub FlexRDV_MouseDown(sender As Object, e As MouseEventArgs) Handles FlexRDV.MouseDown
-        If e.Button = MouseButtons.Left Then
+        If e.Button = MouseButtons.Left AndAlso FlexRDV.MouseRow >= 0 AndAlso FlexRDV.MouseCol >= 0 Then
             Dim tCol As Integer = FlexRDV.MouseCol
             Dim tRow As Integer = FlexRDV.MouseRow
             Dim SUI As C1.Win.C1FlexGrid.CellRange = FlexRDV.GetCellRange(tRow, tCol)

@@ -272,9 +272,11 @@ Public Class SlipsTests
                           Dim T = Table("SELECT drdv, nd, nh, hrdv FROM Planning WHERE num = @p0", Num)
                           Assert.Equal(Samedi.AddDays(2), CDate(T.Rows(0)("drdv")).Date)
                           Assert.Equal("3|18|09:00", T.Rows(0)("nd") & "|" & T.Rows(0)("nh") & "|" & T.Rows(0)("hrdv"))
-                          ' Le rendez-vous glissé hors des cases ne plante pas la fiche
+                          ' Un clic hors des cases, ou le rendez-vous glissé hors des cases, ne plante pas la fiche
+                          Dim Hors = Sub(Evt As String) GetType(Control).GetMethod("On" & Evt, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.FlexRDV, {New MouseEventArgs(MouseButtons.Left, 1, -5, -5, 0)})
+                          Hors("MouseDown")
                           Souris(F.FlexRDV, 19, 4, MouseButtons.Left, "MouseDown")
-                          GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.FlexRDV, {New MouseEventArgs(MouseButtons.Left, 0, -5, -5, 0)})
+                          Hors("MouseMove")
                           ' Le rechargement laisse le presse-papiers de l'utilisateur
                           Clipboard.SetText("copié " & U)
                           F.LoadRDV()
