@@ -64,7 +64,9 @@ Partial Public Class FrmPharm
 
                 ' Column 6 holds the line's num. An empty cell means a new line, inserted with
                 ' quantity 0 and the article's cost as unit price.
+                Dim PU As Decimal = 0
                 If .TextMatrix(.Row, 6) = "" Then
+                    PU = ArtCout(.Text)
                     SSQL = "Insert into distph (bon , dated,benif,numartph,qte,pu,agent)
                         VALUES (@bon,'" & d.ToString(FDT) & "',@benif,'" & GetNumArtPH(.Text) & "','0',@pu,@agent)"
                 Else
@@ -77,7 +79,7 @@ Partial Public Class FrmPharm
                         SQLCmd.Parameters.AddWithValue("@benif", TxtDist2.Text)
                         SQLCmd.Parameters.AddWithValue("@agent", UserName)
                         SQLCmd.Parameters.AddWithValue("@num", .TextMatrix(.Row, 6))
-                        SQLCmd.Parameters.AddWithValue("@pu", ArtCout(.TextMatrix(.Row, 1)))
+                        SQLCmd.Parameters.AddWithValue("@pu", PU)
                         SQLCmd.ExecuteNonQuery()
                     End Using
                 End Using
