@@ -22,8 +22,7 @@ Partial Public Class FrmCaisse
                 End With
                 ' The CASE reads vers before the SET applies, so Modif keeps the cashier and the
                 ' previous amount; a line with no earlier payment gets ''.
-                Dim Vers As Double
-                If Not Double.TryParse(.Text, Vers) Then Vers = Val(.Text)
+                Dim Vers As Decimal = ValDec(.Text)
                 PublicVar.SSQL = "UPDATE Soins SET vers =@vers, agent =@agent,
                 Modif = CASE 
                 WHEN vers <> 0 
